@@ -1,0 +1,49 @@
+Partial Class CurvePlotForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents gbDynamicAnalysis As System.Windows.Forms.GroupBox
+    Friend WithEvents ucDynAnalysis11 As UnitConversion.UnitConvert
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents ucDynAnalysis10 As UnitConversion.UnitConvert
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents ucDynAnalysis9 As UnitConversion.UnitConvert
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents ucDynAnalysis8 As UnitConversion.UnitConvert
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents ucDynAnalysis7 As UnitConversion.UnitConvert
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents ucDynAnalysis6 As UnitConversion.UnitConvert
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents ucDynAnalysis5 As UnitConversion.UnitConvert
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents ucDynAnalysis4 As UnitConversion.UnitConvert
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents ucDynAnalysis3 As UnitConversion.UnitConvert
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents ucDynAnalysis2 As UnitConversion.UnitConvert
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents ucDynAnalysis1 As UnitConversion.UnitConvert
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents ucDynAnalysis0 As UnitConversion.UnitConvert
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents lblBlankThrow As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents lblInvalidOptCond As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents lblXAxisTitle As System.Windows.Forms.Label
+    Friend WithEvents cmdPlotOptions As System.Windows.Forms.Button
+    Friend WithEvents lblXAxis4 As System.Windows.Forms.Label
+    Friend WithEvents lblXAxis3 As System.Windows.Forms.Label
+    Friend WithEvents lblXAxis2 As System.Windows.Forms.Label
+    Friend WithEvents lblXAxis1 As System.Windows.Forms.Label
+    Friend WithEvents lblXAxis0 As System.Windows.Forms.Label
+    Friend WithEvents lblYAxis3 As System.Windows.Forms.Label
+    Friend WithEvents lblYAxis2 As System.Windows.Forms.Label
+    Friend WithEvents lblYAxis1 As System.Windows.Forms.Label
+    Friend WithEvents lblYAxis0 As System.Windows.Forms.Label
+    Friend WithEvents lblYAxis4 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,64 @@
+Imports UnitConversion
+Partial Class CylinderClearanceForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cmdCancel As System.Windows.Forms.Button
+    Friend WithEvents cmdAccept As System.Windows.Forms.Button
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents lblService As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents ucCylTailRodDiam As UnitConversion.UnitConvert
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents lblSourGas As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents ucCylHEMAWP As UnitConversion.UnitConvert
+    Friend WithEvents ucHECylBore As UnitConversion.UnitConvert
+    Friend WithEvents lblCylMaterial As System.Windows.Forms.Label
+    Friend WithEvents lblCylDesign As System.Windows.Forms.Label
+    Friend WithEvents CylIdLabel As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents HeClearanceInput As UnitConversion.UnitConvert
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents CylHeTotalClearanceLabel As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents cmbCylHEStage As System.Windows.Forms.ComboBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents lblThrow As System.Windows.Forms.Label
+    Friend WithEvents CeClearanceInput As UnitConversion.UnitConvert
+    Friend WithEvents CeTotalClearanceLabel As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents cmbCylCEStage As System.Windows.Forms.ComboBox
+    Friend WithEvents lblLubed As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents HePsValveLabel As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents HePdValveLabel As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents HeVvcp1Label As System.Windows.Forms.Label
+    Friend WithEvents HeVvcp2Label As System.Windows.Forms.Label
+    Friend WithEvents HeVvcp3Label As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+End Class

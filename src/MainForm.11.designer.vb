@@ -1,0 +1,50 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DataGridViewTextBoxColumn14 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn15 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn16 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn17 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents gridPressureDrops As System.Windows.Forms.DataGridView
+    Friend WithEvents Column1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents lblPressDropUnits As System.Windows.Forms.Label
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFrame1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFrame2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFrame3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pbCalendar As System.Windows.Forms.PictureBox
+    Friend WithEvents cmdStdBaseConds As System.Windows.Forms.Button
+    Friend WithEvents mnuStdBaseConds As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuStdBaseCond0 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStdBaseCond1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStdBaseCond2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStdBaseCond3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStdBaseCond4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStdBaseCond5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStdBaseCond6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStdBaseCond7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStdBaseCond8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStdBaseCond9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStdBaseCond10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStdBaseCond11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStdBaseCond12 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblBadDesignPoints As System.Windows.Forms.Label
+    Friend WithEvents txtVVCP6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtVVCP5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtVVCP4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtVVCP3 As System.Windows.Forms.TextBox
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column31 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents pnlPlots As System.Windows.Forms.Panel
+End Class

@@ -1,0 +1,49 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuArrowTemplate2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuArrowTemplate3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel12 As System.Windows.Forms.Panel
+    Friend WithEvents txtCustomerEmail As System.Windows.Forms.TextBox
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents txtCustomerStreetAddy As System.Windows.Forms.TextBox
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents txtCustomerPhoneNum As System.Windows.Forms.TextBox
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents txtCustomerCompany As System.Windows.Forms.TextBox
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents txtCustomerName As System.Windows.Forms.TextBox
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents txtCustomerMisc As System.Windows.Forms.TextBox
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents mnuLoadTorque As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLoadDist As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLoadPerUnitOfFlow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuIsentropicEff As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator20 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFlowRates As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator21 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TdMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PdMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCompressionRatios As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator22 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuRodLoads As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPinReversals As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator23 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuLSSafety As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuUnitRunnability As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStartUpPerf As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel13 As System.Windows.Forms.Panel
+    Friend WithEvents gridCases As System.Windows.Forms.DataGridView
+    Friend WithEvents Label83 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents Panel14 As System.Windows.Forms.Panel
+    Friend WithEvents lstAvailableReports As System.Windows.Forms.CheckedListBox
+    Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
+    Friend WithEvents cmdCopyUnitDiagram As System.Windows.Forms.Button
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label86 As System.Windows.Forms.Label
+    Friend WithEvents lblCurrPerfPoint As System.Windows.Forms.Label
+    Friend WithEvents Label85 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,52 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cmdGenerateDesignPontsPerfRpt As System.Windows.Forms.Button
+    Friend WithEvents cmdGenerateCurrOptPerfRpt As System.Windows.Forms.Button
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents cmdGenerateSelectedRpts As System.Windows.Forms.Button
+    Friend WithEvents Label84 As System.Windows.Forms.Label
+    Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
+    Friend WithEvents Label87 As System.Windows.Forms.Label
+    Friend WithEvents gridCasesUnits As System.Windows.Forms.DataGridView
+    Friend WithEvents cmdRefreshCases As System.Windows.Forms.Button
+    Friend WithEvents cmdPdPresets As System.Windows.Forms.Button
+    Friend WithEvents mnuPDropsPresets As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuPDropsPreset1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPDropsPreset2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPDropsPreset3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPDropsPreset4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPDropsPreset5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents chkShowThrowsAsPercent As System.Windows.Forms.CheckBox
+    Friend WithEvents mnuAddDPAsCase As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSendMineNixFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator24 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuPackages As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFrame4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDriverOptions As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuSelectDriver As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDriverMenuCancel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPatchNotes As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DataGridViewTextBoxColumn43 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn46 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn47 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column36 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn48 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn49 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn50 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column35 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column37 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column38 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column39 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column40 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column41 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column42 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column43 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column44 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column45 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column46 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column47 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column48 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column49 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column50 As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class

@@ -1,0 +1,50 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuPreDefNitrogen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblBalanceInfo As System.Windows.Forms.Label
+    Friend WithEvents mnuManualBalance As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents mnuCylPerfToggle As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuCylPerfShow1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCylPerfShow2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCylPerfShow3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCylPerfShow4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCylPerfShow5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCylPerfShow6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCylPerfShow7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCylPerfShow8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCylPerfShow9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCylPerfShow10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCylPerfShow11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCylPerfShow12 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCylPerfShow13 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCylPerfShow14 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCylPerfShow15 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCylPerfShow16 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCylPerfShow17 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DataGridViewTextBoxColumn36 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn37 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn39 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn40 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn41 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column18 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column19 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column20 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column21 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column22 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column23 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column24 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column25 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column26 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column27 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column28 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column29 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column30 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents gridDesignPointsHeader As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridViewTextBoxColumn45 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn77 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn78 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn79 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn80 As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class

@@ -1,0 +1,51 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuCopy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPaste As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuCopyStageTbl As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCopyThrowTbl As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCopyCylTable As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPlots As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOptions As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuExportKernelFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSetDefaults As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCaptureWindow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOverridePressTemps As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuChangeLang As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuClrCalculators As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLiterature As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuUpdate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuVideoTraining As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuAbout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuBranoTor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblMessage As System.Windows.Forms.Label
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator16 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuResizeWindow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuWindowSize0 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuWindowSize1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuWindowSize2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuWindowSize3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuWindowSize4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents cmbQuantity As System.Windows.Forms.ComboBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents txtProjMgr As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents txtFileID As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents cmbAppType As System.Windows.Forms.ComboBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents txtProjNotes As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+End Class

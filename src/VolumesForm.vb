@@ -1,0 +1,3 @@
+Public Class VolumesForm
+
+End Class
