@@ -208,7 +208,7 @@ Partial Public Class CurvePlotForm
     Private Sub OnCopyImageClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim acm As New ACIMsgBox
         ' This captures the whole form, not only the plot box.
-        Clipboard.SetImage(SharedData.CaptureControl(Me))
+        System.Windows.Forms.Clipboard.SetImage(SharedData.CaptureControl(Me))
         acm.Display(SharedData.Translations.GetString("sPlotImgInClip"), 0, "Fabrikam Performance Software", "", SharedData.Translations.GetString("sOk"), "", Nothing, Nothing)
     End Sub
 
@@ -335,7 +335,7 @@ Partial Public Class CurvePlotForm
             strRow = strRow + vbNewLine
             strOutput = strOutput + strRow
         Next
-        Clipboard.SetText(strOutput)
+        System.Windows.Forms.Clipboard.SetText(strOutput)
         acm.Display(SharedData.Translations.GetString("sDataInClip"), 0, "Fabrikam Performance Software", "", SharedData.Translations.GetString("sOk"), "", Nothing, Nothing)
         acipe = Nothing
     End Sub

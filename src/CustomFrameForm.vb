@@ -17,10 +17,10 @@ Public Class CustomFrameForm
 
     Private Sub cmdAccept_Click(sender As System.Object, e As System.EventArgs) Handles cmdAccept.Click
         ' ReturnValue is in the ReturnUnit set in the designer: inches here, rpm for the speeds.
-        SharedData.Project.FrameSpec.Stroke = ucStroke.ReturnValue
-        SharedData.Project.FrameSpec.RodDiameter = ucRodDiam.ReturnValue
-        SharedData.Project.FrameSpec.MinSpeed = ucMinSpeed.ReturnValue
-        SharedData.Project.FrameSpec.MaxSpeed = ucMaxSpeed.ReturnValue
+        SharedData.Project.FrameSpec.StrokeOverride = ucStroke.ReturnValue
+        SharedData.Project.FrameSpec.RodDiameterOverride = ucRodDiam.ReturnValue
+        SharedData.Project.FrameSpec.MinSpeedOverride = ucMinSpeed.ReturnValue
+        SharedData.Project.FrameSpec.MaxSpeedOverride = ucMaxSpeed.ReturnValue
         Close()
 
     End Sub
@@ -28,13 +28,13 @@ Public Class CustomFrameForm
     Private Sub cmdReset_Click(sender As System.Object, e As System.EventArgs) Handles cmdReset.Click
         ' Each field is zeroed before its getter is read, so the control shows the value with the
         ' override cleared.
-        SharedData.Project.FrameSpec.Stroke = 0
+        SharedData.Project.FrameSpec.StrokeOverride = 0
         ucStroke.ReturnValue = SharedData.GetStroke()
-        SharedData.Project.FrameSpec.RodDiameter = 0
+        SharedData.Project.FrameSpec.RodDiameterOverride = 0
         ucRodDiam.ReturnValue = SharedData.GetRodDiameter()
-        SharedData.Project.FrameSpec.MinSpeed = 0
+        SharedData.Project.FrameSpec.MinSpeedOverride = 0
         ucMinSpeed.ReturnValue = SharedData.GetMinSpeed()
-        SharedData.Project.FrameSpec.MaxSpeed = 0
+        SharedData.Project.FrameSpec.MaxSpeedOverride = 0
         ucMaxSpeed.ReturnValue = SharedData.GetMaxSpeed()
         Close()
 

@@ -228,7 +228,7 @@ Partial Public Class GasPropertiesForm
         Dim cellText As String
 
         ' Lines are split on CRLF and cells on tabs, the layout that spreadsheet copies use.
-        lines = Split(Clipboard.GetText(), vbCrLf)
+        lines = Split(System.Windows.Forms.Clipboard.GetText(), vbCrLf)
         lastLine = lines.GetUpperBound(0)
         row = grid.CurrentCell.RowIndex
         For lineIndex = 0 To lastLine

@@ -194,7 +194,7 @@ Public Class InterstageInputsForm
         Dim gridTextBox As DataGridViewTextBoxEditingControl = CType(KeySender, DataGridViewTextBoxEditingControl)
         'Verify Correct Data is beeing entered
         Select Case KeyPressed.KeyChar
-            Case ControlChars.Back, ControlChars.Escape
+            Case ControlChars.Back, ChrW(Keys.Escape)
                 'if back key or escape key pressed let it work as usual
                 Exit Sub
             ' Only digits and the current culture's decimal separator are let through, so a minus
@@ -259,7 +259,7 @@ Public Class InterstageInputsForm
                 Packet = Packet + vbCrLf
             Next r
         End With
-        Clipboard.SetText(Packet)
+        System.Windows.Forms.Clipboard.SetText(Packet)
         ACI_MsgBox.Display(SharedData.Translations.GetString("sDataInClip"), MsgBoxStyle.OkOnly, "MiveRo", "", SharedData.Translations.GetString("sOk"), "", Nothing, Nothing)
     End Sub
 

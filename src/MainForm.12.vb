@@ -35,12 +35,12 @@ Partial Public Class MainForm
         Dim label As String
         ' A throw with no head-end cylinder is blank. Every token is then replaced with an empty
         ' string, so no placeholder is left in the report.
-        If SharedData.Project.Throws(throwNum).HeadEndCylinderId > 0 Then
+        If SharedData.Project.Throws(throwNum).HeCylinderId > 0 Then
 
             ' isBlank keeps its default False on this path.
             If IsIndependentFrame(throwNum) Then
-                If SharedData.Project.Throws(throwNum).CrankEndCylinderId =
-                    SharedData.Project.Throws(throwNum).HeadEndCylinderId Then
+                If SharedData.Project.Throws(throwNum).CeCylinderId =
+                    SharedData.Project.Throws(throwNum).HeCylinderId Then
                     ' The backslash sequences are RTF control words for bold, underline and
                     ' italic, so the template is RTF text.
                     toShow = "\b BLOW-THRU\b0"
@@ -114,10 +114,10 @@ Partial Public Class MainForm
             Dim cylinderId As Integer
             If endIndex = 0 Then
                 label = "H" & throwNum
-                cylinderId = SharedData.Project.Throws(throwNum).HeadEndCylinderId
+                cylinderId = SharedData.Project.Throws(throwNum).HeCylinderId
             Else
                 label = "C" & throwNum
-                cylinderId = SharedData.Project.Throws(throwNum).CrankEndCylinderId
+                cylinderId = SharedData.Project.Throws(throwNum).CeCylinderId
             End If
             ' Grid rows count from 0, two per throw, head end first. Throw 1 gives rows 0 and 1,
             ' throw 3 gives rows 4 and 5.
@@ -592,11 +592,11 @@ Partial Public Class MainForm
 
         Else
 
-            ' When dirty, the limit is FrameSpec.RodLoads(2) and the grid text is shown as is.
+            ' When dirty, the limit is FrameSpec.Offsets(2) and the grid text is shown as is.
             ' Otherwise the limit comes from the kernel in lbf and the grid text has its unit
             ' stripped and is converted.
             If _isDirty Then
-                value = SharedData.Project.FrameSpec.RodLoads(2)
+                value = SharedData.Project.FrameSpec.Offsets(2)
             Else
                 ' The limit is rounded to one decimal through Format and CSng, so it is compared
                 ' at the precision that is displayed.
@@ -629,7 +629,7 @@ Partial Public Class MainForm
             End If
 
             If _isDirty Then
-                value = SharedData.Project.FrameSpec.RodLoads(2)
+                value = SharedData.Project.FrameSpec.Offsets(2)
             Else
                 value = CSng(Format(ucPerfFlow.Convert(CSng(SharedData.KernelControl.ThrowInfo(throwNum, 16)),
                                                         UnitConversion.UnitTypeEnum.TypeForce, "lbf", SharedData.NoteText), "########0.0"))

@@ -59,7 +59,7 @@ Partial Public Class MainForm
         _flowArray(1) = 1.3
         _flowArray(0) = 1.3
         _flowArray(1) = 1.3
-        With SharedData.Project.Frame
+        With SharedData.Project.FrameSpec
             .Offsets(0) = 25
             .Offsets(1) = 100
             .Offsets(2) = 95
@@ -356,25 +356,25 @@ Partial Public Class MainForm
         Next
 
         For i = 0 To 5
-            SharedData.CoefficientSets(i).PercentMethane = 0
-            SharedData.CoefficientSets(i).SG = 0
-            SharedData.CoefficientSets(i).Name = ""
+            SharedData.CoefficientSets(i).PositionY = 0
+            SharedData.CoefficientSets(i).PositionX = 0
+            SharedData.CoefficientSets(i).Text = ""
         Next
         With SharedData.Project
             .IsModified = False
-            .CylinderCount = 0
-            With .Frame
+            .SelectedGasModel = 0
+            With .FrameSpec
                 .PistonArea = 0
                 .FrameId = -1
-                .Bounds.Maximum = 1
-                .Bounds.Minimum = 0
-                .StageCount = 0
+                .Bounds.UpperLimit = 1
+                .Bounds.LowerLimit = 0
+                .NumThrows = 0
                 .MaxSpeedOverride = 0
                 .MinSpeedOverride = 0
                 .RodDiameterOverride = 0
                 .StrokeOverride = 0
             End With
-            With .Settings
+            With .CurrentDriver
                 .OutletDiameter = 0
                 ' Clears rows 0 to 4 in columns 0 and 1.
                 For i = 0 To 4

@@ -268,19 +268,19 @@ Partial Public Class MainForm
 
                         With SharedData.Project
 
-                            .CylinderCount = reader.ReadInt32
+                            .SelectedGasModel = reader.ReadInt32
 
-                            With .Frame
+                            With .FrameSpec
                                 .PistonArea = reader.ReadSingle
                                 .FrameId = reader.ReadInt32
                                 .Bounds.UpperLimit = reader.ReadInt32
                                 .Bounds.LowerLimit = reader.ReadInt32
-                                .StageCount = reader.ReadInt32
+                                .NumThrows = reader.ReadInt32
                             End With
 
                             .IsModified = reader.ReadBoolean
 
-                            With .Settings
+                            With .CurrentDriver
                                 .OutletDiameter = reader.ReadSingle
                                 For i = 0 To 4
                                     .Table(i, 0) = reader.ReadSingle
@@ -412,7 +412,7 @@ Partial Public Class MainForm
 
                         _resultCount = x
 
-                        With SharedData.Project.Frame
+                        With SharedData.Project.FrameSpec
                             ' Exactly 11 offsets are stored.
                             For i = 0 To 10
                                 .Offsets(i) = reader.ReadSingle
@@ -420,7 +420,7 @@ Partial Public Class MainForm
                         End With
 
 
-                        SharedData.Project.Settings.IsEnabled = reader.ReadBoolean
+                        SharedData.Project.CurrentDriver.IsEnabled = reader.ReadBoolean
 
                         ' Exactly 100 series are stored. Each one holds 6 indices, then 6 Y
                         ' values, then 6 X values.
@@ -506,12 +506,12 @@ Partial Public Class MainForm
                     With SharedData.Project
                         For i = 1 To 6
                             With .Cylinders(i)
-                                If SharedData.Project.Frame.FrameId > 0 Then
-                                    If .ValveCount > SharedData.Project.Frame.Bounds.UpperLimit And .ValveCount <> blowStg Then
-                                        .ValveCount = SharedData.Project.Frame.Bounds.UpperLimit
+                                If SharedData.Project.FrameSpec.FrameId > 0 Then
+                                    If .ValveCount > SharedData.Project.FrameSpec.Bounds.UpperLimit And .ValveCount <> blowStg Then
+                                        .ValveCount = SharedData.Project.FrameSpec.Bounds.UpperLimit
                                     End If
-                                    If .RowCount > SharedData.Project.Frame.Bounds.UpperLimit And .RowCount <> blowStg Then
-                                        .RowCount = SharedData.Project.Frame.Bounds.UpperLimit
+                                    If .RowCount > SharedData.Project.FrameSpec.Bounds.UpperLimit And .RowCount <> blowStg Then
+                                        .RowCount = SharedData.Project.FrameSpec.Bounds.UpperLimit
                                     End If
 
                                 End If
@@ -521,7 +521,7 @@ Partial Public Class MainForm
 
                     ' Only cylinder counts of 1 and 2 load a cooler. Any other count skips this
                     ' step.
-                    Select Case SharedData.Project.CylinderCount
+                    Select Case SharedData.Project.SelectedGasModel
                         Case 1
                             Call LoadS1Cooler()
                         Case 2

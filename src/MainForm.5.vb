@@ -56,7 +56,7 @@ Partial Public Class MainForm
       ElseIf (msgResult = vbYes) Then
         ' Stage n uses column n + 1. Going from 2 to 3 stages copies rows 0, 1, 5 and 6 of column
         ' 3 into column 4.
-        If ((tempInt < tempInt2) And (SharedData.Project.FileType = 0)) Then
+        If ((tempInt < tempInt2) And (SharedData.Project.SelectedGasModel = 0)) Then
           With gridUserEnterGasProp
             Dim z As Integer
             For z = tempInt + 1 To tempInt2
@@ -74,7 +74,7 @@ Partial Public Class MainForm
 
     ' And evaluates ValidateDesignPoints for every file type, but only a nonzero FileType blocks
     ' sizing.
-    If ((Not ValidateDesignPoints()) And (SharedData.Project.FileType <> 0)) Then
+    If ((Not ValidateDesignPoints()) And (SharedData.Project.SelectedGasModel <> 0)) Then
       mbox = New ACIMsgBox
       mbox.Display(SharedData.Translations.GetString("sNeedValidGasAnalysis"), MsgBoxStyle.OkOnly, "TorreBex Performance Software", "", SharedData.Translations.GetString("sOk"), "", Nothing, Nothing)
       Exit Sub
@@ -90,7 +90,7 @@ Partial Public Class MainForm
     frmAutoSizeExclusions.ShowDialog(Me)
 
     If Not SharedData.IsDirty Then
-      If (SharedData.Options.FramesAdded And (Not SharedData.Options.UseCalcPoints)) Then
+      If (SharedData.Options.ShowLabels And (Not SharedData.Options.ShowTotals)) Then
         ' A hidden intermediates form is replaced by a new one before its grid is blanked.
         If Not _chartTheme.Visible Then
           _chartTheme = New IntermediatesForm
@@ -122,7 +122,7 @@ Partial Public Class MainForm
         If (msgResult = vbCancel) Then
           Return
         ElseIf (msgResult = vbYes) Then
-          If ((tempInt < tempInt2) And (SharedData.Project.FileType = 0)) Then
+          If ((tempInt < tempInt2) And (SharedData.Project.SelectedGasModel = 0)) Then
             With gridUserEnterGasProp
               Dim z As Integer
               For z = tempInt + 1 To tempInt2
@@ -140,7 +140,7 @@ Partial Public Class MainForm
       SharedData.IsDirty = False
       ' Yes keeps the selected frame and copies its CylinderCalc into the options. No clears the
       ' selection. Cancel aborts before any results are cleared.
-      If ((SharedData.Project.FrameSpec.SelectedMode > 0) And (Not SharedData.Options.UseCalcPoints)) Then
+      If ((SharedData.Project.FrameSpec.SelectedMode > 0) And (Not SharedData.Options.ShowTotals)) Then
         mbox = New ACIMsgBox
         TempString = SharedData.Translations.GetString("sUseFrameAlreadySelected")
         msgResult = mbox.Display(TempString, MsgBoxStyle.YesNoCancel, "TorreBex Performance Software", SharedData.Translations.GetString("sYes"), SharedData.Translations.GetString("sNo"), SharedData.Translations.GetString("sCancel"), Nothing, Nothing)
@@ -150,7 +150,7 @@ Partial Public Class MainForm
           SharedData.Project.FrameSpec.SelectedMode = -1
           UpdateInputSetsComboBox()
         Else
-          SharedData.Options.CylinderCalc = SharedData.Project.FrameSpec.CylinderCalc
+          SharedData.Options.FontName = SharedData.Project.FrameSpec.CylinderCalc
         End If
       Else
         SharedData.Project.FrameSpec.SelectedMode = -1

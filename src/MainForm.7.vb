@@ -138,24 +138,24 @@ Partial Public Class MainForm
 
         FrameVars.NumCylinders = SharedData.Project.FrameSpec.NumThrows
         ' Column 2 (MaxLoad) is scaled by EngineSpeeds(4) as a percent: 2000 at 90 gives 1800.
-        FrameVars.RatedBHP = DocaeSys.Tables("Results").Rows(0).Item(2) * SharedData.Project.FrameSpec.EngineSpeeds(4) / 100
+        FrameVars.RatedBHP = DocaeSys.Tables("Results").Rows(0).Item(2) * SharedData.Project.FrameSpec.Offsets(4) / 100
         FrameVars.RatedBHP_Base = FrameVars.RatedBHP
         FrameVars.RatedSpeed = SharedData.GetMaxSpeed()
         FrameVars.MaxAllowedBHP = FrameVars.RatedBHP
         Dim EngFullload As Single
         ' 1500 hp with a 10% derate gives 1350. A derate above 100% would go negative, so the
         ' underated power is used instead.
-        EngFullload = SharedData.Project.CurrentDriver.FullLoadPower * (1 - (ucDriverDerate.ReturnValue / 100))
+        EngFullload = SharedData.Project.CurrentDriver.ValveTiming * (1 - (ucDriverDerate.ReturnValue / 100))
         If EngFullload < 0 Then
-            EngFullload = SharedData.Project.CurrentDriver.FullLoadPower
+            EngFullload = SharedData.Project.CurrentDriver.ValveTiming
         End If
         ' The driver overrides the frame rating only when its power is positive and not above
         ' RatedBHP, and its desired speed is not above RatedSpeed. Otherwise the frame values stay
         ' and no driver BHP is sent to the kernel.
-        If EngFullload > 0 And EngFullload <= FrameVars.RatedBHP And SharedData.Project.CurrentDriver.DesiredSpeed <= FrameVars.RatedSpeed Then
+        If EngFullload > 0 And EngFullload <= FrameVars.RatedBHP And SharedData.Project.CurrentDriver.PortArea <= FrameVars.RatedSpeed Then
             FrameVars.RatedBHP = EngFullload
-            If SharedData.Project.CurrentDriver.DesiredSpeed > 0 Then
-                FrameVars.RatedSpeed = SharedData.Project.CurrentDriver.DesiredSpeed
+            If SharedData.Project.CurrentDriver.PortArea > 0 Then
+                FrameVars.RatedSpeed = SharedData.Project.CurrentDriver.PortArea
             End If
             FrameVars.MaxAllowedBHP = FrameVars.RatedBHP
             SharedData.KernelControl.ACI_SetEngineDataDriverBHP(FrameVars.MaxAllowedBHP)
@@ -165,13 +165,13 @@ Partial Public Class MainForm
             FrameVars.RatedSpeed = 1
         End If
 
-        If SharedData.Project.CurrentDriver.DesiredSpeed > 0 Then
+        If SharedData.Project.CurrentDriver.PortArea > 0 Then
             ' The variable aux load scales with speed: 30 at 1200 rpm becomes 22.5 at 900 rpm.
             ' When the desired speed has already become RatedSpeed, the ratio is 1.
-            FrameVars.VarAuxLoad = (FrameVars.VarAuxLoad / FrameVars.RatedSpeed) * SharedData.Project.CurrentDriver.DesiredSpeed
+            FrameVars.VarAuxLoad = (FrameVars.VarAuxLoad / FrameVars.RatedSpeed) * SharedData.Project.CurrentDriver.PortArea
         End If
         FrameVars = Nothing
-        EngVarsDA.NumStages = SharedData.Project.FrameSpec.StageSettings.NumStages
+        EngVarsDA.NumStages = SharedData.Project.FrameSpec.Bounds.UpperLimit
         EngVarsDA.NumGas = 1
 
         Dim TmpStg As Integer
@@ -295,7 +295,7 @@ Partial Public Class MainForm
         SharedData.MarginLeft = ucPerfFlow.BasePressurePSIA
         SharedData.MarginTop = ucPerfFlow.BaseTemperatureR
 
-        EngVarsDA.NumStages = SharedData.Project.FrameSpec.StageSettings.NumStages
+        EngVarsDA.NumStages = SharedData.Project.FrameSpec.Bounds.UpperLimit
 
         '--- Setup Stage Variables
         For StgCnt = 1 To EngVarsDA.NumStages
@@ -474,26 +474,26 @@ Partial Public Class MainForm
             ThrVars = EngVarsDA.Throws(ThrowCnt)
             ' NRL limits are scaled by EngineSpeeds(2) as a percent: 50000 at 80 gives 40000. RL
             ' limits are set out of reach.
-            ThrVars.MaxNRLCompression = (DocaeSys.Tables("Results").Rows(0).Item(7) * SharedData.Project.FrameSpec.EngineSpeeds(2)) / 100
-            ThrVars.MaxNRLTension = (DocaeSys.Tables("Results").Rows(0).Item(8) * SharedData.Project.FrameSpec.EngineSpeeds(2)) / 100
+            ThrVars.MaxNRLCompression = (DocaeSys.Tables("Results").Rows(0).Item(7) * SharedData.Project.FrameSpec.Offsets(2)) / 100
+            ThrVars.MaxNRLTension = (DocaeSys.Tables("Results").Rows(0).Item(8) * SharedData.Project.FrameSpec.Offsets(2)) / 100
             ThrVars.MaxRLCompression = 99999999.0
             ThrVars.MaxRLTension = ThrVars.MaxRLCompression
             ThrVars.RedoInertiaArrays = True
             ThrVars.LeftBlank = False
 
             '-----Get the Reciprocating/Rotating Weights
-            If SharedData.Project.Throws(ThrowCnt).CrankPinID > 0 Then
+            If SharedData.Project.Throws(ThrowCnt).ActiveValve > 0 Then
                 Sql = "SELECT Steeple_Cylinders.PR_Assy_Weight_lbs FROM Steeple_Cylinders " & _
                       "WHERE Steeple_Cylinders.Steeple_ID = ?"
                 Dim DACylCmd As New OleDbDataAdapter(Sql, SharedData.Database)
-                DACylCmd.SelectCommand.Parameters.AddWithValue("@SteepleID", SharedData.Project.Throws(ThrowCnt).CrankPinID)
+                DACylCmd.SelectCommand.Parameters.AddWithValue("@SteepleID", SharedData.Project.Throws(ThrowCnt).ActiveValve)
 
                 ' Fill adds rows to an existing "Results" table instead of replacing it. Clearing
                 ' first gives each throw a fresh table, so Rows(0) is this throw's row and not the
                 ' first throw's.
                 DocaeSteeple.Tables.Clear()
                 DACylCmd.Fill(DocaeSteeple, "Results")
-                If SharedData.Project.Throws(ThrowCnt).CrankPinID = 0 Then
+                If SharedData.Project.Throws(ThrowCnt).ActiveValve = 0 Then
                     DocaeSteeple.Tables("Results").Rows.Add(New Object() {1})
                     DocaeSteeple.Tables("Results").Rows(0).Item(0) = 0
                 End If
@@ -521,7 +521,7 @@ Partial Public Class MainForm
 
             'Add the Disk Cyl Drop-In weight to The Reciprocating Weights
             If DocaeSys.Tables("Results").Rows(0).Item("DP_3_AddedWeight_lb") > 0 And _
-                        SharedData.Project.Throws(ThrowCnt).ThrowType = 3 Then
+                        SharedData.Project.Throws(ThrowCnt).IntakeCount = 3 Then
                 ThrVars.ReciprocatingWeights += DocaeSys.Tables("Results").Rows(0).Item("DP_3_AddedWeight_lb")
             End If
 

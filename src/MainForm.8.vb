@@ -34,7 +34,7 @@ Partial Public Class MainForm
                 .CompressorModel.Cylinders(count).RefStage = 1
                 .CompressorModel.Cylinders(count).Omitted = True
                 .CompressorModel.Cylinders(count).ThrowNumber = x
-                .CompressorModel.Cylinders(count).HE.MaxDischargeTempF = SharedData.PointerX - SharedData.Project.FrameSpec.RunData(0)
+                .CompressorModel.Cylinders(count).HE.MaxDischargeTempF = SharedData.PointerX - SharedData.Project.FrameSpec.Offsets(0)
                 .CompressorModel.Cylinders(count).CE.MaxDischargeTempF = .CompressorModel.Cylinders(count).HE.MaxDischargeTempF
                 Return True
             End If
@@ -86,9 +86,9 @@ Partial Public Class MainForm
                             "WHERE Cylinders.Cylinder_ID = ?" & _
                             " AND Cylinders.Use = Yes"
                             Dim daCyl1 As New OleDbDataAdapter(SQLstring, SharedData.Database)
-                            daCyl1.SelectCommand.Parameters.AddWithValue("@CylinderID", SharedData.Project.Throws(x).HeadRodCylinderId)
+                            daCyl1.SelectCommand.Parameters.AddWithValue("@CylinderID", SharedData.Project.Throws(x).CeCylinderId)
                             daCyl1.Fill(dsRunData, "Results")
-                            .RodDiam = SharedData.GetBore(x, SharedData.Project.Throws(x).HeadRodCylinderId)
+                            .RodDiam = SharedData.GetBore(x, SharedData.Project.Throws(x).CeCylinderId)
                             If .RodDiam > .BoreDiam Then
                                 .RodDiam = .BoreDiam
                             End If
@@ -102,7 +102,7 @@ Partial Public Class MainForm
 
 
                     ' RunData(1) is a percentage: a MAWP of 1000 with RunData(1) = 90 gives 900.
-                    .MWAP = SharedData.GetMawp(x, cylID) * SharedData.Project.FrameSpec.RunData(1) / 100
+                    .MWAP = SharedData.GetMawp(x, cylID) * SharedData.Project.FrameSpec.Offsets(1) / 100
                     If .MWAP <= 0 Then
                         Return False
                     End If
@@ -118,7 +118,7 @@ Partial Public Class MainForm
                         ' Types 0 and 3 rate the head end from the head-end valves. Type 1 uses
                         ' the crank-end valves instead.
                         Dim daAdapterVlv As New OleDbDataAdapter(SQLstring, SharedData.Database)
-                        daAdapterVlv.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).HeSuctionValve)
+                        daAdapterVlv.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).LiftCount)
                         dsGeneric.Tables.Clear()
                         daAdapterVlv.Fill(dsGeneric, "Results")
                         ' Column order matters: ValveClrArea gets the ValveNoseDiameter column and
@@ -141,7 +141,7 @@ Partial Public Class MainForm
                         "FROM Valves " & _
                         "WHERE Valves.Valve_ID = ?"
                         Dim daPrimeVlv As New OleDbDataAdapter(SQLstring, SharedData.Database)
-                        daPrimeVlv.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).HeDischargeValve)
+                        daPrimeVlv.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).TimingCount)
                         dsGeneric.Tables.Clear()
                         daPrimeVlv.Fill(dsGeneric, "Results")
 
@@ -150,7 +150,7 @@ Partial Public Class MainForm
                         "FROM Valves " & _
                         "WHERE Valves.Valve_ID = ?"
                         Dim daSec1Vlv As New OleDbDataAdapter(SQLstring, SharedData.Database)
-                        daSec1Vlv.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).CeSuctionValve)
+                        daSec1Vlv.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).StrokeCount)
                         dsGeneric.Tables.Clear()
                         daSec1Vlv.Fill(dsGeneric, "Results")
                         ValveClrArea = (dsGeneric.Tables("Results").Rows(0)(1))
@@ -167,7 +167,7 @@ Partial Public Class MainForm
                         "FROM Valves " & _
                         "WHERE Valves.Valve_ID = ?"
                         Dim daUnldVlv As New OleDbDataAdapter(SQLstring, SharedData.Database)
-                        daUnldVlv.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).CeDischargeValve)
+                        daUnldVlv.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).SpeedCount)
                         dsGeneric.Tables.Clear()
                         daUnldVlv.Fill(dsGeneric, "Results")
 
@@ -182,7 +182,7 @@ Partial Public Class MainForm
                     ' With a PAS, active factors rise 10% and deactivated ones are 1.25 times
                     ' that: 26.5625 becomes 29.22, then 36.52. Without one, the deactivated
                     ' factors are fixed at 10 here, against 5 on the crank end.
-                    If SharedData.Project.Throws(x).HePas > 0 Then
+                    If SharedData.Project.Throws(x).OffsetCount > 0 Then
                         .ResistanceFactor.SuctionActive *= 1.1
                         .ResistanceFactor.DischargeActive *= 1.1
                         .ResistanceFactor.SuctionDeactivated = 1.25 * .ResistanceFactor.SuctionActive
@@ -199,7 +199,7 @@ Partial Public Class MainForm
                         ' and the clearance calculation is skipped.
                         .FixClr = 0
                     Else
-                        SharedData.CalculateHeadClearance(.FixClr, crankClr, x, SharedData.Project.Throws(x).VesselMaxApplied, SharedData.Project.Throws(x).PressureMaxApplied, SharedData.Project.Throws(x).UseFixedClearance)
+                        SharedData.CalculateHeadClearance(.FixClr, crankClr, x, SharedData.Project.Throws(x).HeSpacerCount, SharedData.Project.Throws(x).HeSpacerSize, SharedData.Project.Throws(x).CeSpacerCount)
                     End If
                     ' Only a plain cylinder needs clearance above 0.01. Tandem ends may have none.
                     If .FixClr <= 0.01 And type = 0 Then
@@ -216,7 +216,7 @@ Partial Public Class MainForm
                     .PulsationAdjustmentCAP = 1
                     .PulsationAdjustmentHP = 1
                     .ValveLossAdjustment = 1
-                    .MaxDischargeTempF = SharedData.PointerX - SharedData.Project.FrameSpec.RunData(0)
+                    .MaxDischargeTempF = SharedData.PointerX - SharedData.Project.FrameSpec.Offsets(0)
 
                     .SuctValvesPerCorner = nomSuctions
                     .DeactSuctValvesPerCorner = .SuctValvesPerCorner
@@ -225,7 +225,7 @@ Partial Public Class MainForm
                     "FROM Valves " & _
                     "WHERE Valves.Valve_ID = ?"
                     Dim daPrimeVlv1 As New OleDbDataAdapter(SQLstring, SharedData.Database)
-                    daPrimeVlv1.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).HeSuctionValve)
+                    daPrimeVlv1.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).LiftCount)
                     dsGeneric.Tables.Clear()
                     daPrimeVlv1.Fill(dsGeneric, "Results")
                     ' Lift is spread over the valves per corner: lift 1.2 with 4 valves gives 0.3.
@@ -238,7 +238,7 @@ Partial Public Class MainForm
                     "FROM Valves " & _
                     "WHERE Valves.Valve_ID = ?"
                     Dim daUnldVlv1 As New OleDbDataAdapter(SQLstring, SharedData.Database)
-                    daUnldVlv1.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).HeDischargeValve)
+                    daUnldVlv1.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).TimingCount)
                     dsGeneric.Tables.Clear()
                     daUnldVlv1.Fill(dsGeneric, "Results")
                     ' SuctValvesPerCorner equals DischValvesPerCorner at this point.
@@ -318,7 +318,7 @@ Partial Public Class MainForm
                         Return False
                     End If
 
-                    .MWAP = SharedData.GetMawp(x, cylID) * SharedData.Project.FrameSpec.RunData(1) / 100
+                    .MWAP = SharedData.GetMawp(x, cylID) * SharedData.Project.FrameSpec.Offsets(1) / 100
                     If .MWAP <= 0 Then
                         Return False
                     End If
@@ -332,7 +332,7 @@ Partial Public Class MainForm
                         ' Types 0 and 1 rate the crank end from the crank-end valves. Type 3 uses
                         ' the head-end valves instead.
                         Dim daPrimeVlv1 As New OleDbDataAdapter(SQLstring, SharedData.Database)
-                        daPrimeVlv1.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).CeSuctionValve)
+                        daPrimeVlv1.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).StrokeCount)
                         dsGeneric.Tables.Clear()
                         daPrimeVlv1.Fill(dsGeneric, "Results")
                         ValveClrArea = (dsGeneric.Tables("Results").Rows(0)(1))
@@ -348,7 +348,7 @@ Partial Public Class MainForm
                         "FROM Valves " & _
                         "WHERE Valves.Valve_ID = ?"
                         Dim daUnldVlv1 As New OleDbDataAdapter(SQLstring, SharedData.Database)
-                        daUnldVlv1.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).CeDischargeValve)
+                        daUnldVlv1.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).SpeedCount)
                         dsGeneric.Tables.Clear()
                         daUnldVlv1.Fill(dsGeneric, "Results")
                         '************************************************************************
@@ -357,7 +357,7 @@ Partial Public Class MainForm
                         "FROM Valves " & _
                         "WHERE Valves.Valve_ID = ?"
                         Dim daSec2Vlv As New OleDbDataAdapter(SQLstring, SharedData.Database)
-                        daSec2Vlv.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).HeSuctionValve)
+                        daSec2Vlv.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).LiftCount)
                         dsGeneric.Tables.Clear()
                         daSec2Vlv.Fill(dsGeneric, "Results")
                         ValveClrArea = (dsGeneric.Tables("Results").Rows(0)(1))
@@ -374,7 +374,7 @@ Partial Public Class MainForm
                         "FROM Valves " & _
                         "WHERE Valves.Valve_ID = ?"
                         Dim daUnldVlv2 As New OleDbDataAdapter(SQLstring, SharedData.Database)
-                        daUnldVlv2.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).HeDischargeValve)
+                        daUnldVlv2.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).TimingCount)
                         dsGeneric.Tables.Clear()
                         daUnldVlv2.Fill(dsGeneric, "Results")
 
@@ -404,10 +404,10 @@ Partial Public Class MainForm
                             "WHERE Cylinders.Cylinder_ID = ?" & _
                             " AND Cylinders.Use = Yes"
                             Dim daCyl2 As New OleDbDataAdapter(SQLstring, SharedData.Database)
-                            daCyl2.SelectCommand.Parameters.AddWithValue("@CylinderID", SharedData.Project.Throws(x).CrankRodCylinderId)
+                            daCyl2.SelectCommand.Parameters.AddWithValue("@CylinderID", SharedData.Project.Throws(x).HeCylinderId)
                             dsRunData.Tables.Clear()
                             daCyl2.Fill(dsRunData, "Results")
-                            .RodDiam = SharedData.GetBore(x, SharedData.Project.Throws(x).CrankRodCylinderId)
+                            .RodDiam = SharedData.GetBore(x, SharedData.Project.Throws(x).HeCylinderId)
                             .Activated = False
                         Case 0
                             'defaults
@@ -417,7 +417,7 @@ Partial Public Class MainForm
                             'defaults
                     End Select
 
-                    If SharedData.Project.Throws(x).CePas > 0 Then
+                    If SharedData.Project.Throws(x).ClearanceCount > 0 Then
                         .ResistanceFactor.SuctionActive *= 1.1
                         .ResistanceFactor.DischargeActive *= 1.1
                         .ResistanceFactor.SuctionDeactivated = 1.25 * .ResistanceFactor.SuctionActive
@@ -436,7 +436,7 @@ Partial Public Class MainForm
                         ' only when crankClr is still zero, for example when the head end skipped
                         ' it because bore equalled rod. FixClr is then replaced by crankClr.
                         If crankClr = 0 Then
-                            SharedData.CalculateHeadClearance(.FixClr, crankClr, x, SharedData.Project.Throws(x).VesselMaxApplied, SharedData.Project.Throws(x).PressureMaxApplied, SharedData.Project.Throws(x).UseFixedClearance)
+                            SharedData.CalculateHeadClearance(.FixClr, crankClr, x, SharedData.Project.Throws(x).HeSpacerCount, SharedData.Project.Throws(x).HeSpacerSize, SharedData.Project.Throws(x).CeSpacerCount)
                         End If
                         .FixClr = crankClr
                     End If
@@ -455,7 +455,7 @@ Partial Public Class MainForm
                     .PulsationAdjustmentCAP = 1
                     .PulsationAdjustmentHP = 1
                     .ValveLossAdjustment = 1
-                    .MaxDischargeTempF = SharedData.PointerX - SharedData.Project.FrameSpec.RunData(0)
+                    .MaxDischargeTempF = SharedData.PointerX - SharedData.Project.FrameSpec.Offsets(0)
 
 
                     .SuctValvesPerCorner = nomSuctions
@@ -465,7 +465,7 @@ Partial Public Class MainForm
                     "FROM Valves " & _
                     "WHERE Valves.Valve_ID = ?"
                     Dim daUnldVlv3 As New OleDbDataAdapter(SQLstring, SharedData.Database)
-                    daUnldVlv3.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).CeSuctionValve)
+                    daUnldVlv3.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).StrokeCount)
                     dsGeneric.Tables.Clear()
                     daUnldVlv3.Fill(dsGeneric, "Results")
                     .PsLiftAreaPerValve = (dsGeneric.Tables("Results").Rows(0)(0)) / .SuctValvesPerCorner
@@ -477,7 +477,7 @@ Partial Public Class MainForm
                     "FROM Valves " & _
                     "WHERE Valves.Valve_ID = ?"
                     Dim daUnldVlv4 As New OleDbDataAdapter(SQLstring, SharedData.Database)
-                    daUnldVlv4.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).CeDischargeValve)
+                    daUnldVlv4.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).SpeedCount)
                     dsGeneric.Tables.Clear()
                     daUnldVlv4.Fill(dsGeneric, "Results")
                     ' Divides by DischValvesPerCorner, which was just set equal to the suction
@@ -528,9 +528,9 @@ Partial Public Class MainForm
                 .NonCooled = 1
                 ' Types 1 and 2 take the throw's tandem stage; the rest take its main stage.
                 If type = 1 Or type = 2 Then
-                    .Stage = SharedData.Project.Throws(x).TandemStage
+                    .Stage = SharedData.Project.Throws(x).RowCount
                 Else
-                    .Stage = SharedData.Project.Throws(x).Stage
+                    .Stage = SharedData.Project.Throws(x).ValveCount
                 End If
                 .RefStage = .Stage
                 ' Stage 0 omits the cylinder like a missing ID: both ends are zeroed and

@@ -124,7 +124,7 @@ Partial Public Class MainForm
             For r = 1 To 6
                 ' A throw counts only if it is within the frame's throw count and has not been
                 ' left blank.
-                cond = (r <= SharedData.Project.FrameSpec.ThrowCount) And Not SharedData.KernelControl.ACI_ThrowLeftBlank(r)
+                cond = (r <= SharedData.Project.FrameSpec.NumThrows) And Not SharedData.KernelControl.ACI_ThrowLeftBlank(r)
 
                 lblTemp = DirectCast(SharedData.FindControlByName(Me.Panel22, "lblVVCPStg" & CStr(r)), Label)
                 If cond Then
@@ -190,7 +190,7 @@ Partial Public Class MainForm
             If Me.cmbNumStages.SelectedIndex = 0 Then
                 rTemp = SharedData.ParseFloatOrZero(lblSuggestedStages.Text)
             Else
-                rTemp = SharedData.Project.FrameSpec.StageSettings.StageCount
+                rTemp = SharedData.Project.FrameSpec.Bounds.UpperLimit
             End If
             ' Interstage temperature controls for stages 2 to 6 are shown only if the stage exists
             ' and its cooler box is checked. Stage 1 is not hidden here.
@@ -209,7 +209,7 @@ Partial Public Class MainForm
             If Me.cmbNumStages.SelectedIndex = 0 Then
                 rTemp = SharedData.ParseFloatOrZero(lblSuggestedStages.Text)
             Else
-                rTemp = SharedData.Project.FrameSpec.StageSettings.StageCount
+                rTemp = SharedData.Project.FrameSpec.Bounds.UpperLimit
             End If
             For r = 2 To 6
                 cond = (r <= rTemp)
@@ -410,19 +410,19 @@ Partial Public Class MainForm
 
                 For r = 0 To .RowCount - 1
 
-                    ' Rows past the number of set points are hidden, and SeriesList.bVisible
+                    ' Rows past the number of set points are hidden, and SeriesList.IsVisible
                     ' mirrors the grid row.
                     dMax = GetSetPointsToBeCalculated
 
                     If r + 1 > dMax Then
                         .Rows(r).Visible = False
-                        SharedData.SeriesList(r).bVisible = False
+                        SharedData.SeriesList(r).IsVisible = False
                     Else
                         .Rows(r).Visible = True
-                        SharedData.SeriesList(r).bVisible = True
+                        SharedData.SeriesList(r).IsVisible = True
                     End If
                     ' Gas-fit cases are read-only, with columns 5 to 12 greyed.
-                    If SharedData.SeriesList(r).GasFit Then
+                    If SharedData.SeriesList(r).IsSmoothed Then
                         .Rows(r).ReadOnly = True
                         For c = 5 To 12
                             .Item(c, r).Style.BackColor = Color.Gainsboro
@@ -436,7 +436,7 @@ Partial Public Class MainForm
 
                     ' Line breaks become spaces so the label stays on one line, e.g. "Case A" in
                     ' row 0 shows "Case A:1".
-                    sTemp = Trim(SharedData.SeriesList(r).Description)
+                    sTemp = Trim(SharedData.SeriesList(r).Title)
                     sTemp = Replace(sTemp, vbCr, " ")
                     sTemp = Replace(sTemp, vbLf, " ")
 
@@ -459,20 +459,20 @@ Partial Public Class MainForm
                         .Item(3, r).Value = "?"
                         .Item(4, r).Value = "?"
 
-                        .Item(5, r).Value = SharedData.SeriesList(r).Speed
+                        .Item(5, r).Value = SharedData.SeriesList(r).StartValue
                         ' Pressures are shown in SharedData.ReportFooter units with two decimals,
                         ' e.g. 14.7 gives "14.70".
-                        .Item(6, r).Value = Format((ucPerfFlow.Convert(SharedData.SeriesList(r).Ps, TypePressure, "psiG", SharedData.ReportFooter)), "######0.00")
-                        .Item(7, r).Value = Format((ucPerfFlow.Convert(SharedData.SeriesList(r).Pd, TypePressure, "psiG", SharedData.ReportFooter)), "######0.00")
+                        .Item(6, r).Value = Format((ucPerfFlow.Convert(SharedData.SeriesList(r).EndValue, TypePressure, "psiG", SharedData.ReportFooter)), "######0.00")
+                        .Item(7, r).Value = Format((ucPerfFlow.Convert(SharedData.SeriesList(r).StepValue, TypePressure, "psiG", SharedData.ReportFooter)), "######0.00")
 
                         ' Columns 8 to 13 hold stage temperatures 1 to 6; columns 14 to 19
                         ' unloading per throw; columns 20 to 25 VVCP per throw.
                         For c = 8 To 13
-                            .Item(c, r).Value = Format((ucPerfFlow.Convert(SharedData.SeriesList(r).Ts(c - 8), TypeTemperature, "deg F", SharedData.DefaultUnit)), "######0.00")
+                            .Item(c, r).Value = Format((ucPerfFlow.Convert(SharedData.SeriesList(r).XValues(c - 8), TypeTemperature, "deg F", SharedData.DefaultUnit)), "######0.00")
                         Next
 
                         For c = 14 To 19
-                            Select Case SharedData.SeriesList(r).UnloadingHW(c - 14)
+                            Select Case SharedData.SeriesList(r).Indices(c - 14)
                                 Case -1 : sTemp = "UNDEF"
                                 Case 0 : sTemp = "DA"
                                 Case 1 : sTemp = "SACE"
@@ -483,7 +483,7 @@ Partial Public Class MainForm
                         Next
 
                         For c = 20 To 25
-                            tempSingle = SharedData.SeriesList(r).VVCPthickness(c - 20)
+                            tempSingle = SharedData.SeriesList(r).YValues(c - 20)
                             ucTemp = DirectCast(SharedData.FindControlByName(Me.Panel22, "ucPerfVVCP" & CStr(c - 20 + 1)), UnitConvert)
                             tempSingle = ucTemp.DisplayValue
                             .Item(c, r).Value = Format(tempSingle, "##0.000")
@@ -501,7 +501,7 @@ Partial Public Class MainForm
         If _pendingCount = 4 Then
             With gridCases
                 For r = 0 To .RowCount - 1
-                    SharedData.SeriesList(r).bVisible = gridCases.Rows(r).Visible
+                    SharedData.SeriesList(r).IsVisible = gridCases.Rows(r).Visible
                 Next
             End With
         End If

@@ -362,7 +362,7 @@ Partial Public Class RodLoadsForm
   Private Sub mnuCopyGraph_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCopyGraph.Click
 
     Dim ms As New ACIMsgBox
-        Clipboard.SetImage(SharedData.CaptureControl(Me))
+        System.Windows.Forms.Clipboard.SetImage(SharedData.CaptureControl(Me))
 
     'Display the results
     ms.Display(SharedData.Translations.GetString("sPlotImgInClip"), MsgBoxStyle.OkOnly, "Rod Load Analyzer", "", SharedData.Translations.GetString("sOk"), "", Nothing, Nothing)
@@ -531,7 +531,7 @@ Partial Public Class RodLoadsForm
                 End If
             Next i
 
-            Clipboard.SetText(textString)
+            System.Windows.Forms.Clipboard.SetText(textString)
             msgBox.Display(SharedData.Translations.GetString("sDataInClip"), MsgBoxStyle.OkOnly, "Rod Load Analyzer", "", SharedData.Translations.GetString("sOk"), "", Nothing, Nothing)
 
         End With

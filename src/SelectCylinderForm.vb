@@ -1,11 +1,11 @@
 ''' <summary>
-''' Writes the chosen cylinder IDs into SharedData.CylinderData.Cylinders(CylinderIndex). Both the
+''' Writes the chosen cylinder IDs into SharedData.Project.Cylinders(CylinderIndex). Both the
 ''' double-acting and steeple paths then reset that cylinder's valve and spacing values and close
 ''' the form.
 ''' </summary>
 Public Class SelectCylinderForm
     ''' <summary>
-    ''' Slot in SharedData.CylinderData.Cylinders to edit. It must be set before the form loads,
+    ''' Slot in SharedData.Project.Cylinders to edit. It must be set before the form loads,
     ''' because Load shows it and reads that slot's saved IDs.
     ''' </summary>
     Public CylinderIndex As Integer
@@ -50,7 +50,7 @@ Public Class SelectCylinderForm
         SharedData.IsPrinting = False
 
         'Display the selected Frame in the lblFrame label
-        SQL = "SELECT Frames.FrameName FROM Frames WHERE Frames.FrameID = " & SharedData.CylinderData.FrameSpec.SelectedMode
+        SQL = "SELECT Frames.FrameName FROM Frames WHERE Frames.FrameID = " & SharedData.Project.FrameSpec.SelectedMode
         cmd = New OleDb.OleDbDataAdapter(SQL, SharedData.Database)
         DataSet.Tables.Clear()
         cmd.Fill(DataSet, "Results")
@@ -105,7 +105,7 @@ Public Class SelectCylinderForm
 
 
         'searches through DB for double-acting cylinders in the selected frame 
-        SQL = "SELECT Cylinders.[Bore Inch], Cylinders.[Flange Size Inch], Cylinders.[MAWP PSIG], Cylinders.[RDP PSIG], Cylinders.[CE Clear Min Prct], Cylinders.[HE Clear Min Prct], Cylinders.[Valves Per Corner], Cylinders.Material, Cylinders.Legacy, Cylinders.Cylinder_ID, Cylinders.DP_3_Availability FROM Cylinders INNER JOIN Frame_to_Cylinder ON Frame_to_Cylinder.Cylinder_ID = Cylinders.Cylinder_ID WHERE Frame_to_Cylinder.Frame_ID = " & SharedData.CylinderData.FrameSpec.SelectedMode & " AND Cylinders.Design = 'DA' AND Cylinders.Use = Yes"
+        SQL = "SELECT Cylinders.[Bore Inch], Cylinders.[Flange Size Inch], Cylinders.[MAWP PSIG], Cylinders.[RDP PSIG], Cylinders.[CE Clear Min Prct], Cylinders.[HE Clear Min Prct], Cylinders.[Valves Per Corner], Cylinders.Material, Cylinders.Legacy, Cylinders.Cylinder_ID, Cylinders.DP_3_Availability FROM Cylinders INNER JOIN Frame_to_Cylinder ON Frame_to_Cylinder.Cylinder_ID = Cylinders.Cylinder_ID WHERE Frame_to_Cylinder.Frame_ID = " & SharedData.Project.FrameSpec.SelectedMode & " AND Cylinders.Design = 'DA' AND Cylinders.Use = Yes"
         ' The SELECT column order matches grid columns 0 to 10, since k indexes both the result
         ' row and the grid. Column 9 is Cylinder_ID (hidden) and 10 is DP_3_Availability.
         cmd = New OleDb.OleDbDataAdapter(SQL, SharedData.Database)
@@ -193,7 +193,7 @@ Public Class SelectCylinderForm
 
         ' Ordered by the inboard reference so all steeples sharing a crank-end cylinder arrive
         ' next to each other for the duplicate check below.
-        SQL = "SELECT Steeple_Cylinders.[Cylinder_Ref OutBoard], Steeple_Cylinders.Cylinder_Ref_InBoard, Steeple_Cylinders.Steeple_ID FROM Steeple_Cylinders INNER JOIN Frame_to_Steeple ON Steeple_Cylinders.Steeple_ID = Frame_to_Steeple.Steeple_ID WHERE Frame_to_Steeple.Frame_ID = " & SharedData.CylinderData.FrameSpec.SelectedMode & " ORDER BY Steeple_Cylinders.Cylinder_Ref_InBoard"
+        SQL = "SELECT Steeple_Cylinders.[Cylinder_Ref OutBoard], Steeple_Cylinders.Cylinder_Ref_InBoard, Steeple_Cylinders.Steeple_ID FROM Steeple_Cylinders INNER JOIN Frame_to_Steeple ON Steeple_Cylinders.Steeple_ID = Frame_to_Steeple.Steeple_ID WHERE Frame_to_Steeple.Frame_ID = " & SharedData.Project.FrameSpec.SelectedMode & " ORDER BY Steeple_Cylinders.Cylinder_Ref_InBoard"
         cmd = New OleDb.OleDbDataAdapter(SQL, SharedData.Database)
         DataSet.Tables.Clear()
         cmd.Fill(DataSet, "Results")
@@ -355,10 +355,10 @@ Public Class SelectCylinderForm
 
         'Update the grid selection to display the currently selected cylinder
         'First look to see if a cylinder has been selected
-        If SharedData.CylinderData.Cylinders(CylinderIndex).CeCylinderId > 0 Then
+        If SharedData.Project.Cylinders(CylinderIndex).CeCylinderId > 0 Then
             ' A double-acting pick stores the same ID at both ends, so differing IDs mean a
             ' steeple pair was saved.
-            If SharedData.CylinderData.Cylinders(CylinderIndex).HeCylinderId <> SharedData.CylinderData.Cylinders(CylinderIndex).CeCylinderId Then
+            If SharedData.Project.Cylinders(CylinderIndex).HeCylinderId <> SharedData.Project.Cylinders(CylinderIndex).CeCylinderId Then
                 'Steeple cylinder
                 tabCyls.SelectedIndex = 1
 
@@ -368,7 +368,7 @@ Public Class SelectCylinderForm
                 For i = 0 To j
                     ' ColumnCount - 2 is column 10, the crank-end cylinder ID. Adding a column
                     ' after it would break this lookup.
-                    If gridCECyl.Item(gridCECyl.ColumnCount - 2, i).Value = SharedData.CylinderData.Cylinders(CylinderIndex).CeCylinderId Then
+                    If gridCECyl.Item(gridCECyl.ColumnCount - 2, i).Value = SharedData.Project.Cylinders(CylinderIndex).CeCylinderId Then
                         'select the current cylinder in the CECyl Grid
                         gridCECyl.CurrentCell = gridCECyl.Item(0, i)
                         Exit For
@@ -383,7 +383,7 @@ Public Class SelectCylinderForm
                 j = gridHECyl.Rows.Count - 1
 
                 For i = 0 To j
-                    If gridHECyl.Item(gridHECyl.ColumnCount - 2, i).Value = SharedData.CylinderData.Cylinders(CylinderIndex).HeCylinderId Then
+                    If gridHECyl.Item(gridHECyl.ColumnCount - 2, i).Value = SharedData.Project.Cylinders(CylinderIndex).HeCylinderId Then
                         'select the current cylinder in the HECyl Grid
                         gridHECyl.CurrentCell = gridHECyl.Item(0, i)
                         Exit For
@@ -396,7 +396,7 @@ Public Class SelectCylinderForm
 
                 For i = 0 To j
                     ' In the DA grid ColumnCount - 2 is column 9, the hidden Cylinder_ID.
-                    If gridDACylinders.Item(gridDACylinders.ColumnCount - 2, i).Value = SharedData.CylinderData.Cylinders(CylinderIndex).HeCylinderId Then
+                    If gridDACylinders.Item(gridDACylinders.ColumnCount - 2, i).Value = SharedData.Project.Cylinders(CylinderIndex).HeCylinderId Then
                         'select the current cylinder in the DA Grid
                         gridDACylinders.CurrentCell = gridDACylinders.Item(0, i)
                         Exit For
@@ -546,8 +546,8 @@ Public Class SelectCylinderForm
         If tabCyls.SelectedIndex = 0 Then 'double-acting page on the Tab Control is on top
 
             If gridDACylinders.Item(10, gridDACylinders.CurrentCell.RowIndex).Value = False Then
-                For i = 1 To SharedData.CylinderData.Cylinders.Count() - 1
-                    If SharedData.CylinderData.Cylinders(i).IntakeCount Then
+                For i = 1 To SharedData.Project.Cylinders.Count() - 1
+                    If SharedData.Project.Cylinders(i).IntakeCount Then
                         'Do nothing
                     End If
                 Next i
@@ -555,14 +555,14 @@ Public Class SelectCylinderForm
             End If
 
             'If DA is selected, then set the values for both cylinders, (fake out the HE and CE cylinder fro DA cylinders)
-            SharedData.CylinderData.Cylinders(CylinderIndex).CeCylinderId = gridDACylinders.Item(9, gridDACylinders.CurrentCell.RowIndex).Value
+            SharedData.Project.Cylinders(CylinderIndex).CeCylinderId = gridDACylinders.Item(9, gridDACylinders.CurrentCell.RowIndex).Value
             ' A double-acting cylinder gets the same ID at both ends. Load relies on this equality
             ' to tell the two kinds apart.
-            SharedData.CylinderData.Cylinders(CylinderIndex).HeCylinderId = SharedData.CylinderData.Cylinders(CylinderIndex).CeCylinderId
-            SharedData.CylinderData.Cylinders(CylinderIndex).RowCount = SharedData.CylinderData.Cylinders(CylinderIndex).ValveCount
+            SharedData.Project.Cylinders(CylinderIndex).HeCylinderId = SharedData.Project.Cylinders(CylinderIndex).CeCylinderId
+            SharedData.Project.Cylinders(CylinderIndex).RowCount = SharedData.Project.Cylinders(CylinderIndex).ValveCount
             ' -1 marks a double-acting pick. A steeple pick stores its steeple ID in this field
             ' instead.
-            SharedData.CylinderData.Cylinders(CylinderIndex).ActiveValve = -1
+            SharedData.Project.Cylinders(CylinderIndex).ActiveValve = -1
         Else ' user is entering Steeple cylinder
             'Check to see if there are valid entries in both the HECyl and CECyl Grids
             If gridHECyl.CurrentCell Is Nothing Or gridCECyl.CurrentCell Is Nothing Then 'if there is no selected cell in the either gridHECyl or gridCECyl
@@ -576,11 +576,11 @@ Public Class SelectCylinderForm
 
             'Set the current cylinder equal to the cylinder values in the gridHECyl and gridCECyl data grids
             'set cylinder reference equal to HE cylinder
-            SharedData.CylinderData.Cylinders(CylinderIndex).HeCylinderId = gridHECyl.Item(10, gridHECyl.CurrentCell.RowIndex).Value
+            SharedData.Project.Cylinders(CylinderIndex).HeCylinderId = gridHECyl.Item(10, gridHECyl.CurrentCell.RowIndex).Value
             'set cylinder reference equal to CE cylinder
-            SharedData.CylinderData.Cylinders(CylinderIndex).CeCylinderId = gridCECyl.Item(10, gridCECyl.CurrentCell.RowIndex).Value
+            SharedData.Project.Cylinders(CylinderIndex).CeCylinderId = gridCECyl.Item(10, gridCECyl.CurrentCell.RowIndex).Value
             'set steeple_id
-            SharedData.CylinderData.Cylinders(CylinderIndex).ActiveValve = gridCECyl.Item(9, gridCECyl.CurrentCell.RowIndex).Value
+            SharedData.Project.Cylinders(CylinderIndex).ActiveValve = gridCECyl.Item(9, gridCECyl.CurrentCell.RowIndex).Value
         End If
 
         Call Select_Cylinder_Parameters()
@@ -593,15 +593,15 @@ Public Class SelectCylinderForm
         ' Zero counts are raised to 1 before valves are loaded, and nonzero values are kept. For a
         ' double-acting pick RowCount was just copied from ValveCount, so a 0 there ends as 1 in
         ' both.
-        If SharedData.CylinderData.Cylinders(CylinderIndex).ValveCount = 0 Then
-            SharedData.CylinderData.Cylinders(CylinderIndex).ValveCount = 1
+        If SharedData.Project.Cylinders(CylinderIndex).ValveCount = 0 Then
+            SharedData.Project.Cylinders(CylinderIndex).ValveCount = 1
         End If
         'Sets the number of valves per corner to 1 if the number of valves per corner was previously undefined
-        If SharedData.CylinderData.Cylinders(CylinderIndex).RowCount = 0 Then
-            SharedData.CylinderData.Cylinders(CylinderIndex).RowCount = 1
+        If SharedData.Project.Cylinders(CylinderIndex).RowCount = 0 Then
+            SharedData.Project.Cylinders(CylinderIndex).RowCount = 1
         End If
         'assign all data for CE cylinder
-        With SharedData.CylinderData.Cylinders(CylinderIndex)
+        With SharedData.Project.Cylinders(CylinderIndex)
             ' A zero ID skips this block, so a blank cylinder gets only the shared resets below.
             ' For a double-acting cylinder both blocks run with the same ID, crank end first.
             If .CeCylinderId <> 0 Then 'CE cylinder
@@ -649,8 +649,8 @@ Public Class SelectCylinderForm
                 ' Slots 1 to 6 are scanned, and the first other slot with a head-end cylinder
                 ' supplies IntakeCount. For example, editing slot 3 while slots 1 and 2 are set
                 ' copies from slot 1. With none set, IntakeCount is left as it was.
-                If SharedData.CylinderData.Cylinders(i).HeCylinderId > 0 And i <> CylinderIndex Then
-                    SharedData.CylinderData.Cylinders(CylinderIndex).IntakeCount = SharedData.CylinderData.Cylinders(i).IntakeCount
+                If SharedData.Project.Cylinders(i).HeCylinderId > 0 And i <> CylinderIndex Then
+                    SharedData.Project.Cylinders(CylinderIndex).IntakeCount = SharedData.Project.Cylinders(i).IntakeCount
                     Exit For
                 End If
             Next i

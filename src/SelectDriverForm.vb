@@ -54,20 +54,20 @@ Partial Public Class SelectDriverForm
             ' PortArea and ValveTiming are matched against the OEM, Model, RPM and Power (HP)
             ' columns.
             If Grid1.Rows(i).Visible = True Then
-                If Grid1.Item(0, i).Value = SharedData.CylinderData.CurrentDriver.ShortName AndAlso Grid1.Item(1, i).Value = SharedData.CylinderData.CurrentDriver.LongName AndAlso Grid1.Item(2, i).Value = SharedData.CylinderData.CurrentDriver.PortArea AndAlso Grid1.Item(3, i).Value = SharedData.CylinderData.CurrentDriver.ValveTiming Then
+                If Grid1.Item(0, i).Value = SharedData.Project.CurrentDriver.ShortName AndAlso Grid1.Item(1, i).Value = SharedData.Project.CurrentDriver.LongName AndAlso Grid1.Item(2, i).Value = SharedData.Project.CurrentDriver.PortArea AndAlso Grid1.Item(3, i).Value = SharedData.Project.CurrentDriver.ValveTiming Then
                     Grid1.CurrentCell = Grid1.Item(0, i)
                     Exit For
                 End If
             End If
         Next
         'second grid are currently used driver
-        Grid2.Item(0, 0).Value = SharedData.CylinderData.CurrentDriver.ShortName
-        Grid2.Item(1, 0).Value = SharedData.CylinderData.CurrentDriver.LongName
-        Grid2.Item(2, 0).Value = SharedData.CylinderData.CurrentDriver.PortArea
-        Grid2.Item(3, 0).Value = SharedData.CylinderData.CurrentDriver.ValveTiming
-        Grid2.Item(4, 0).Value = Format(ucEstReqLoad.Convert(SharedData.CylinderData.CurrentDriver.ValveTiming, UnitConversion.UnitTypeEnum.TypePower, "HP", "KW"), "########0")
+        Grid2.Item(0, 0).Value = SharedData.Project.CurrentDriver.ShortName
+        Grid2.Item(1, 0).Value = SharedData.Project.CurrentDriver.LongName
+        Grid2.Item(2, 0).Value = SharedData.Project.CurrentDriver.PortArea
+        Grid2.Item(3, 0).Value = SharedData.Project.CurrentDriver.ValveTiming
+        Grid2.Item(4, 0).Value = Format(ucEstReqLoad.Convert(SharedData.Project.CurrentDriver.ValveTiming, UnitConversion.UnitTypeEnum.TypePower, "HP", "KW"), "########0")
         ' TableColumns fills the hidden Ndx cell.
-        Grid2.Item(5, 0).Value = SharedData.CylinderData.CurrentDriver.TableColumns
+        Grid2.Item(5, 0).Value = SharedData.Project.CurrentDriver.TableColumns
 
         ucEstReqLoad.ReturnValue = AppInfo.Analysis.PerformanceData.ucEstLoad.ReturnValue
 
@@ -76,7 +76,7 @@ Partial Public Class SelectDriverForm
         ' during Load. Setting the OEM filter above runs none.
         isLoading = False
         ' Index 5 is "1200" and index 1 is "1800" in the designer item list.
-        If SharedData.CylinderData.FrameSpec.SelectedMode = 4 Or SharedData.CylinderData.FrameSpec.SelectedMode = 5 Then
+        If SharedData.Project.FrameSpec.SelectedMode = 4 Or SharedData.Project.FrameSpec.SelectedMode = 5 Then
             cmbSpeedFilter.SelectedIndex = 5
         Else
             cmbSpeedFilter.SelectedIndex = 1
@@ -95,7 +95,7 @@ Partial Public Class SelectDriverForm
     Private Sub AcceptDriver()
 
         Dim answer As MsgBoxResult
-        With SharedData.CylinderData.CurrentDriver
+        With SharedData.Project.CurrentDriver
             .ShortName = Grid2.Item(0, 0).Value
             .LongName = Grid2.Item(1, 0).Value
             .PortArea = SharedData.ParseFloatOrZero(Grid2.Item(2, 0).Value)
@@ -106,7 +106,7 @@ Partial Public Class SelectDriverForm
         ' No warning when either the load or the driver HP is zero, so an empty or blank driver
         ' never prompts. CurrentDriver is already written above, so answering No keeps the form
         ' open with the new values stored.
-        If ucEstReqLoad.ReturnValue > SharedData.CylinderData.CurrentDriver.ValveTiming And ucEstReqLoad.ReturnValue > 0 AndAlso SharedData.CylinderData.CurrentDriver.ValveTiming > 0 Then
+        If ucEstReqLoad.ReturnValue > SharedData.Project.CurrentDriver.ValveTiming And ucEstReqLoad.ReturnValue > 0 AndAlso SharedData.Project.CurrentDriver.ValveTiming > 0 Then
             Dim warnBox As New ACI_Message_Box.ACIMsgBox
             answer = warnBox.Display(SharedData.Translations.GetString("sUnderratedDriverWarn"), vbYesNo, "TorreBex", SharedData.Translations.GetString("sYes"), SharedData.Translations.GetString("sNo"), "", Nothing, Nothing)
             If answer = MsgBoxResult.No Then Exit Sub
@@ -186,7 +186,7 @@ Partial Public Class SelectDriverForm
     End Sub
 
     Private Sub cmdNoDriver_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNoDriver.Click
-        With SharedData.CylinderData.CurrentDriver
+        With SharedData.Project.CurrentDriver
             .ShortName = ""
             .LongName = ""
             .PortArea = 0

@@ -121,6 +121,7 @@ Module SharedData
         Public PositionX As Single
         Public PositionY As Single
         Public Text As String
+        Public OrientationDesc As String
     End Structure
 
     Structure Configuration2
@@ -157,21 +158,33 @@ Module SharedData
 
     Structure Project2 'global variables
         Public IsModified As Boolean
-        Public Frame As Frame
-        Public Settings As Configuration2
+        Public FrameSpec As Frame
+        Public CurrentDriver As Configuration2
         ''' <summary>
         ''' ResetCylinder, HasMismatchedCylinder and the getters index this array directly. It must
         ''' be allocated before any of them run, and HasMismatchedCylinder reads up to index 6.
         ''' </summary>
         Public Cylinders() As Cylinder
-        Public CylinderCount As Integer
+        Public SelectedGasModel As Integer
+        ''' <summary>
+        ''' The same array as Cylinders, one entry per throw.
+        ''' </summary>
+        Public ReadOnly Property Throws() As Cylinder()
+            Get
+                Return Cylinders
+            End Get
+        End Property
     End Structure
 
     Structure Frame
         '==== Crankshaft properties
         Public FrameId As Integer
         Public PistonArea As Single
-        Public StageCount As Integer
+        Public NumThrows As Integer
+        ''' <summary>
+        ''' The frame's name, offered to auto-size as the frame to review.
+        ''' </summary>
+        Public CylinderCalc As String
         Public Offsets() As Single
         Public Bounds As IndexPair
         Public StrokeOverride As Single
@@ -180,6 +193,14 @@ Module SharedData
         Public MinSpeedOverride As Single
         Public MaxSpeedOverride As Single
 
+        Public Property SelectedMode() As Integer
+            Get
+                Return FrameId
+            End Get
+            Set(ByVal value As Integer)
+                FrameId = value
+            End Set
+        End Property
 
     End Structure
 
@@ -230,8 +251,8 @@ Module SharedData
     End Structure
 
     Structure IndexPair
-        Public First As Integer
-        Public Second As Integer
+        Public UpperLimit As Integer
+        Public LowerLimit As Integer
     End Structure
 
     Structure Sample 'DLL
@@ -674,7 +695,7 @@ UnitTypeEnum.TypeSpecificHeatConst}
     End Function
 
     Public Sub UpdateOffsets()
-        With Project.Frame
+        With Project.FrameSpec
             ' Offsets needs at least 4 entries. X subtracts entry 0, while Y adds entry 3.
             OffsetX = PointerX - .Offsets(0)
             OffsetY = PointerY + .Offsets(3)
@@ -833,12 +854,12 @@ UnitTypeEnum.TypeSpecificHeatConst}
     Public Function GetStroke() As Single
         Dim sql As String
         Dim results As New DataSet
-        If Project.Frame.StrokeOverride <> 0 Then
-            Return Project.Frame.StrokeOverride
-        ElseIf Project.Frame.FrameId <= 0 Then
+        If Project.FrameSpec.StrokeOverride <> 0 Then
+            Return Project.FrameSpec.StrokeOverride
+        ElseIf Project.FrameSpec.FrameId <= 0 Then
             Return 0
         Else
-            sql = "SELECT Frames.[Stroke] FROM Frames WHERE Frames.FrameID = " & CStr(Project.Frame.FrameId)
+            sql = "SELECT Frames.[Stroke] FROM Frames WHERE Frames.FrameID = " & CStr(Project.FrameSpec.FrameId)
             Dim adapter As New OleDbDataAdapter(sql, Database)
             adapter.Fill(results, "Results")
             Return CSng(results.Tables("Results").Rows(0)(0))
@@ -848,12 +869,12 @@ UnitTypeEnum.TypeSpecificHeatConst}
     Public Function GetRodDiameter() As Single
         Dim sql As String
         Dim results As New DataSet
-        If Project.Frame.RodDiameterOverride <> 0 Then
-            Return Project.Frame.RodDiameterOverride
-        ElseIf Project.Frame.FrameId <= 0 Then
+        If Project.FrameSpec.RodDiameterOverride <> 0 Then
+            Return Project.FrameSpec.RodDiameterOverride
+        ElseIf Project.FrameSpec.FrameId <= 0 Then
             Return 0
         Else
-            sql = "SELECT Frames.[RodDiam] FROM Frames WHERE Frames.FrameID = " & CStr(Project.Frame.FrameId)
+            sql = "SELECT Frames.[RodDiam] FROM Frames WHERE Frames.FrameID = " & CStr(Project.FrameSpec.FrameId)
             Dim adapter As New OleDbDataAdapter(sql, Database)
             adapter.Fill(results, "Results")
             Return CSng(results.Tables("Results").Rows(0)(0))
@@ -863,12 +884,12 @@ UnitTypeEnum.TypeSpecificHeatConst}
     Public Function GetMinSpeed() As Single
         Dim sql As String
         Dim results As New DataSet
-        If Project.Frame.MinSpeedOverride <> 0 Then
-            Return Project.Frame.MinSpeedOverride
-        ElseIf Project.Frame.FrameId <= 0 Then
+        If Project.FrameSpec.MinSpeedOverride <> 0 Then
+            Return Project.FrameSpec.MinSpeedOverride
+        ElseIf Project.FrameSpec.FrameId <= 0 Then
             Return 0
         Else
-            sql = "SELECT Frames.MinSpeed FROM Frames WHERE Frames.FrameID = " & CStr(Project.Frame.FrameId)
+            sql = "SELECT Frames.MinSpeed FROM Frames WHERE Frames.FrameID = " & CStr(Project.FrameSpec.FrameId)
             Dim adapter As New OleDbDataAdapter(sql, Database)
             adapter.Fill(results, "Results")
             Return CSng(results.Tables("Results").Rows(0)(0))
@@ -878,12 +899,12 @@ UnitTypeEnum.TypeSpecificHeatConst}
     Public Function GetMaxSpeed() As Single
         Dim sql As String
         Dim results As New DataSet
-        If Project.Frame.MaxSpeedOverride <> 0 Then
-            Return Project.Frame.MaxSpeedOverride
-        ElseIf Project.Frame.FrameId <= 0 Then
+        If Project.FrameSpec.MaxSpeedOverride <> 0 Then
+            Return Project.FrameSpec.MaxSpeedOverride
+        ElseIf Project.FrameSpec.FrameId <= 0 Then
             Return 0
         Else
-            sql = "SELECT Frames.MaxSpeed FROM Frames WHERE Frames.FrameID = " & CStr(Project.Frame.FrameId)
+            sql = "SELECT Frames.MaxSpeed FROM Frames WHERE Frames.FrameID = " & CStr(Project.FrameSpec.FrameId)
             Dim adapter As New OleDbDataAdapter(sql, Database)
             adapter.Fill(results, "Results")
             Return CSng(results.Tables("Results").Rows(0)(0))

@@ -339,7 +339,7 @@ Public Class StartUpReviewForm
     Private Sub cmdCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCopy.Click
         Dim frmMsgBox As New ACI_Message_Box.ACIMsgBox
         ' Needs a report in TextBox1; Clipboard.SetText rejects an empty string.
-        Clipboard.SetText(TextBox1.Text)
+        System.Windows.Forms.Clipboard.SetText(TextBox1.Text)
         Call frmMsgBox.Display(SharedData.Translations.GetString("sDataInClip"), _
                                MsgBoxStyle.OkOnly, "TorreBex Performance Software", "", _
                                SharedData.Translations.GetString("sOk"), "", Nothing, Nothing)
@@ -349,7 +349,7 @@ Public Class StartUpReviewForm
         Dim frmMsgBox As New ACI_Message_Box.ACIMsgBox 'create a message box with msgbox capabilities
         'Capture the image of this window via the global function
 
-        Clipboard.SetImage(CType(SharedData.CaptureControl(Me), Image))
+        System.Windows.Forms.Clipboard.SetImage(CType(SharedData.CaptureControl(Me), Image))
 
         Call frmMsgBox.Display(SharedData.Translations.GetString("sWindowImgCaptured"), _
                     MsgBoxStyle.OkOnly, "TorreBex Performance Software", "", _

@@ -1,0 +1,62 @@
+Namespace My
+
+    ' The program's start: licence agreement, user rights, folders, database and shared arrays,
+    ' all before the main window is created.
+    Partial Friend Class MyApplication
+
+        Private Sub MyApplication_Startup(ByVal sender As Object, ByVal e As ApplicationServices.StartupEventArgs) Handles Me.Startup
+            StartProgram()
+        End Sub
+
+        Friend Shared Sub StartProgram()
+            Dim key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\MiveRo\")
+            Dim accepted As String = CStr(key.GetValue("LicenseAccept", ""))
+            SharedData.DefaultMode = CInt(Val(key.GetValue("Rights", CStr(SharedData.SecondaryMode))))
+            key.Close()
+            If accepted <> "1" Then
+                Using license As New LicenseForm
+                    license.ShowDialog()
+                End Using
+                key = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\MiveRo\")
+                accepted = CStr(key.GetValue("LicenseAccept", ""))
+                key.Close()
+                If accepted <> "1" Then End
+            End If
+
+            Dim setupFolder As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "MiveRo")
+            IO.Directory.CreateDirectory(setupFolder)
+            SharedData.UserName = IO.Path.Combine(setupFolder, "UserSetup.aeps")
+            SharedData.ReportFileName = IO.Path.Combine(Windows.Forms.Application.StartupPath, "Data")
+            SharedData.Database = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & IO.Path.Combine(SharedData.ReportFileName, "Compressors.sql"))
+            SharedData.Database.Open()
+            AllocateSharedArrays()
+        End Sub
+
+        ' The shared structures hold arrays that nothing else allocates; sizes are those the code indexes.
+        Private Shared Sub AllocateSharedArrays()
+            With SharedData.Project
+                ReDim .Cylinders(6)
+                For i As Integer = 0 To 6
+                    ReDim .Cylinders(i).PsValveStates(1)
+                    ReDim .Cylinders(i).PdValveStates(1)
+                    ReDim .Cylinders(i).LeftSpacings(2)
+                    ReDim .Cylinders(i).RightSpacings(2)
+                    ReDim .Cylinders(i).TopSpacings(2)
+                    ReDim .Cylinders(i).BottomSpacings(2)
+                Next
+                ReDim .FrameSpec.Offsets(10)
+                ReDim .CurrentDriver.Table(5, 2)
+            End With
+            For i As Integer = 0 To SharedData.Sections.Length - 1
+                ReDim SharedData.Sections(i).ColumnIndices(6)
+                ReDim SharedData.Sections(i).Labels(6)
+                ReDim SharedData.Sections(i).SectionConfig.Table(5, 2)
+            Next
+            For i As Integer = 0 To SharedData.SeriesList.Length - 1
+                ReDim SharedData.SeriesList(i).XValues(5)
+                ReDim SharedData.SeriesList(i).YValues(5)
+                ReDim SharedData.SeriesList(i).Indices(5)
+            Next
+        End Sub
+    End Class
+End Namespace
