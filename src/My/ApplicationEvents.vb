@@ -30,6 +30,7 @@ Namespace My
             SharedData.Database = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & IO.Path.Combine(SharedData.ReportFileName, "Compressors.sql"))
             SharedData.Database.Open()
             AllocateSharedArrays()
+            SharedData.Calculator = New SubSystems.RP.Rpn
         End Sub
 
         ' The shared structures hold arrays that nothing else allocates; sizes are those the code indexes.
