@@ -5,4 +5,4 @@ cd "$(dirname "$0")/.."
 dotnet build tests/AppForms.Tests/AppForms.Tests.vbproj -nologo -v q
 export MONO_IOMAP=all
 xvfb-run -a -s "-screen 0 1280x1024x24" mono ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe \
-  tests/AppForms.Tests/bin/Debug/net48/AppForms.Tests.dll -parallel none
+  tests/AppForms.Tests/bin/Debug/net48/AppForms.Tests.dll -parallel none -noshadow

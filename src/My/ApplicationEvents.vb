@@ -26,7 +26,7 @@ Namespace My
             Dim setupFolder As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "MiveRo")
             IO.Directory.CreateDirectory(setupFolder)
             SharedData.UserName = IO.Path.Combine(setupFolder, "UserSetup.aeps")
-            SharedData.ReportFileName = IO.Path.Combine(Windows.Forms.Application.StartupPath, "Data")
+            SharedData.ReportFileName = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(MyApplication).Assembly.Location), "Data")
             SharedData.Database = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & IO.Path.Combine(SharedData.ReportFileName, "Compressors.sql"))
             SharedData.Database.Open()
             AllocateSharedArrays()

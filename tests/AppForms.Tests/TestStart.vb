@@ -1,0 +1,55 @@
+''' <summary>
+''' Starts the program once for all tests, as a user would: the licence agreement is accepted with
+''' LicenseForm's own Accept button, then the main window is shown.
+''' </summary>
+Friend Module TestStart
+
+    Private _started As Boolean
+
+    ''' <summary>
+    ''' The running main window, shown, with a new model (File > New without the prompt).
+    ''' </summary>
+    Friend Function MainWindow() As MainForm
+        If Not _started Then
+            Dim key = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\MiveRo\")
+            key.DeleteValue("LicenseAccept", False)
+            key.SetValue("Rights", "2")
+            key.Close()
+            Answer("LicenseForm", "cmdAccept")
+            App.Forms.My.MyApplication.StartProgram()
+            If IO.File.Exists(SharedData.UserName) Then IO.File.Delete(SharedData.UserName)
+            _started = True
+        End If
+        Dim window As MainForm = AppInfo.Analysis.PerformanceData
+        If Not window.Visible Then window.Show()
+        SharedData.ShowWarnings = False
+        window.mnuNew.PerformClick()
+        SharedData.ShowWarnings = True
+        Application.DoEvents()
+        Return window
+    End Function
+
+    ''' <summary>
+    ''' Answers the next dialog named formName (its Name or type name) by clicking its button
+    ''' buttonName, searched among all its controls. Call it before the call that shows the dialog.
+    ''' </summary>
+    Friend Sub Answer(ByVal formName As String, ByVal buttonName As String, Optional ByVal beforeClick As Action(Of Form) = Nothing)
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick,
+            Sub()
+                For Each f As Form In Application.OpenForms
+                    If (f.Name = formName OrElse f.GetType().Name = formName) AndAlso f.Visible Then
+                        Dim found = f.Controls.Find(buttonName, True)
+                        If found.Length > 0 Then
+                            timer.Stop()
+                            timer.Dispose()
+                            If beforeClick IsNot Nothing Then beforeClick(f)
+                            CType(found(0), Button).PerformClick()
+                            Return
+                        End If
+                    End If
+                Next
+            End Sub
+        timer.Start()
+    End Sub
+End Module
