@@ -61,9 +61,9 @@ Partial Public Class MainForm
                         toShow += "SACE"
                     ElseIf KERNEL_Input.ACI_CylinderStage(ceCylinderNum) =
                     KERNEL_Input.ACI_CylinderRefStage(ceCylinderNum) Then
-                        toShow = "ULCE"
+                        toShow += "ULCE"
                     Else
-                        toShow = "/BTC"
+                        toShow += "/BTC"
                     End If
                 End If
             Else

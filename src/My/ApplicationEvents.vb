@@ -31,6 +31,7 @@ Namespace My
             SharedData.Database.Open()
             AllocateSharedArrays()
             SharedData.Calculator = New SubSystems.RP.Rpn
+            SharedData.StageValues(0) = IO.File.ReadAllText(IO.Path.Combine(SharedData.ReportFileName, "ReportTemplate.rtf"))
         End Sub
 
         ' The shared structures hold arrays that nothing else allocates; sizes are those the code indexes.
