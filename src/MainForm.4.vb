@@ -519,7 +519,7 @@ Partial Public Class MainForm
                         Next i
                     End With
 
-                    ' Only cylinder counts of 1 and 2 load a cooler. Any other count skips this
+                    ' Only gas models 1 and 2 load a cooler. Any other model skips this
                     ' step.
                     Select Case SharedData.Project.SelectedGasModel
                         Case 1
