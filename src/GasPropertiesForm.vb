@@ -208,7 +208,7 @@ Partial Public Class GasPropertiesForm
     Private Sub GridGases_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridGases.KeyDown
         Dim col As Integer, row As Integer, firstCol As Integer
         With GridGases
-            If e.KeyCode = Keys.V AndAlso e.Modifiers = Keys.Control Then PasteFromClipboard(GridGases)
+            If e.KeyCode = Keys.V AndAlso e.Modifiers = Keys.Control Then PasteFromClipboard(GridGases) : CalculateTotals()
             ' Column 0 holds the row numbers and is never cleared.
             firstCol = 1
             If e.KeyCode = Keys.Back Or e.KeyCode = Keys.Delete Then

@@ -10,6 +10,7 @@ Partial Public Class MainForm
         AddHandler tabMaster.SelectedIndexChanged, AddressOf OnTabChanged
         SharedData.ShowWarnings = False
         TryStartNewModel()
+        CopyUnitNames()
         If System.IO.File.Exists(SharedData.UserName) Then
             Dim caption As String = Me.Text
             SharedData.ProjectName = SharedData.UserName
@@ -20,6 +21,44 @@ Partial Public Class MainForm
         End If
         SharedData.ShowWarnings = True
     End Sub
+
+    ''' <summary>
+    ''' The shared unit names follow the unit selectors of the project tab, as a loaded file sets
+    ''' them; a changed input unit is shown by every input of that kind.
+    ''' </summary>
+    Private Sub OnUnitsChosen(ByVal sender As Object) Handles ucLoadUnits1.UnitsChanged, ucLoadUnits2.UnitsChanged, ucFlowUnits1.UnitsChanged, ucFlowUnits2.UnitsChanged, ucPressureUnits1.UnitsChanged, ucPressureUnits2.UnitsChanged, ucTemperatureUnits1.UnitsChanged, ucTemperatureUnits2.UnitsChanged, ucForceUnits1.UnitsChanged, ucForceUnits2.UnitsChanged, ucLengthUnits1.UnitsChanged, ucLengthUnits2.UnitsChanged, ucTorqueUnits1.UnitsChanged
+        Dim selector As UnitConversion.UnitConvert = CType(sender, UnitConversion.UnitConvert)
+        CopyUnitNames()
+        If selector.Name.EndsWith("1") Then SharedData.SetDisplayUnits(Me, selector.DisplayUnitType, selector.DisplayUnit)
+    End Sub
+
+    Private Sub CopyUnitNames()
+        SharedData.FlowUnit = ucLoadUnits1.DisplayUnit
+        SharedData.HeaderLabel = ucLoadUnits2.DisplayUnit
+        SharedData.PressureUnit = ucFlowUnits1.DisplayUnit
+        SharedData.GroupLabel = ucFlowUnits2.DisplayUnit
+        SharedData.ReportFooter = ucPressureUnits1.DisplayUnit
+        SharedData.FuelUnit = ucPressureUnits2.DisplayUnit
+        SharedData.DefaultUnit = ucTemperatureUnits1.DisplayUnit
+        SharedData.ShortLabel = ucTemperatureUnits2.DisplayUnit
+        SharedData.SpeedUnit = ucForceUnits1.DisplayUnit
+        SharedData.NoteText = ucForceUnits2.DisplayUnit
+        SharedData.RotationUnit = ucLengthUnits1.DisplayUnit
+        SharedData.FooterLabel = ucLengthUnits2.DisplayUnit
+        SharedData.ReportHeader = AbsolutePressureUnit(SharedData.ReportFooter)
+        SharedData.EnergyUnit = AbsolutePressureUnit(SharedData.FuelUnit)
+    End Sub
+
+    Private Function AbsolutePressureUnit(ByVal unitName As String) As String
+        Select Case unitName.ToUpper
+            Case "PSIG", "PSIA", "INH2OG", "INH2OA", "INHGG", "INHGA", "OZ/IN²G", "OZ/IN²A"
+                Return "psiA"
+            Case "BARG", "BAR", "BARA"
+                Return "barA"
+            Case Else
+                Return "KPaA"
+        End Select
+    End Function
 
     Private Sub OnTabChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         UpdateTabPage()
