@@ -80,7 +80,7 @@ Partial Public Class MainForm
       Exit Sub
     End If
 
-    Dim pt As Point = Me.PointToScreen(Me.cmdAutoSize.Location)
+    Dim pt As Point = Me.cmdAutoSize.Parent.PointToScreen(Me.cmdAutoSize.Location)
     pt.X += Me.cmdAutoSize.Width
     ' Places the dialog just right of the button, with its bottom two button heights below the
     ' button's top. A button at Y 500 that is 25 high, with a dialog 300 high, gives Y = 500 - 300
@@ -255,6 +255,7 @@ Partial Public Class MainForm
         UpdateInputSetsComboBox()
       End If
       SharedData.KernelControl.ACI_SetPinRevUserDegree(1)
+      SharedData.KernelControl.ACI_SetNRL_Resolution(1)
     End If
   End Sub
 
