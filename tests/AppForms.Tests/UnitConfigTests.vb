@@ -24,10 +24,15 @@ Public Class UnitConfigTests
         GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(target, New Object() {args})
     End Sub
 
-    ''' <summary>Right-click on box, then click item of its context menu.</summary>
+    ''' <summary>
+    ''' The context-menu key on box (WM_CONTEXTMENU, as a right-click sends it), then a click on item of
+    ''' the menu that opens.
+    ''' </summary>
     Private Shared Sub FromMenu(ByVal box As Control, ByVal item As ToolStripMenuItem)
-        box.ContextMenuStrip.Show(box, New Point(4, 4))
+        Dim m As Message = Message.Create(box.Handle, &H7B, box.Handle, New IntPtr(-1))
+        GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(box, New Object() {m})
         Application.DoEvents()
+        Assert.True(box.ContextMenuStrip.Visible, "the box's menu is open")
         item.PerformClick()
         Application.DoEvents()
     End Sub
@@ -230,9 +235,9 @@ Public Class UnitConfigTests
         Dim before As String = "", after As String = "", psValves As Integer
         TestStart.Answer("CylinderClearanceForm", "cmdAccept",
             Sub(f)
-                before = Find(Of Label)(f, "CylHeTotalClearanceLabel").Text
+                before = Find(Of Label)(f, "lblCylHETotClr").Text
                 Find(Of ComboBox)(f, "cmbNumHeadSpacers").SelectedIndex = 2
-                after = Find(Of Label)(f, "CylHeTotalClearanceLabel").Text
+                after = Find(Of Label)(f, "lblCylHETotClr").Text
                 Dim ps = Find(Of ComboBox)(f, "cmbHEPsValve")
                 psValves = ps.Items.Count
                 ps.SelectedIndex = ps.Items.Count - 1
