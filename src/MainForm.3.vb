@@ -456,7 +456,7 @@ Partial Public Class MainForm
         End With
 
         ' Setting SelectedIndex to 0 on an empty combo throws, hence the item count check.
-        If cmbCasesSet.Visible = True And cmbCasesSet.Items.Count > 0 Then
+        If cmbCasesSet.Items.Count > 0 Then
             Me.cmbCasesSet.SelectedIndex = 0
         End If
 

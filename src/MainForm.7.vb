@@ -651,7 +651,7 @@ Partial Public Class MainForm
                     CylID += 1
 
                     If Not ConfigureCylinder(CylID, 3, SharedData.Project.Throws(ThrowCnt).CECylinderID, ThrowCnt) Then
-                        MessStr = MessStr & "Not able to properly create DA Cylinder (HE Part) on Throw #" & Format(ThrowCnt, "") & ". Contact Contoso Technical Services." & vbCrLf
+                        MessStr = MessStr & "Not able to properly create Tandem Cylinder (HE Part) on Throw #" & Format(ThrowCnt, "") & ". Contact Contoso Technical Services." & vbCrLf
                         Errors = False
                         GoTo ExitSection
                     End If

@@ -110,13 +110,13 @@ Partial Public Class MainForm
                     nomSuctions = dsCyl.Tables("Results").Rows(0)(3)
 
                     'Setting Up the Default Resistance Factors
-                    If type = 0 Or type = 3 Then
+                    If type = 0 Or type = 3 Or type = 4 Then
                         '************************************************************************
                         SQLstring = "SELECT Valves.[Valve Equiv Area], Valves.ValveNoseDiameter " & _
                         "FROM Valves " & _
                         "WHERE Valves.Valve_ID = ?"
-                        ' Types 0 and 3 rate the head end from the head-end valves. Type 1 uses
-                        ' the crank-end valves instead.
+                        ' Types 0, 3 and 4 rate the head end from the head-end valves. Types 1
+                        ' and 2 use the crank-end valves instead.
                         Dim daAdapterVlv As New OleDbDataAdapter(SQLstring, SharedData.Database)
                         daAdapterVlv.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).LiftCount)
                         dsGeneric.Tables.Clear()
@@ -145,7 +145,7 @@ Partial Public Class MainForm
                         dsGeneric.Tables.Clear()
                         daPrimeVlv.Fill(dsGeneric, "Results")
 
-                    ElseIf type = 1 Then
+                    ElseIf type = 1 Or type = 2 Then
                         SQLstring = "SELECT Valves.[Valve Equiv Area], Valves.ValveNoseDiameter " & _
                         "FROM Valves " & _
                         "WHERE Valves.Valve_ID = ?"
@@ -176,7 +176,6 @@ Partial Public Class MainForm
 
                     ' This uses ValveClrArea and tempBore as last assigned. Those come from the
                     ' suction valve query, because the discharge rows filled above are never read.
-                    ' When no branch ran, they keep their earlier values.
                     .ResistanceFactor.DischargeActive = ((CSng(Math.PI / 4) * ValveClrArea * ValveClrArea) / tempBore / 0.8) ^ 2 + 25
 
                     ' With a PAS, active factors rise 10% and deactivated ones are 1.25 times
@@ -324,13 +323,13 @@ Partial Public Class MainForm
                     End If
 
                     'Setting Up the Default Resistance Factors
-                    If type = 0 Or type = 1 Then
+                    If type = 0 Or type = 1 Or type = 2 Then
                         '************************************************************************
                         SQLstring = "SELECT Valves.[Valve Equiv Area], Valves.ValveNoseDiameter " & _
                         "FROM Valves " & _
                         "WHERE Valves.Valve_ID = ?"
-                        ' Types 0 and 1 rate the crank end from the crank-end valves. Type 3 uses
-                        ' the head-end valves instead.
+                        ' Types 0, 1 and 2 rate the crank end from the crank-end valves. Types 3
+                        ' and 4 use the head-end valves instead.
                         Dim daPrimeVlv1 As New OleDbDataAdapter(SQLstring, SharedData.Database)
                         daPrimeVlv1.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).StrokeCount)
                         dsGeneric.Tables.Clear()
@@ -352,7 +351,7 @@ Partial Public Class MainForm
                         dsGeneric.Tables.Clear()
                         daUnldVlv1.Fill(dsGeneric, "Results")
                         '************************************************************************
-                    ElseIf type = 3 Then
+                    ElseIf type = 3 Or type = 4 Then
                         SQLstring = "SELECT Valves.[Valve Equiv Area], Valves.ValveNoseDiameter " & _
                         "FROM Valves " & _
                         "WHERE Valves.Valve_ID = ?"
@@ -380,8 +379,6 @@ Partial Public Class MainForm
 
                     End If
 
-                    ' If neither valve branch ran for this type, ValveClrArea still holds its
-                    ' value from earlier in the call, and this check applies to that value.
                     If ValveClrArea < 0.5 Or ValveClrArea > 10 Then
                         Return False
                     End If

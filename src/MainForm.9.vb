@@ -132,7 +132,7 @@ Partial Public Class MainForm
                     If num > 0 Then
                         num = SharedData.KernelControl.ACI_CylinderStage(num)
                         lblTemp.Text = CStr(num)
-                        If SharedData.KernelControl.ACI_CylinderIsTandem(num) Then
+                        If SharedData.KernelControl.ACI_CylinderIsTandem(SharedData.KernelControl.ThrowInfo(r, 128)) Then
                             num = SharedData.KernelControl.ThrowInfo(r, 133)
                             num = SharedData.KernelControl.ACI_CylinderStage(num)
                             ' Tandem label example: HE stage 2 and CE stage 3 show as "2/3".
@@ -484,8 +484,6 @@ Partial Public Class MainForm
 
                         For c = 20 To 25
                             tempSingle = SharedData.SeriesList(r).YValues(c - 20)
-                            ucTemp = DirectCast(SharedData.FindControlByName(Me.Panel22, "ucPerfVVCP" & CStr(c - 20 + 1)), UnitConvert)
-                            tempSingle = ucTemp.DisplayValue
                             .Item(c, r).Value = Format(tempSingle, "##0.000")
                         Next
 
