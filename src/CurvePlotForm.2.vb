@@ -201,18 +201,18 @@ Partial Public Class CurvePlotForm
         End With
     End Sub
 
-    Private Sub OnPlotMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub OnPlotMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles HeadEndCheckBox.MouseClick, CrankEndCheckBox.MouseClick
         RedrawCurves()
     End Sub
 
-    Private Sub OnCopyImageClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnCopyImageClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCopyGraph.Click
         Dim acm As New ACIMsgBox
         ' This captures the whole form, not only the plot box.
         System.Windows.Forms.Clipboard.SetImage(SharedData.CaptureControl(Me))
         acm.Display(SharedData.Translations.GetString("sPlotImgInClip"), 0, "Fabrikam Performance Software", "", SharedData.Translations.GetString("sOk"), "", Nothing, Nothing)
     End Sub
 
-    Private Sub OnPrintClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnPrintClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPrintGraph.Click
         If PrintDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' OnPrintPage draws this capture, so it must be taken before Print.
             _curveBitmap = SharedData.CaptureControl(Me)
@@ -223,7 +223,7 @@ Partial Public Class CurvePlotForm
         End If
     End Sub
 
-    Private Sub OnPrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub OnPrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         'single page print of curves
         e.Graphics.DrawImage(_curveBitmap, 0, 0)
     End Sub
@@ -242,7 +242,7 @@ Partial Public Class CurvePlotForm
         Next
     End Sub
 
-    Private Sub OnRawDataClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnRawDataClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuRawData.Click
         Dim acm As New ACIMsgBox
         Dim optionsForm As New RawDataOptionsForm
 

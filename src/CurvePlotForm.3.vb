@@ -134,7 +134,7 @@ Partial Public Class CurvePlotForm
     ''' <summary>
     ''' Relabels the X axis as percent swept volume or crank angle to match the selected plot type.
     ''' </summary>
-    Private Sub UpdateAxisLabels(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub UpdateAxisLabels(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles radioPVCard.MouseClick, radioPTCard.MouseClick
 
         If radioPVCard.Checked = True Then
             lblXAxis0.Text = "0%"
@@ -163,7 +163,7 @@ Partial Public Class CurvePlotForm
 
     End Sub
 
-    Private Sub HandleCurvesMouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub HandleCurvesMouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pbCurves.MouseDown
 
         Dim ptMouse As Point
         ptMouse.X = e.X
@@ -177,7 +177,7 @@ Partial Public Class CurvePlotForm
 
     End Sub
 
-    Private Sub HandleCurvesMouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub HandleCurvesMouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pbCurves.MouseMove
 
         Dim ptMouse As Point
         ptMouse.X = e.X
@@ -380,10 +380,10 @@ Partial Public Class CurvePlotForm
                     ' Load-step clearances are set back to zero rather than to a captured value.
                     .ACI_SetLSCylEndEffClr(_cylinderCount, .ACI_CylinderToGraph(), 0.0, eRCM_KernelControl.ACI_HeadEndEnum._ACI_Head_End)
                     .ACI_SetLSCylEndEffClr(_cylinderCount, .ACI_CylinderToGraph(), 0.0, eRCM_KernelControl.ACI_HeadEndEnum._ACI_Crank_End)
-                    .ACI_SetCylEndPercentPressDrpIntoThisEnd(.ACI_CylinderToGraph(), _conditionValues(10), eRCM_KernelControl.ACI_HeadEndEnum._ACI_Head_End)
-                    .ACI_SetCylEndPercentPressDrpOutThisEnd(.ACI_CylinderToGraph(), _conditionValues(11), eRCM_KernelControl.ACI_HeadEndEnum._ACI_Head_End)
-                    .ACI_SetCylEndPercentPressDrpIntoThisEnd(.ACI_CylinderToGraph(), _conditionValues(10), eRCM_KernelControl.ACI_HeadEndEnum._ACI_Crank_End)
-                    .ACI_SetCylEndPercentPressDrpOutThisEnd(.ACI_CylinderToGraph(), _conditionValues(11), eRCM_KernelControl.ACI_HeadEndEnum._ACI_Crank_End)
+                    .ACI_SetCylEndPercentPressDrpIntoThisEnd(.ACI_CylinderToGraph(), _conditionValues(10) / 100, eRCM_KernelControl.ACI_HeadEndEnum._ACI_Head_End)
+                    .ACI_SetCylEndPercentPressDrpOutThisEnd(.ACI_CylinderToGraph(), _conditionValues(11) / 100, eRCM_KernelControl.ACI_HeadEndEnum._ACI_Head_End)
+                    .ACI_SetCylEndPercentPressDrpIntoThisEnd(.ACI_CylinderToGraph(), _conditionValues(10) / 100, eRCM_KernelControl.ACI_HeadEndEnum._ACI_Crank_End)
+                    .ACI_SetCylEndPercentPressDrpOutThisEnd(.ACI_CylinderToGraph(), _conditionValues(11) / 100, eRCM_KernelControl.ACI_HeadEndEnum._ACI_Crank_End)
                     'END SPECIAL HANDLER
 
                     .ACI_ChangeSuctPressG(.StageInfo(CInt(.ACI_CylinderStage(.ACI_CylinderToGraph())), eRCM_KernelControl.ACI_InputConstantEnum._ACI_PS_G1), CInt(.ACI_CylinderStage(.ACI_CylinderToGraph())), True)
@@ -445,7 +445,7 @@ Partial Public Class CurvePlotForm
     ''' Only the resistance-factor inputs 0-7 have scroll bars. Every scroll still triggers a full
     ''' apply and recalculation.
     ''' </summary>
-    Private Sub OnDynAnalysisScroll(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnDynAnalysisScroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HSDynAnalysis0.Scroll, HSDynAnalysis1.Scroll, HSDynAnalysis2.Scroll, HSDynAnalysis3.Scroll, HSDynAnalysis4.Scroll, HSDynAnalysis5.Scroll, HSDynAnalysis6.Scroll, HSDynAnalysis7.Scroll
 
         Dim scrScrollBar As System.Windows.Forms.HScrollBar
 

@@ -276,6 +276,7 @@ Partial Public Class MainForm
                 _isAdjusting = False
 
                 ucPerfSpeed.DisplayValue = curRPM
+                runl_ReComputePerformance()
             Else
                 'do another check sweep
                 If Not Unattended Then
@@ -301,6 +302,7 @@ Partial Public Class MainForm
                     Next idx
 
                     ucPerfSpeed.DisplayValue = CSng(bestRPM)
+                    runl_ReComputePerformance()
 
                 End If
 
@@ -358,7 +360,7 @@ Partial Public Class MainForm
         Call cp_ClearDriverInfo(False)
     End Sub
 
-    Private Sub OnRefreshClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnRefreshClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRefreshCases.Click
         RefreshAll()
     End Sub
 

@@ -698,6 +698,8 @@ Partial Public Class MainForm
             ' set.
             LSVars.Cylinders(CylID).HEEffClr = 0
             LSVars.Cylinders(CylID).CEEffClr = 0
+            LSVars.Cylinders(CylID).HEDeactivated = False
+            LSVars.Cylinders(CylID).CEDeactivated = False
 
             If SharedData.KernelControl.CompressorModel.Cylinders(CylID).HE.BoreDiam > 0 Then
                 If SharedData.KernelControl.CompressorModel.Cylinders(CylID).HE.BoreDiam >= SharedData.KernelControl.CompressorModel.Cylinders(CylID).HE.RodDiam Then

@@ -540,6 +540,8 @@ Partial Public Class RodLoadsForm
 #End Region
 
     Private Sub scrollThrowNum_ValueChanged(sender As Object, e As EventArgs) Handles scrollThrowNum.ValueChanged
+        ' InitializeComponent already moves the bar (Minimum 1); nothing is selected before Load.
+        If doKeyDown = False Then Exit Sub
         setscrollvalue()
     End Sub
 

@@ -361,6 +361,7 @@ Public Class RunnabilityMapForm
 
                 For ps_index = 0 To 50
                     ps_point = Ps_Sta + (ps_index * (ps - Ps_Sta) / 50)
+                    ReDim ACI_Region_Count(ValidPd)
 
                     ' Only evaluate points where discharge pressure is above suction pressure less 20
                     If pd_point + 20.0F > ps_point Then
@@ -378,7 +379,7 @@ Public Class RunnabilityMapForm
                                     .ACI_SetStageDataBaseTs(1, .StageInfo(1, 3))
                                     For tempL = 2 To .NumberOfStages
                                         .ACI_ChangeSuctTempF(PS_values(ValidPoint, tempL), tempL, True)
-                                        .ACI_SetStageDataBaseTs(2, .StageInfo(2, 3))
+                                        .ACI_SetStageDataBaseTs(tempL, .StageInfo(tempL, 3))
                                     Next
                                     .ACI_ChangeSpeed(ACI_Speed)
                                     ' The 0.1% margin lets a load step that sits exactly at the
@@ -445,7 +446,7 @@ Public Class RunnabilityMapForm
                 ToolTip1.SetToolTip(lblReviewedPoints, "")
                 lblReviewedPoints.Text = "Unit has " & CStr(SharedData.KernelControl.NumberOfLoadSteps) & " Load Steps. Plotting was cancelled!"
             Else
-                ToolTip1.SetToolTip(lblReviewedPoints, " Run Time: " & CStr(time_remaining) & " mins.")
+                ToolTip1.SetToolTip(lblReviewedPoints, " Run Time: " & Format(DateDiff("s", start_of_plot_time, Now) / 60, "##0.00") & " mins.")
                 time_remaining = 51 * 51 * NumPts * ValidPd * ((SP_steps - speed) \ 5 + 1)
                 lblReviewedPoints.Text = "Software Reviewed " & Format(time_remaining, "###,###,##0") & " points."
             End If

@@ -420,7 +420,7 @@ Public Class SafetyMapForm
 
                                 For iLSNum = 2 To .NumberOfStages
                                     .ACI_ChangeSuctTempF(Ts(iX, iLSNum), iLSNum, True)
-                                    .ACI_SetStageDataBaseTs(2, .StageInfo(2, 3))
+                                    .ACI_SetStageDataBaseTs(iLSNum, .StageInfo(iLSNum, 3))
 
                                 Next iLSNum
                                 Call .ACI_ChangeSpeed(S4)

@@ -1395,6 +1395,43 @@ Namespace Global.eRCM_Kernel
 
 #End Region
 
+
+        ''' <summary>Sweeps Ps (or Pd) over its range and stores the load and flow of each active load step: the map the curves draw.</summary>
+        Public Sub ACI_CalcFullMap(ByVal sweepPd As Boolean)
+            Dim rg As RangesType = mModel.Ranges
+            Dim xmin As Double = If(sweepPd, rg.DischPressG.min, rg.SuctPressG.min)
+            Dim xmax As Double = If(sweepPd, rg.DischPressG.max, rg.SuctPressG.max)
+            Dim savePs As Double = mPs1, savePd As Double = mPdN, saveLS As Integer = mCurLS
+            Dim bmin As Double = 1.0E+300, bmax As Double = -1.0E+300, fmin As Double = 1.0E+300, fmax As Double = -1.0E+300
+            Dim errors As ULong
+            For i As Integer = 0 To MapPoints
+                Dim x As Double = xmin + i * (xmax - xmin) / MapPoints
+                If sweepPd Then mPdN = x Else mPs1 = x
+                For ls As Integer = 1 To MaxLoadSteps
+                    If ls <= NumberOfLoadSteps AndAlso mModel.LoadSteps(ls).Active Then
+                        ACI_ImplementLoadStepClrs(ls)
+                        errors = Solve(10, True)
+                        Dim flow As Double = mQ(1), bhp As Double = mUnitBHP
+                        If (errors And Unrunnable) <> 0 Then flow = -Math.Abs(flow)
+                        If (errors And Unrunnable) <> 0 And Not mAllowUnrunables Then bhp = CutValue
+                        mMapBHP(i, ls) = bhp : mMapFlow(i, ls) = flow
+                        If bhp <> CutValue Then bmin = Math.Min(bmin, bhp) : bmax = Math.Max(bmax, bhp)
+                        fmin = Math.Min(fmin, Math.Abs(flow)) : fmax = Math.Max(fmax, Math.Abs(flow))
+                    Else
+                        mMapBHP(i, ls) = CutValue : mMapFlow(i, ls) = CutValue
+                    End If
+                Next
+            Next
+            If bmax < bmin Then bmin = 0 : bmax = 0
+            If fmax < fmin Then fmin = 0 : fmax = 0
+            mFullMap(0, 0) = If(sweepPd, 1, 0) : mFullMap(1, 0) = MapPoints + 1
+            mFullMap(2, 0) = xmin : mFullMap(3, 0) = xmax
+            mFullMap(4, 0) = 0 : mFullMap(5, 0) = Math.Max(bmax, mModel.Frame.MaxAllowedBHP) * 1.1
+            mFullMap(6, 0) = 0 : mFullMap(7, 0) = fmax * 1.1
+            mPs1 = savePs : mPdN = savePd
+            ACI_ImplementLoadStepClrs(saveLS)
+        End Sub
+
     End Class
 
 End Namespace
