@@ -5,6 +5,8 @@
 Friend Module TestStart
 
     Private _started As Boolean
+    ' Answers not yet given; a new test drops those its predecessor left.
+    Private ReadOnly _pending As New List(Of Timer)
 
     ''' <summary>
     ''' The running main window, shown, with a new model (File > New without the prompt).
@@ -20,6 +22,10 @@ Friend Module TestStart
             If IO.File.Exists(SharedData.UserName) Then IO.File.Delete(SharedData.UserName)
             _started = True
         End If
+        For Each waiting As Timer In _pending
+            waiting.Dispose()
+        Next
+        _pending.Clear()
         Dim window As MainForm = AppInfo.Analysis.PerformanceData
         If Not window.Visible Then window.Show()
         SharedData.ShowWarnings = False
@@ -35,14 +41,15 @@ Friend Module TestStart
     ''' </summary>
     Friend Sub Answer(ByVal formName As String, ByVal buttonName As String, Optional ByVal beforeClick As Action(Of Form) = Nothing)
         Dim timer As New Timer With {.Interval = 100}
+        _pending.Add(timer)
         AddHandler timer.Tick,
             Sub()
                 For Each f As Form In Application.OpenForms
                     If (f.Name = formName OrElse f.GetType().Name = formName) AndAlso f.Visible Then
                         Dim found = f.Controls.Find(buttonName, True)
                         If found.Length > 0 Then
-                            timer.Stop()
                             timer.Dispose()
+                            _pending.Remove(timer)
                             If beforeClick IsNot Nothing Then beforeClick(f)
                             CType(found(0), Button).PerformClick()
                             Return
