@@ -28,6 +28,8 @@ Friend Module TestStart
         _pending.Clear()
         Dim window As MainForm = AppInfo.Analysis.PerformanceData
         If Not window.Visible Then window.Show()
+        ' Under Mono a modal dialog that a test's timer closes can leave its owner disabled.
+        window.Enabled = True
         SharedData.ShowWarnings = False
         window.mnuNew.PerformClick()
         SharedData.ShowWarnings = True
