@@ -510,8 +510,8 @@ Partial Public Class MainForm
             sTemp = sTemp & ", RPM= " & ucPerfSpeed.ActualText
             lblCurrPerfPoint.Text = sTemp
             ' For about:blank, AbsolutePath is "blank", so the browser stays hidden until a real
-            ' page is loaded.
-            WebBrowser1.Visible = (WebBrowser1.Url.AbsolutePath <> "blank" And WebBrowser1.Url.AbsolutePath <> "/")
+            ' page is loaded; a browser with no engine (Mono) has no Url at all.
+            WebBrowser1.Visible = WebBrowser1.Url IsNot Nothing AndAlso (WebBrowser1.Url.AbsolutePath <> "blank" And WebBrowser1.Url.AbsolutePath <> "/")
         End If
 
         ' The performance data is reloaded last, after all tab 3 inputs and case values are set.

@@ -31,6 +31,9 @@ Namespace My
             SharedData.Database.Open()
             AllocateSharedArrays()
             SharedData.Calculator = New SubSystems.RP.Rpn
+            ' The report's logo texts: blank placeholders.
+            SharedData.SelectedEngine = ""
+            SharedData.EngineModel = ""
             SharedData.StageValues(0) = IO.File.ReadAllText(IO.Path.Combine(SharedData.ReportFileName, "ReportTemplate.rtf"))
         End Sub
 

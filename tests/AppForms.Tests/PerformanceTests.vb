@@ -295,4 +295,29 @@ Public Class PerformanceTests
         Assert.Equal("85.2 %", minimum.Invoke(w, New Object() {"85.2 %", 15.0!}))
     End Sub
 
+    <Fact>
+    Public Sub QuickReportWritesAPdfWithTheModelsFiguresAndFollowsChanges()
+        Dim w = TwoStageWindow()
+        w.txtProjName.Text = "Report check"
+        w.cmdQuickPerfRpt.PerformClick()
+        Dim first As String = ReportText()
+        Assert.StartsWith("%PDF", first)
+        Assert.Contains("Report check", first)
+        Assert.Contains("Stage 1", first)
+        Assert.Contains("Ps @ Gage: " & CStr(w.gridStgPerf.Item(1, 0).Value), first)
+        Assert.Contains("Flow per Stage: " & CStr(w.gridStgPerf.Item(2, 10).Value), first)
+
+        w.tabMaster.SelectedIndex = 3
+        TypeInto(w.ucPerfPs, "70")
+        w.cmdQuickPerfRpt.PerformClick()
+        Assert.Contains("Ps @ Gage: " & CStr(w.gridStgPerf.Item(1, 0).Value), ReportText())
+        Assert.DoesNotContain("Ps @ Gage: " & CStr(w.gridStgPerf.Item(1, 0).Value), first)
+    End Sub
+
+    ''' <summary>The last report's PDF, one character per byte.</summary>
+    Private Function ReportText() As String
+        Dim path = CStr(GetType(MainForm).GetField("_reportPath", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(_window))
+        Return IO.File.ReadAllText(path, Text.Encoding.GetEncoding(28591))
+    End Function
+
 End Class
