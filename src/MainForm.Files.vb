@@ -181,22 +181,7 @@ Partial Public Class MainForm
 
                 writer.Write(.IsModified)
 
-                With .CurrentDriver
-                    writer.Write(.OutletDiameter)
-                    For i = 0 To 4
-                        writer.Write(.Table(i, 0))
-                        writer.Write(.Table(i, 1))
-                    Next i
-                    writer.Write(.TableRows)
-                    writer.Write(.InletDiameter)
-                    writer.Write(.ValveLift)
-                    writer.Write("" & .ShortName)
-                    writer.Write("" & .LongName)
-                    writer.Write(.ValveSeat)
-                    writer.Write(.ValveTiming)
-                    writer.Write(.PortArea)
-                    writer.Write(.TableColumns)
-                End With
+                WriteConfiguration(writer, .CurrentDriver)
 
                 For i = 0 To 6
                     With .Cylinders(i)
@@ -266,22 +251,7 @@ Partial Public Class MainForm
                         writer.Write("" & .Labels(z))
                     Next z
 
-                    With .SectionConfig
-                        writer.Write(.OutletDiameter)
-                        For n = 0 To 4
-                            writer.Write(.Table(n, 0))
-                            writer.Write(.Table(n, 1))
-                        Next n
-                        writer.Write(.TableRows)
-                        writer.Write(.InletDiameter)
-                        writer.Write(.ValveLift)
-                        writer.Write("" & .ShortName)
-                        writer.Write("" & .LongName)
-                        writer.Write(.ValveSeat)
-                        writer.Write(.ValveTiming)
-                        writer.Write(.PortArea)
-                        writer.Write(.TableColumns)
-                    End With
+                    WriteConfiguration(writer, .SectionConfig)
                 End With
             Next i
 
@@ -516,6 +486,28 @@ Partial Public Class MainForm
         Me.Text = "TorreBex Performance Software    File: " & SharedData.ProjectName
         Call ChangeDirectory(System.IO.Path.GetDirectoryName(SharedData.ProjectName))
         Call GUIChangesEnableControls(SharedData.ProjectName)
+    End Sub
+
+    ''' <summary>
+    ''' A driver record (the project's driver, or an auto-size result's), as LoadSavedFile reads it.
+    ''' </summary>
+    Private Sub WriteConfiguration(ByVal writer As System.IO.BinaryWriter, ByVal config As SharedData.Configuration2)
+        With config
+            writer.Write(.OutletDiameter)
+            For i As Integer = 0 To 4
+                writer.Write(.Table(i, 0))
+                writer.Write(.Table(i, 1))
+            Next i
+            writer.Write(.TableRows)
+            writer.Write(.InletDiameter)
+            writer.Write(.ValveLift)
+            writer.Write("" & .ShortName)
+            writer.Write("" & .LongName)
+            writer.Write(.ValveSeat)
+            writer.Write(.ValveTiming)
+            writer.Write(.PortArea)
+            writer.Write(.TableColumns)
+        End With
     End Sub
 
 End Class

@@ -25,10 +25,6 @@ Public Class DialogTests
         timer.Start()
     End Sub
 
-    Private Shared Function Find(Of T As Control)(ByVal f As Control, ByVal name As String) As T
-        Return CType(f.Controls.Find(name, True)(0), T)
-    End Function
-
     Private Shared Function OpenForm(Of T As Form)() As T
         For Each f As Form In Application.OpenForms
             If TypeOf f Is T AndAlso f.Visible Then Return CType(f, T)

@@ -5,14 +5,6 @@
 ''' </summary>
 Public Class ModelTests
 
-    Private Shared Function Find(Of T As Control)(ByVal f As Form, ByVal name As String) As T
-        Return CType(f.Controls.Find(name, True)(0), T)
-    End Function
-
-    Private Shared Sub Invoke(ByVal target As Object, ByVal method As String, ByVal ParamArray args() As Object)
-        target.GetType().GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(target, args)
-    End Sub
-
     ''' <summary>Picks the row of grid whose column holds value, as a mouse click does.</summary>
     Private Shared Sub ClickRow(ByVal grid As DataGridView, ByVal column As Integer, ByVal value As String)
         For i As Integer = 0 To grid.RowCount - 1

@@ -18,14 +18,6 @@ Public Class PerformanceTests
         _window.tabMaster.SelectedIndex = 0
     End Sub
 
-    Private Shared Function Find(Of T As Control)(ByVal f As Form, ByVal name As String) As T
-        Return CType(f.Controls.Find(name, True)(0), T)
-    End Function
-
-    Private Shared Sub Invoke(ByVal target As Object, ByVal method As String, ByVal ParamArray args() As Object)
-        target.GetType().GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(target, args)
-    End Sub
-
     ''' <summary>What a mouse double-click on the control raises.</summary>
     Private Shared Sub DoubleClick(ByVal target As Control)
         Invoke(target, "OnDoubleClick", EventArgs.Empty)

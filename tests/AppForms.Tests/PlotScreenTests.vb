@@ -5,14 +5,6 @@
 ''' </summary>
 Public Class PlotScreenTests
 
-    Private Shared Function Find(Of T As Control)(ByVal f As Form, ByVal name As String) As T
-        Return CType(f.Controls.Find(name, True)(0), T)
-    End Function
-
-    Private Shared Sub Invoke(ByVal target As Object, ByVal method As String, ByVal ParamArray args() As Object)
-        target.GetType().GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(target, args)
-    End Sub
-
     Private Shared Function OpenForm(ByVal name As String) As Form
         For Each f As Form In Application.OpenForms
             If f.Name = name AndAlso f.Visible Then Return f

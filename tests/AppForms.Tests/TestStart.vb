@@ -61,4 +61,13 @@ Friend Module TestStart
             End Sub
         timer.Start()
     End Sub
+    ''' <summary>The control named name anywhere on f.</summary>
+    Friend Function Find(Of T As Control)(ByVal f As Control, ByVal name As String) As T
+        Return CType(f.Controls.Find(name, True)(0), T)
+    End Function
+
+    ''' <summary>Calls target's method, public or not, as the control's own event raising does.</summary>
+    Friend Sub Invoke(ByVal target As Object, ByVal method As String, ByVal ParamArray args() As Object)
+        target.GetType().GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(target, args)
+    End Sub
 End Module

@@ -43,10 +43,6 @@ Public Class UnitConfigTests
         GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grid, New Object() {New DataGridViewCellEventArgs(0, row)})
     End Sub
 
-    Private Shared Function Find(Of T As Control)(ByVal f As Form, ByVal name As String) As T
-        Return CType(f.Controls.Find(name, True)(0), T)
-    End Function
-
     Private Shared Function RowWith(ByVal grid As DataGridView, ByVal column As Integer, ByVal value As String) As Integer
         For i As Integer = 0 To grid.RowCount - 1
             If CStr(grid.Item(column, i).Value) = value Then Return i
