@@ -15,16 +15,6 @@ Public Class ModelTests
         Next
     End Sub
 
-    ''' <summary>Double-acting cylinder cylinderId for throwNum, picked in the cylinder list of its box.</summary>
-    Private Shared Sub PickCylinder(ByVal w As MainForm, ByVal throwNum As Integer, ByVal cylinderId As String)
-        TestStart.Answer("SelectCylinderForm", "cmdAccept",
-            Sub(f)
-                Find(Of TabControl)(f, "tabCyls").SelectedIndex = 0
-                ClickRow(Find(Of DataGridView)(f, "gridDACylinders"), 9, cylinderId)
-            End Sub)
-        Invoke(w.pnlUnitConfig.Controls("txtCylinder" & CStr(2 * throwNum - 1)), "OnDoubleClick", EventArgs.Empty)
-    End Sub
-
     ''' <summary>Leaves the unit-configuration tab and enters it again, as a user does after a change.</summary>
     Private Shared Sub Revalidate(ByVal w As MainForm)
         w.tabMaster.SelectedIndex = 1

@@ -52,22 +52,6 @@ Public Class PerformanceTests
         Return CSng(Val(CStr(cell)))
     End Function
 
-    ''' <summary>Double-acting cylinder cylinderId for throwNum, picked in the cylinder list.</summary>
-    Private Shared Sub PickCylinder(ByVal w As MainForm, ByVal throwNum As Integer, ByVal cylinderId As String)
-        TestStart.Answer("SelectCylinderForm", "cmdAccept",
-            Sub(f)
-                Dim grid = Find(Of DataGridView)(f, "gridDACylinders")
-                Find(Of TabControl)(f, "tabCyls").SelectedIndex = 0
-                For i As Integer = 0 To grid.RowCount - 1
-                    If CStr(grid.Item(9, i).Value) = cylinderId Then
-                        grid.CurrentCell = grid.Item(0, i)
-                        Invoke(grid, "OnCellClick", New DataGridViewCellEventArgs(0, i))
-                    End If
-                Next
-            End Sub)
-        DoubleClick(w.pnlUnitConfig.Controls("txtCylinder" & CStr(2 * throwNum - 1)))
-    End Sub
-
     ''' <summary>The two-stage model, on the performance tab at Ps 50, Pd 200 psig, 1500 rpm.</summary>
     Private Function TwoStageWindow() As MainForm
         Dim w As MainForm = TestStart.MainWindow()

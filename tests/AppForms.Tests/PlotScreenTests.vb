@@ -52,21 +52,8 @@ Public Class PlotScreenTests
         Application.DoEvents()
         SharedData.Project.FrameSpec.SelectedMode = 1
         Invoke(w, "UpdateDriverAndFrameInformation")
-        For throwNum As Integer = 1 To 2
-            Dim cylinderId As String = CStr(22 + throwNum)
-            TestStart.Answer("SelectCylinderForm", "cmdAccept",
-                Sub(f)
-                    Dim grid = Find(Of DataGridView)(f, "gridDACylinders")
-                    Find(Of TabControl)(f, "tabCyls").SelectedIndex = 0
-                    For i As Integer = 0 To grid.RowCount - 1
-                        If CStr(grid.Item(9, i).Value) = cylinderId Then
-                            grid.CurrentCell = grid.Item(0, i)
-                            Invoke(grid, "OnCellClick", New DataGridViewCellEventArgs(0, i))
-                        End If
-                    Next
-                End Sub)
-            Invoke(w.pnlUnitConfig.Controls("txtCylinder" & CStr(2 * throwNum - 1)), "OnDoubleClick", EventArgs.Empty)
-        Next
+        TestStart.PickCylinder(w, 1, "23")
+        TestStart.PickCylinder(w, 2, "24")
         SharedData.Project.Throws(2).ValveCount = 2
         SharedData.Project.Throws(2).RowCount = 2
         w.cmbNumStages.SelectedIndex = 2

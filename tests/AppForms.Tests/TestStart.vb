@@ -70,4 +70,20 @@ Friend Module TestStart
     Friend Sub Invoke(ByVal target As Object, ByVal method As String, ByVal ParamArray args() As Object)
         target.GetType().GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(target, args)
     End Sub
+
+    ''' <summary>Double-acting cylinder cylinderId for throwNum, picked in the cylinder list of its box.</summary>
+    Friend Sub PickCylinder(ByVal w As MainForm, ByVal throwNum As Integer, ByVal cylinderId As String)
+        Answer("SelectCylinderForm", "cmdAccept",
+            Sub(f)
+                Find(Of TabControl)(f, "tabCyls").SelectedIndex = 0
+                Dim grid = Find(Of DataGridView)(f, "gridDACylinders")
+                For i As Integer = 0 To grid.RowCount - 1
+                    If CStr(grid.Item(9, i).Value) = cylinderId Then
+                        grid.CurrentCell = grid.Item(0, i)
+                        Invoke(grid, "OnCellClick", New DataGridViewCellEventArgs(0, i))
+                    End If
+                Next
+            End Sub)
+        Invoke(w.pnlUnitConfig.Controls("txtCylinder" & CStr(2 * throwNum - 1)), "OnDoubleClick", EventArgs.Empty)
+    End Sub
 End Module
