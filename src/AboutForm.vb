@@ -40,14 +40,14 @@ Public Class AboutForm
     ''' LinkLabel1 and PictureBox2 are left out so clicking them opens a site instead of closing.
     ''' </summary>
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Click, PictureBox1.Click, lblVersion.Click, lblPublishDate.Click
-        Call Me.Dispose()
+        Call Me.Close()
     End Sub
 
     ''' <summary>
     ''' KeyPreview is on, so any key closes the form whichever control has focus.
     ''' </summary>
     Private Sub PictureBox1_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
-        Call Me.Dispose()
+        Call Me.Close()
     End Sub
 
     Private Sub LinkLabel1_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked

@@ -230,6 +230,7 @@ Partial Public Class MainForm
 
                 'SET THE References to the UI
                 Stage.Text = DispStr
+                Stage.ForeColor = Color.Black
 
                 Stage = SharedData.FindControlByName(Me.pnlUnitConfig, "txtCylinder" & CStr(SharedData.Project.Throws(ThrowNum).SpacerCount))
 
@@ -261,6 +262,7 @@ Partial Public Class MainForm
                 End If
 
                 Stage.Text = DispStr
+                Stage.ForeColor = Color.Black
 
             Else
                 Stage.Text = "Blank Throw"

@@ -71,6 +71,17 @@ Partial Public Class MainForm
     End Sub
 
     ''' <summary>
+    ''' File > Exit closes the main window, which ends the program as the close box does.
+    ''' </summary>
+    Private Sub mnuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExit.Click
+        Me.Close()
+    End Sub
+
+    Private Sub mnuCaptureWindow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCaptureWindow.Click
+        System.Windows.Forms.Clipboard.SetImage(SharedData.CaptureControl(Me))
+    End Sub
+
+    ''' <summary>
     ''' Shows the kernel's last calculated point on the main window without calculating again
     ''' (InterstageInputsForm calls it after its own calculation).
     ''' </summary>

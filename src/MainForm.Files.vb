@@ -451,6 +451,7 @@ Partial Public Class MainForm
         SharedData.ProjectName = fileName
         SharedData.ShowWarnings = False
         LoadSavedFile()
+        SharedData.ShowWarnings = True
     End Sub
 
     Private Sub mnuSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSave.Click

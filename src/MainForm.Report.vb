@@ -35,7 +35,7 @@ Partial Public Class MainForm
     ''' <summary>
     ''' Writes the performance report of the current point and shows it on the reports tab.
     ''' </summary>
-    Private Sub ShowReport(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdQuickPerfRpt.Click, cmdGenerateCurrOptPerfRpt.Click, cmdGenerateDesignPontsPerfRpt.Click, cmdGenerateSelectedRpts.Click
+    Private Sub ShowReport(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdQuickPerfRpt.Click, cmdGenerateCurrOptPerfRpt.Click
         Dim path As String = BuildReportPdf(0)
         If path <> "" Then
             _reportPath = path

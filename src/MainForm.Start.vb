@@ -66,12 +66,13 @@ Partial Public Class MainForm
 
     Private Sub mnuNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNew.Click
         TryStartNewModel()
+        SharedData.ShowWarnings = True
     End Sub
 
     ''' <summary>
     ''' The status text applies only once a project status other than the first is chosen.
     ''' </summary>
-    Private Sub SetQutoeStatus()
+    Private Sub SetQutoeStatus() Handles cmbProjStatus.SelectedIndexChanged
         txtProjStatus.Enabled = cmbProjStatus.SelectedIndex > 0
     End Sub
 

@@ -601,8 +601,8 @@ Namespace Global.UnitConversion
             cboUnits.BackColor = If(mLockUnits, mLockedUnitBackColor, mUnitsBackColor)
         End Sub
 
-        Protected Overrides Sub OnResize(ByVal e As EventArgs)
-            MyBase.OnResize(e)
+        Protected Overrides Sub OnLayout(ByVal e As LayoutEventArgs)
+            MyBase.OnLayout(e)
             ArrangeParts()
         End Sub
 

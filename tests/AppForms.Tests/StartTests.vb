@@ -13,7 +13,7 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub FileNewAsksFirstAndResetsOnlyOnYes()
+    Public Sub FileNewAsksEveryTimeAndResetsOnlyOnYes()
         Dim window = TestStart.MainWindow()
         window.txtCustomer.Text = "Gas Co."
         TestStart.Answer("ACIMsgBox", "btnNo")
@@ -22,6 +22,11 @@ Public Class StartTests
         TestStart.Answer("ACIMsgBox", "btnYes")
         window.mnuNew.PerformClick()
         Assert.Equal("", window.txtCustomer.Text)
+        ' The question comes again on the next New.
+        window.txtCustomer.Text = "Pipe Co."
+        TestStart.Answer("ACIMsgBox", "btnNo")
+        window.mnuNew.PerformClick()
+        Assert.Equal("Pipe Co.", window.txtCustomer.Text)
     End Sub
 
     <Fact>
