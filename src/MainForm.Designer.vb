@@ -5579,6 +5579,7 @@ Partial Class MainForm
         Me.gridCases.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.gridCases.RowHeadersVisible = False
         Me.gridCases.RowTemplate.Height = 20
+        Me.gridCases.ContextMenuStrip = Me.mnuCaseOptions
         Me.gridCases.Rows.Add(100)
         '
         'DataGridViewTextBoxColumn51

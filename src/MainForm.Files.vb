@@ -443,14 +443,15 @@ Partial Public Class MainForm
     End Sub
 
     ''' <summary>
-    ''' Loads a project file. A file that fails to load shows the failure message and leaves a new
-    ''' model, without the new-model question.
+    ''' Loads a project file and lists its cases. A file that fails to load shows the failure message
+    ''' and leaves a new model, without the new-model question.
     ''' </summary>
     Private Sub LoadProjectFile(ByVal fileName As String)
         If Not System.IO.File.Exists(fileName) Then Exit Sub
         SharedData.ProjectName = fileName
         SharedData.ShowWarnings = False
         LoadSavedFile()
+        LoadCaseSetValues(0)
         SharedData.ShowWarnings = True
     End Sub
 

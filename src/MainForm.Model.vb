@@ -307,6 +307,68 @@ Partial Public Class MainForm
         Next
     End Sub
 
+    ''' <summary>
+    ''' Each design point filled in on the process tab (a flow above 0 in row 3) becomes the next
+    ''' case without a title: its column heading (or number) as title, speed (the performance
+    ''' tab's maximum when empty), Ps and Pd in psig, the stage temperatures and no VVCP; the
+    ''' unloading of that case is left as it is.
+    ''' </summary>
+    Private Sub mnuAddDPAsCase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAddDPAsCase.Click
+        Dim col, r, n As Integer
+
+        Call CheckGridCasesForChanges()
+        For col = 1 To 3
+            If SharedData.ParseFloatOrZero(gridDesignPoints.Item(col, 3).Value) > 0 Then
+                Do While n < SharedData.SeriesList.Length AndAlso Trim(SharedData.SeriesList(n).Title) <> ""
+                    n += 1
+                Loop
+                If n = SharedData.SeriesList.Length Then Exit For
+                With SharedData.SeriesList(n)
+                    .Title = Trim(gridDesignPoints.Columns(col).HeaderText)
+                    If .Title = "" Then .Title = CStr(col)
+                    If gridDesignPoints.Item(col, 6).Value <> "" Then
+                        .StartValue = SharedData.ParseFloatOrZero(gridDesignPoints.Item(col, 6).Value)
+                    Else
+                        .StartValue = ucPerfSpeed.Max
+                    End If
+                    .EndValue = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridDesignPoints.Item(col, 4).Value), UnitConversion.UnitTypeEnum.TypePressure, SharedData.ReportFooter, "psiG")
+                    .StepValue = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridDesignPoints.Item(col, 5).Value), UnitConversion.UnitTypeEnum.TypePressure, SharedData.ReportFooter, "psiG")
+                    For r = 1 To 6
+                        .XValues(r - 1) = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridDesignPoints.Item(col, 6 + r).Value), UnitConversion.UnitTypeEnum.TypeTemperature, SharedData.DefaultUnit, "deg F")
+                        .YValues(r - 1) = 0
+                    Next
+                End With
+            End If
+        Next
+        LoadCaseSetValues(1)
+        UpdateTabPage()
+    End Sub
+
+    ''' <summary>
+    ''' The case of the grid's current row loses its title, and so leaves the list.
+    ''' </summary>
+    Private Sub mnuRemoveCase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuRemoveCase.Click
+        If gridCases.CurrentRow Is Nothing Then Exit Sub
+        Call CheckGridCasesForChanges()
+        SharedData.SeriesList(gridCases.CurrentRow.Index).Title = ""
+        LoadCaseSetValues(1)
+        UpdateTabPage()
+    End Sub
+
+    ''' <summary>
+    ''' Every case loses its title.
+    ''' </summary>
+    Private Sub mnuRemoveAllCases_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuRemoveAllCases.Click
+        Dim r As Integer
+
+        Call CheckGridCasesForChanges()
+        For r = 0 To SharedData.SeriesList.Length - 1
+            SharedData.SeriesList(r).Title = ""
+        Next
+        LoadCaseSetValues(1)
+        UpdateTabPage()
+    End Sub
+
 #End Region
 
     ''' <summary>

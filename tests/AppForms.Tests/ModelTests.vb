@@ -189,6 +189,7 @@ Public Class ModelTests
             Next
             .YValues(0) = 1.25F
         End With
+        TestStart.Invoke(w, "LoadCaseSetValues", 0)   ' as a loaded project lists its cases
         Try
             w.tabMaster.SelectedIndex = 4
             Application.DoEvents()

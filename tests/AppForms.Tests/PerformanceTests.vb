@@ -259,6 +259,36 @@ Public Class PerformanceTests
     End Sub
 
     <Fact>
+    Public Sub DesignPointsBecomeCasesThroughTheGridsMenuAndLeaveIt()
+        Dim w = TwoStageWindow()
+        For col As Integer = 1 To 2
+            w.gridDesignPoints.Item(col, 3).Value = "1"
+            w.gridDesignPoints.Item(col, 4).Value = "50"
+            w.gridDesignPoints.Item(col, 5).Value = "200"
+            w.gridDesignPoints.Item(col, 7).Value = "80"
+        Next
+        w.gridDesignPoints.Item(1, 6).Value = "1200"   ' point 2 has no speed: the tab's maximum, 1800
+        w.tabMaster.SelectedIndex = 4
+        Application.DoEvents()
+        w.mnuAddDPAsCase.PerformClick()
+        Assert.Equal("Point 1:1", CStr(w.gridCases.Item(0, 0).Value))
+        Assert.Equal("Point 2:2", CStr(w.gridCases.Item(0, 1).Value))
+        Assert.False(w.gridCases.Rows(2).Visible)
+        Assert.Equal("1800", CStr(w.gridCases.Item(5, 1).Value))
+        Assert.Equal(3, w.cmbCasesSet.Items.Count)
+
+        w.cmdRefreshCases.PerformClick()
+        Assert.InRange(Number(w.gridCases.Item(4, 0).Value), 0.01!, Number(w.gridCases.Item(4, 1).Value) * 0.9!)
+
+        w.gridCases.CurrentCell = w.gridCases.Item(0, 1)
+        w.mnuRemoveCase.PerformClick()
+        Assert.False(w.gridCases.Rows(1).Visible)
+        Assert.Equal(2, w.cmbCasesSet.Items.Count)
+        w.mnuRemoveAllCases.PerformClick()
+        Assert.False(w.gridCases.Rows(0).Visible)
+    End Sub
+
+    <Fact>
     Public Sub ReportFlagsFollowLimitsAndMinimums()
         Dim w = TestStart.MainWindow()
         Dim limit = GetType(MainForm).GetMethod("FormatAgainstLimit", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
