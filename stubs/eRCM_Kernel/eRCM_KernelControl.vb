@@ -1012,7 +1012,8 @@ Namespace Global.eRCM_Kernel
         End Function
 
         ' Cylinder-end results: 1 Ps psig, 2 Pd psig (flange), 3 Td degF, 4 flow MMscfd, 5 BHP,
-        ' 6 suction VE, 7 discharge VE, 8 acfm, 20 1 when the end compresses (else 0), 26 swept volume
+        ' 6 suction VE, 7 discharge VE, 8 acfm, 20 0 when the end is there and does not compress
+        ' (an omitted cylinder has no end to deactivate), 26 swept volume
         ' per stroke in3 (above 0 when the end exists), 33 maximum discharge temperature degF, 40-43 the resistance
         ' factors (suction/discharge, active/deactivated), 44 clearance in use in percent, 45 percent
         ' pressure drop: into the end for the head end, out of the end for the crank end (as the
@@ -1031,7 +1032,7 @@ Namespace Global.eRCM_Kernel
                 Case 6 : Return st.VE
                 Case 7 : Return st.VEd
                 Case 8 : Return st.Acfm
-                Case 20 : Return If(st.Mode = 1, 1, 0)
+                Case 20 : Return If(st.Mode = 1 Or mModel.Cylinders(c).Omitted, 1, 0)
                 Case 26 : Return If(mModel.Cylinders(c).Omitted, 0, Math.Max(0, Math.PI / 4 * (ce.BoreDiam ^ 2 - ce.RodDiam ^ 2) * mModel.Frame.Stroke))
                 Case 33 : Return ce.MaxDischargeTempF
                 Case ACI_InputConstantEnum._ACI_CylEndResFactSuctAct1 : Return ce.ResistanceFactor.SuctionActive
@@ -1188,9 +1189,10 @@ Namespace Global.eRCM_Kernel
             Return If(c Is Nothing, 0, c.ThrowNumber)
         End Function
 
+        ''' <summary>An omitted cylinder (a blank throw's slot) has no pocket, whatever its slot last held.</summary>
         Public Function VVPpresent(ByVal cylinder As Integer) As Boolean
             Dim c As CylinderType = Cyl(cylinder)
-            Return c IsNot Nothing AndAlso c.HE.VVP.Present
+            Return c IsNot Nothing AndAlso Not c.Omitted AndAlso c.HE.VVP.Present
         End Function
 
         ''' <summary>Head-end pocket opening as a fraction.</summary>

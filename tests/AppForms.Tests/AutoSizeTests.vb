@@ -9,7 +9,7 @@ Public Class AutoSizeTests
     ''' option set as given) by Accept, a message box by Yes or its only button. The message texts are
     ''' kept in messages.
     ''' </summary>
-    Private Function AnswerDialogs(ByVal showIntermediates As Boolean, ByVal messages As List(Of String)) As Timer
+    Friend Shared Function AnswerDialogs(ByVal showIntermediates As Boolean, ByVal messages As List(Of String)) As Timer
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick,
             Sub()

@@ -221,4 +221,37 @@ Public Class PlotScreenTests
         Assert.Contains(Color.Red, colours)
     End Sub
 
+    <Fact>
+    Public Sub StartUpHardwareListOfAnAutoSizedModelNamesNoBlankThrow()
+        Dim w As MainForm = TestStart.MainWindow()
+        w.ucPsMin.ReturnValue = 30 : w.ucPsMax.ReturnValue = 90
+        w.ucPdMin.ReturnValue = 220 : w.ucPdMax.ReturnValue = 400
+        w.ucSpeedMin.ReturnValue = 800 : w.ucSpeedMax.ReturnValue = 1400
+        w.cmbNumStages.SelectedIndex = 2
+        w.gridUserEnterGasProp.Item(2, 0).Value = "0.68" : w.gridUserEnterGasProp.Item(2, 1).Value = "1.27"
+        w.gridUserEnterGasProp.Item(3, 0).Value = "0.68" : w.gridUserEnterGasProp.Item(3, 1).Value = "1.26"
+        ' One design point: 1.8 MMscfd, 45 to 310 psig, Ts 75 and 110 degF.
+        w.gridDesignPoints.Item(1, 3).Value = "1.8" : w.gridDesignPoints.Item(1, 4).Value = "45"
+        w.gridDesignPoints.Item(1, 5).Value = "310"
+        w.gridDesignPoints.Item(1, 7).Value = "75" : w.gridDesignPoints.Item(1, 8).Value = "110"
+        w.tabMaster.SelectedIndex = 2
+        Application.DoEvents()
+        Dim timer = AutoSizeTests.AnswerDialogs(False, New List(Of String))
+        w.cmdAutoSize.PerformClick()
+        timer.Stop()
+        Assert.Equal("Model Valid.", w.txtModelIssues.Text)
+        Assert.Equal(0, SharedData.Project.Throws(3).HeCylinderId)   ' throws 3 and up are blank
+        w.tabMaster.SelectedIndex = 3
+        Application.DoEvents()
+
+        Dim hardware As String = ""
+        TestStart.Answer("StartUpReviewForm", "cmdCancel",
+            Sub(f)
+                Find(Of Button)(f, "cmdProceed").PerformClick()
+                hardware = Find(Of TextBox)(f, "TextBox1").Text
+            End Sub)
+        w.mnuStartUpPerf.PerformClick()
+        Assert.Contains("Hardware Settings During Start Up:" & vbCrLf & vbCrLf & "Results of Closing Bypass", hardware)
+    End Sub
+
 End Class
