@@ -643,20 +643,20 @@ Partial Public Class MainForm
                 ' gives 2, which is above 0, so tandem codes 1 and 3 are used. Equal bores or a
                 ' smaller HE bore take the stepped codes 2 and 4.
                 If HEBoreA > 0 Then     'Tandem-sized CE and HE Bores
-                    If Not ConfigureCylinder(CylID, 1, SharedData.Project.Throws(ThrowCnt).HECylinderID, ThrowCnt) Then
+                    If Not ConfigureCylinder(CylID, 1, SharedData.Project.Throws(ThrowCnt).CECylinderID, ThrowCnt) Then
                         MessStr = MessStr & "Not able to properly create Tandem Cylinder (CE Part) on Throw #" & Format(ThrowCnt, "") & ". Contact Contoso Technical Services." & vbCrLf
                         Errors = False
                         GoTo ExitSection
                     End If
                     CylID += 1
 
-                    If Not ConfigureCylinder(CylID, 3, SharedData.Project.Throws(ThrowCnt).CECylinderID, ThrowCnt) Then
+                    If Not ConfigureCylinder(CylID, 3, SharedData.Project.Throws(ThrowCnt).HECylinderID, ThrowCnt) Then
                         MessStr = MessStr & "Not able to properly create Tandem Cylinder (HE Part) on Throw #" & Format(ThrowCnt, "") & ". Contact Contoso Technical Services." & vbCrLf
                         Errors = False
                         GoTo ExitSection
                     End If
                 Else
-                    If Not ConfigureCylinder(CylID, 2, SharedData.Project.Throws(ThrowCnt).HECylinderID, ThrowCnt) Then
+                    If Not ConfigureCylinder(CylID, 2, SharedData.Project.Throws(ThrowCnt).CECylinderID, ThrowCnt) Then
                         MessStr = MessStr & "Not able to properly create Stepped Cylinder (CE Part) on Throw #" & Format(ThrowCnt, "") & ". Contact Contoso Technical Services." & vbCrLf
                         Errors = False
                         GoTo ExitSection
@@ -664,7 +664,7 @@ Partial Public Class MainForm
 
                     CylID += 1
 
-                    If Not ConfigureCylinder(CylID, 4, SharedData.Project.Throws(ThrowCnt).CECylinderID, ThrowCnt) Then
+                    If Not ConfigureCylinder(CylID, 4, SharedData.Project.Throws(ThrowCnt).HECylinderID, ThrowCnt) Then
                         MessStr = MessStr & "Not able to properly create Stepped Cylinder (HE Part) on Throw #" & Format(ThrowCnt, "") & ". Contact Contoso Technical Services." & vbCrLf
                         Errors = False
                         GoTo ExitSection

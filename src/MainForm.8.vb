@@ -76,7 +76,7 @@ Partial Public Class MainForm
                     .RodDiam = CDbl(dsCyl.Tables("Results").Rows(0)(1))
 
                     .Activated = True
-                    ' Type 1 sets the head-end rod to the bore of the head rod cylinder, capped at
+                    ' Type 1 sets the head-end rod to the bore of the crank-end cylinder, capped at
                     ' this bore, and deactivates the end. Type 2 makes rod equal bore, which
                     ' leaves no swept area. Type 0 keeps the table rod and stays active.
                     Select Case type
@@ -389,7 +389,7 @@ Partial Public Class MainForm
                     .ResistanceFactor.DischargeActive = ((CSng(Math.PI / 4) * ValveClrArea * ValveClrArea / tempBore) ^ 2 + 25)
 
                     ' Activated is decided after the resistance factors are set. Type 4 takes the
-                    ' crank rod cylinder bore as rod with no cap at this bore.
+                    ' head-end cylinder's bore as rod with no cap at this bore.
                     .Activated = True
                     Select Case type
                         Case 3

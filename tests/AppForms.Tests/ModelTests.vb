@@ -176,6 +176,13 @@ Public Class ModelTests
         Application.DoEvents()
         Assert.Equal("1/2", w.Panel22.Controls("lblVVCPStg1").Text)
         Assert.Equal("1", w.Panel22.Controls("lblVVCPStg2").Text)
+        ' Each end works with its own bore on its own stage, and both stages compress.
+        Assert.Equal("1", CStr(w.gridCylPerf.Item(1, 0).Value))        ' H1
+        Assert.Equal("5.000", CStr(w.gridCylPerf.Item(2, 0).Value))
+        Assert.Equal("2", CStr(w.gridCylPerf.Item(1, 1).Value))        ' C1
+        Assert.Equal("9.000", CStr(w.gridCylPerf.Item(2, 1).Value))
+        Assert.True(Val(CStr(w.gridStgPerf.Item(1, 6).Value)) > 1)
+        Assert.True(Val(CStr(w.gridStgPerf.Item(2, 6).Value)) > 1)
     End Sub
 
     <Fact>
