@@ -205,7 +205,7 @@ Public Class ApplicationLimitsForm
 
         ' The warning boxes are read back from OffsetX and OffsetY after UpdateOffsets, so they
         ' show whatever that call leaves there.
-        SharedData.PointerX = SharedData.ParseFloatOrZero(txtTdLimit.Text)
+        SharedData.PointerX = unitConverter.Convert(SharedData.ParseFloatOrZero(txtTdLimit.Text), UnitTypeEnum.TypeTemperature, SharedData.DefaultUnit, "deg F")
         SharedData.PointerY = SharedData.ParseFloatOrZero(txtMinAllowedPinRev.Text)
         SharedData.UpdateOffsets()
         txtTdWarning.Text = Format(unitConverter.Convert(SharedData.OffsetX, UnitTypeEnum.TypeTemperature, "deg F", SharedData.DefaultUnit), "######0.00")
