@@ -81,7 +81,7 @@ Public Class AutoSizeOptionsForm
             '   purposes, entires with '*' are the values that are ACTUALLY used, not just
             '   default values.
             '=================================================================================
-            Select Case .RowHeight * 100
+            Select Case CInt(Math.Round(.RowHeight * 100))
                 Case 100 : cmbMAWPs.SelectedIndex = 0
                 Case 105 : cmbMAWPs.SelectedIndex = 1
                 Case 110 : cmbMAWPs.SelectedIndex = 2
