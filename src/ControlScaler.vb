@@ -203,9 +203,9 @@ Public Class ControlScaler
                             grid.Columns(ch).DefaultCellStyle.Font = New Font(grid.Columns(ch).DefaultCellStyle.Font.Name, fontSize, grid.Columns(ch).DefaultCellStyle.Font.Style)            'Not changing Row vertical size
                         End If
                     Next
-                    ' Rows beyond the number recorded at capture have no saved height, and their
-                    ' index falls outside the Heights array.
-                    For ch = 0 To grid.RowCount - 1
+                    ' Rows beyond the number recorded at capture have no saved height, so they
+                    ' keep their current height.
+                    For ch = 0 To Math.Min(grid.RowCount, childLayouts(controlIndex).Heights.Length - 1) - 1
                         grid.Rows(ch).Height = CInt(newHeight / OriginalHeight * childLayouts(controlIndex).Heights(ch))
                     Next
                 Case GetType(TabControl)
