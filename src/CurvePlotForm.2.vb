@@ -146,6 +146,7 @@ Partial Public Class CurvePlotForm
         End With
         DrawMarkers()
         ' The copy is taken after the markers and before DrawCrossHairs.
+        If _cachedImage IsNot Nothing Then _cachedImage.Dispose()
         _cachedImage = _crossHairBitmap.Clone
         DrawCrossHairs(False)
     End Sub
@@ -215,6 +216,7 @@ Partial Public Class CurvePlotForm
     Private Sub OnPrintClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPrintGraph.Click
         If PrintDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' OnPrintPage draws this capture, so it must be taken before Print.
+            If _curveBitmap IsNot Nothing Then _curveBitmap.Dispose()
             _curveBitmap = SharedData.CaptureControl(Me)
             PrintDocument1.DefaultPageSettings.Landscape = True
             ' Margins are in hundredths of an inch.
@@ -253,6 +255,7 @@ Partial Public Class CurvePlotForm
         ' IncludeHeader on this form.
         optionsForm.Settings = Me
         optionsForm.ShowDialog(Me)
+        optionsForm.Dispose()
         If ShowDataAfterDialog Then
             CopyDataToClipboard()
         End If
