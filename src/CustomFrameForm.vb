@@ -36,7 +36,6 @@ Public Class CustomFrameForm
         ucMinSpeed.ReturnValue = SharedData.GetMinSpeed()
         SharedData.Project.FrameSpec.MaxSpeedOverride = 0
         ucMaxSpeed.ReturnValue = SharedData.GetMaxSpeed()
-        Close()
 
     End Sub
 End Class
