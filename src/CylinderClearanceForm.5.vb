@@ -37,9 +37,10 @@ Partial Public Class CylinderClearanceForm
         End If
     End Sub
     Private Sub OpenBoreDialog(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCustomCyl.Click
-        Dim cylcstm As New CustomCylinderForm
-        cylcstm.CylinderIndex = RecordIndex
-        cylcstm.ShowDialog(Me)
+        Using cylcstm As New CustomCylinderForm
+            cylcstm.CylinderIndex = RecordIndex
+            cylcstm.ShowDialog(Me)
+        End Using
         ' ShowDialog blocks until the custom dialog closes, so these reads pick up any bore or
         ' cylinder change it made.
         ucHECylBore.ReturnValue = GetBore(RecordIndex, Project.Cylinders(RecordIndex).HeCylinderId)
