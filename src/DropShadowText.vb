@@ -39,6 +39,8 @@ Public Class DropShadowText
     Public Sub New()
         ' Runs the setter so _DrawAlignment matches the default alignment.
         Me.TextAlignment = ContentAlignment.MiddleCenter
+        ' Builds the shadow brush from the default colour and alpha.
+        Me.ShadowAlpha = Me._ShadowAlpha
     End Sub
 
     Public Property Text() As String
