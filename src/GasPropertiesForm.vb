@@ -56,8 +56,9 @@ Partial Public Class GasPropertiesForm
         Dim rowIndex As Integer, gasK As Single
 
         Dim fileName = SharedData.ReportFileName & "\GeneralGases_Properties.dat"
+        Dim parser As Microsoft.VisualBasic.FileIO.TextFieldParser = Nothing
         Try
-            Dim parser As New Microsoft.VisualBasic.FileIO.TextFieldParser(fileName)
+            parser = New Microsoft.VisualBasic.FileIO.TextFieldParser(fileName)
             parser.TextFieldType = FileIO.FieldType.Delimited
             parser.SetDelimiters(",")
             Dim fields() As String
@@ -126,13 +127,14 @@ Partial Public Class GasPropertiesForm
                 rowIndex = rowIndex + 1
             End While
 
-            For i = rowIndex + 1 To GridGases.RowCount - 1
+            For i = rowIndex To GridGases.RowCount - 1
                 GridGases.Rows(i).Visible = False
             Next
-            parser.Close()
         Catch ex As Exception
             ' Any read or field error ends loading; rows already read stay in place.
             messageDialog.Display("Failed to load in gases file. Reason: " + ex.Message, vbOKOnly, "TorreBex", "", SharedData.Translations.GetString("sOk"), "", Nothing, Nothing)
+        Finally
+            If parser IsNot Nothing Then parser.Close()
         End Try
     End Sub
 
@@ -219,6 +221,7 @@ Partial Public Class GasPropertiesForm
                         End If
                     Next
                 Next
+                CalculateTotals()
             End If
         End With
     End Sub
@@ -230,6 +233,7 @@ Partial Public Class GasPropertiesForm
         ' Lines are split on CRLF and cells on tabs, the layout that spreadsheet copies use.
         lines = Split(System.Windows.Forms.Clipboard.GetText(), vbCrLf)
         lastLine = lines.GetUpperBound(0)
+        If lastLine > 0 AndAlso lines(lastLine) = "" Then lastLine = lastLine - 1
         row = grid.CurrentCell.RowIndex
         For lineIndex = 0 To lastLine
             col = grid.CurrentCell.ColumnIndex
