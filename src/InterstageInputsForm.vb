@@ -135,9 +135,11 @@ Public Class InterstageInputsForm
                 SharedData.KernelControl.ACI_SetStageDataZs(c, value)
                 value = SharedData.ParseFloatOrZero(.Item(c, 5).Value)
                 SharedData.KernelControl.ACI_SetStageDataZd(c, value)
-                ' The calculation runs after each stage's inputs are set, and that stage's results
-                ' are read right after it.
-                SharedData.KernelControl.ACI_CalcSinglePoint(1, True, True)
+            Next c
+            ' The calculation runs once after every stage's inputs are set, and each stage's
+            ' results are read after it.
+            SharedData.KernelControl.ACI_CalcSinglePoint(1, True, True)
+            For c = 1 To SharedData.KernelControl.NumberOfStages
                 .Item(c, 7).Value = Format(SharedData.KernelControl.StageInfo(c, 8), "#0.0000")
 
                 ' StageInfo 26 and 22 are read as absolute pressures. Subtracting AtmPress turns
@@ -215,7 +217,7 @@ Public Class InterstageInputsForm
                     ' accepted into the now empty cell.
                     If gridTextBox.SelectionLength > 0 Then
                         'some text is selected that will be overwritten if you press a number
-                        If InStr(gridTextBox.Text, Threading.Thread.CurrentThread.CurrentCulture.NumberFormat.NumberDecimalSeparator) <> 0 Then
+                        If InStr(gridTextBox.Text.Remove(gridTextBox.SelectionStart, gridTextBox.SelectionLength), Threading.Thread.CurrentThread.CurrentCulture.NumberFormat.NumberDecimalSeparator) <> 0 Then
                             'in this case don"t accept a decimal point
                             KeyPressed.KeyChar = ""
                             Exit Sub
@@ -276,6 +278,7 @@ Public Class InterstageInputsForm
         bmScreenshot = SharedData.CaptureControl(Me)
         'Draw picture to graphics of printer.
         e.Graphics.DrawImage(bmScreenshot, e.MarginBounds.Left, e.MarginBounds.Top)
+        bmScreenshot.Dispose()
     End Sub
 
 End Class
