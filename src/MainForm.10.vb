@@ -201,9 +201,10 @@ Partial Public Class MainForm
                                 perfResult(1).X = pointIndex
                                 perfResult(1).Y = sngValue
                                 pointCount = 2
-                            ElseIf pointCount = 1 Then
+                            Else
                                 perfResult(0).X = pointIndex
                                 perfResult(0).Y = sngValue
+                                pointCount = 1
                             End If
                             ' Records which side of the limit the restarted run is on.
                             aboveLimit = sngValue > sngMaxBHP
