@@ -35,7 +35,7 @@ Partial Public Class MainForm
         ' is converted to PDF at the end.
         filepath = SharedData.StageValues(0)
         ' Free-text fields are cut to their first 42 characters.
-        temp_string = Strings.Left(txtProjName.Text, 42)
+        temp_string = Strings.Left(txtProjName.Text, 42).Replace("\", "\\").Replace("{", "\{").Replace("}", "\}")
         keyword = "[PROJ_NAME]"
         ' Each token is searched for from where the previous one was replaced, so tokens must
         ' appear in the template in the order this function fills them. A token lying before the
@@ -60,7 +60,7 @@ Partial Public Class MainForm
             startpos = 0
         End If
 
-        temp_string = Strings.Left(txtCustomer.Text, 42)
+        temp_string = Strings.Left(txtCustomer.Text, 42).Replace("\", "\\").Replace("{", "\{").Replace("}", "\}")
         keyword = "[CUSTOMER]"
         startpos = filepath.IndexOf(keyword, startpos)
         If startpos > 0 Then
@@ -97,7 +97,7 @@ Partial Public Class MainForm
         End If
 
         ' [SITE_LOC] is filled from txtProjName, the same source as [PROJ_NAME].
-        temp_string = Strings.Left(txtProjName.Text, 42)
+        temp_string = Strings.Left(txtProjName.Text, 42).Replace("\", "\\").Replace("{", "\{").Replace("}", "\}")
         keyword = "[SITE_LOC]"
         startpos = filepath.IndexOf(keyword, startpos)
         If startpos > 0 Then
@@ -243,6 +243,8 @@ Partial Public Class MainForm
                 temp_string = "Type 1/A"
             Case 3
                 temp_string = "Type 3/D"
+            Case Else
+                temp_string = ""
         End Select
         keyword = "[DP]"
         startpos = filepath.IndexOf(keyword, startpos)
@@ -644,6 +646,7 @@ Partial Public Class MainForm
         If Len(temp_string) > 145 Then
             temp_string = Strings.Left(temp_string, 145) & "..."
         End If
+        temp_string = temp_string.Replace("\", "\\").Replace("{", "\{").Replace("}", "\}")
         keyword = "[PROJ_NOTES]"
         startpos = filepath.IndexOf(keyword, startpos)
         If startpos > 0 Then
