@@ -302,7 +302,7 @@ Partial Public Class MainForm
             CType(SharedData.FindControlByName(Me.Panel22, "lblVVCPThrw" & i), Label).Text = CStr(i)
             Cbo = CType(SharedData.FindControlByName(Me.Panel22, "cmbUnloadingHW" & i - 1), ComboBox)
             If Cbo.Items.Count > 0 Then
-                Cbo.Items.Add("1")
+                If Not Cbo.Items.Contains("1") Then Cbo.Items.Add("1")
                 Cbo.SelectedIndex = 0
             End If
 
