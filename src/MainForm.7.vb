@@ -255,7 +255,7 @@ Partial Public Class MainForm
                     End If
 
                 Else
-                    SharedData.KernelControl.CompressorModel.StageData(StgCnt).KValue = _flowArray(ThrowCnt)
+                    SharedData.KernelControl.CompressorModel.StageData(StgCnt).KValue = _flowArray(StgCnt)
 
                     If _flowArray(1) <= 0 Then
                         Errors = False
