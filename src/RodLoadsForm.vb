@@ -196,6 +196,7 @@ Partial Public Class RodLoadsForm
         ' 50 or less gives Int of a fraction between 0 and -1, which is -1, so the result is 0.
         limitedToScreen = dblMULT * Int((limitedToScreen - 50) / 1000) * 1000 + 1000
       End If
+      If limitedToScreen <= 0 Then limitedToScreen = 1
 
       lblYAxis0.Text = ucRecipWt.Convert(limitedToScreen, UnitConversion.UnitTypeEnum.TypeForce, "lbf", SharedData.SpeedUnit)
       lblYAxis1.Text = ucRecipWt.Convert(limitedToScreen / 2, UnitConversion.UnitTypeEnum.TypeForce, "lbf", SharedData.SpeedUnit)
@@ -327,6 +328,7 @@ Partial Public Class RodLoadsForm
 
     ' Must be taken after all curves are drawn and before any crosshair. PlotTheCrossHairs(True)
     ' repaints from this copy, so crosshairs never accumulate on the image.
+    If BitMapWithNoCrosshairs IsNot Nothing Then BitMapWithNoCrosshairs.Dispose()
     BitMapWithNoCrosshairs = pngNRLBitMap.Clone  'This is used for storing a copy of the graph without the crosshairs.
     PlotTheCrossHairs(False)
 
@@ -373,6 +375,7 @@ Partial Public Class RodLoadsForm
     Private Sub mnuPrintGraph_Click(sender As Object, e As EventArgs) Handles mnuPrintGraph.Click
         If PrintDialog1.ShowDialog = DialogResult.OK Then
             ' The form is captured at print time. PrintPage draws whatever NRLBitMap holds then.
+            If NRLBitMap IsNot Nothing Then NRLBitMap.Dispose()
             NRLBitMap = SharedData.CaptureControl(Me)
             PrintDocument1.DefaultPageSettings.Landscape = True
             PrintDocument1.DefaultPageSettings.Margins = New System.Drawing.Printing.Margins(20, 20, 20, 20)
@@ -422,6 +425,7 @@ Partial Public Class RodLoadsForm
         End If
         frmShowRMC._options = Me
         frmShowRMC.ShowDialog(Me)
+        frmShowRMC.Dispose()
 
         ' CopyOutputTable runs only when _openRawDataDialog is True after the options dialog
         ' closes. It reads _dataSelection, _angleStepMode and _includeHeader.
@@ -477,6 +481,7 @@ Partial Public Class RodLoadsForm
             Else
 
                 textString = ""
+                If (_dataSelection >= 0 And _dataSelection <= 2) Then ColNum = _dataSelection Else ColNum = 3
             End If
 
             If (_angleStepMode = 0) Then
@@ -601,9 +606,11 @@ Partial Public Class RodLoadsForm
 
                             lblPressures.Text = "Ps = " & Format(.StageInfo(drawStage, 1), "####0.0") & " " & SharedData.ReportFooter & ", Pd = " & Format(.StageInfo(drawStage, 2), "####0.0") & " " & SharedData.ReportFooter
 
+                        Else
+                            lblPressures.Text = "Tandem Cylinder"
                         End If
                     Else
-                        lblPressures.Text = "Tandem Cylinder"
+                        lblPressures.Text = ""
                     End If
                 End If
             End If
