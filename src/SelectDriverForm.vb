@@ -150,15 +150,15 @@ Partial Public Class SelectDriverForm
                     End If
 
                     ' The range is inclusive at both ends.
-                    If SharedData.ParseFloatOrZero(Grid1.Item(2, i).Value) < minSpeed Or CDbl(CStr(Grid1.Item(2, i).Value)) > maxSpeed Then hideRow = True
+                    If SharedData.ParseFloatOrZero(Grid1.Item(2, i).Value) < minSpeed Or SharedData.ParseFloatOrZero(Grid1.Item(2, i).Value) > maxSpeed Then hideRow = True
                 End If
 
                 'If we need to only show drivers at or over the estimated required load then hide drivers under the required load
                 If chkOnlyUsefulDrivers.Checked = True Then
                     If SharedData.ParseFloatOrZero(Grid1.Item(3, i).Value) < ucEstReqLoad.ReturnValue Then hideRow = True
                 End If
-                ' A row whose first cell parses to -1 stays hidden whatever the other filters say.
-                If SharedData.ParseFloatOrZero(Grid1.Item(0, i).Value) = -1 Then
+                ' A row whose Ndx cell parses to -1 stays hidden whatever the other filters say.
+                If SharedData.ParseFloatOrZero(Grid1.Item(5, i).Value) = -1 Then
                     hideRow = True 'hide custom entry row
                 End If
 
