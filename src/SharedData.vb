@@ -502,12 +502,12 @@ UnitTypeEnum.TypeSpecificHeatConst}
     End Function
 
     ''' <summary>
-    ''' For OEM ids 3 and 24 this evaluates the quadratic that AltitudeToPressure solves. Example: 0
+    ''' For OEM ids 3 and 4 this evaluates the quadratic that AltitudeToPressure solves. Example: 0
     ''' gives 14.69595, and 1000 gives 14.16545.
     ''' </summary>
     Public Function PressureToAltitude(ByVal value As Single) As Single
         Select Case KernelControl.OEMID()
-            Case 3, 24
+            Case 3, 4
                 ' Inputs at or below -560 return a flat 15 instead of evaluating the quadratic.
                 If value > -560 Then
                     Return CSng(14.69595 + value * (-0.0005385 + 0.000000008 * value))
@@ -689,6 +689,7 @@ UnitTypeEnum.TypeSpecificHeatConst}
         transform.Invert()
         Dim points() As PointF = New PointF() {point}
         transform.TransformPoints(points)
+        transform.Dispose()
         result.X = points(0).X
         result.Y = points(0).Y
         Return result
@@ -728,18 +729,23 @@ UnitTypeEnum.TypeSpecificHeatConst}
     Public Function CaptureRegion(ByVal source As Control, ByVal area As RectangleF, Optional ByVal widthFactor As Single = 1, Optional ByVal heightFactor As Single = 1) As Bitmap
         Dim result As Bitmap
         Dim sourceGraphics As Graphics = source.CreateGraphics()
-        Dim image As New Bitmap(CInt(source.Width * widthFactor), CInt(source.Height * heightFactor), sourceGraphics)
-        Dim imageGraphics As Graphics = Graphics.FromImage(image)
-        Dim sourceDc As IntPtr = sourceGraphics.GetHdc()
-        Dim imageDc As IntPtr = imageGraphics.GetHdc()
-        ' &HCC0020 is the SRCCOPY raster operation, a straight pixel copy.
-        BitBlt(imageDc, 0, 0, CInt(area.Width), CInt(area.Height), sourceDc, CInt(area.X), CInt(area.Y), &HCC0020)
-        result = CType(image.Clone(), Bitmap)
-        sourceGraphics.ReleaseHdc(sourceDc)
-        imageGraphics.ReleaseHdc(imageDc)
-        sourceGraphics.Dispose()
-        imageGraphics.Dispose()
-        imageGraphics.Dispose()
+        Dim image As Bitmap = Nothing
+        Dim imageGraphics As Graphics = Nothing
+        Try
+            image = New Bitmap(CInt(source.Width * widthFactor), CInt(source.Height * heightFactor), sourceGraphics)
+            imageGraphics = Graphics.FromImage(image)
+            Dim sourceDc As IntPtr = sourceGraphics.GetHdc()
+            Dim imageDc As IntPtr = imageGraphics.GetHdc()
+            ' &HCC0020 is the SRCCOPY raster operation, a straight pixel copy.
+            BitBlt(imageDc, 0, 0, CInt(area.Width), CInt(area.Height), sourceDc, CInt(area.X), CInt(area.Y), &HCC0020)
+            result = CType(image.Clone(), Bitmap)
+            sourceGraphics.ReleaseHdc(sourceDc)
+            imageGraphics.ReleaseHdc(imageDc)
+        Finally
+            sourceGraphics.Dispose()
+            If imageGraphics IsNot Nothing Then imageGraphics.Dispose()
+            If image IsNot Nothing Then image.Dispose()
+        End Try
         Return result
     End Function
 
