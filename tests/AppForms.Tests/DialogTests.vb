@@ -192,6 +192,18 @@ Public Class DialogTests
         Assert.Equal({"90", "90", "10", "95"}, conservative)
         Assert.Equal({"25.00", "100", "100", "0", "100"}, defaults)
         Assert.Equal({25.0F, 100.0F, 100.0F, 0.0F, 100.0F}, {SharedData.Project.FrameSpec.Offsets(0), SharedData.Project.FrameSpec.Offsets(1), SharedData.Project.FrameSpec.Offsets(2), SharedData.Project.FrameSpec.Offsets(3), SharedData.Project.FrameSpec.Offsets(4)})
+
+        ' Shown in Celsius, leaving the limit box keeps the limit in Fahrenheit and the warning 25 °F below it.
+        Dim limit As Single = SharedData.PointerX
+        w.ucTemperatureUnits1.DisplayUnit = "deg C"
+        Try
+            TestStart.Answer("ApplicationLimitsForm", "cmdClose", Sub(f) TestStart.Invoke(Find(Of TextBox)(f, "txtTdLimit"), "OnLeave", EventArgs.Empty))
+            w.mnuAppLimits.PerformClick()
+            Assert.Equal(limit, SharedData.PointerX, 1)
+            Assert.Equal(limit - 25, SharedData.OffsetX, 1)
+        Finally
+            w.ucTemperatureUnits1.DisplayUnit = "deg F"
+        End Try
     End Sub
 
     ''' <summary>
@@ -229,6 +241,17 @@ Public Class DialogTests
         Clipboard.SetText("80" & vbCrLf & "10" & vbCrLf & "10")
         PressKeys(gases, Keys.Control Or Keys.V)
         Assert.Equal("20.2511", CStr(totals.Item(1, 0).Value))
+
+        ' Only the 31 gases of the file are listed. A spreadsheet copy ends with a line break, which
+        ' leaves the cell below the block alone; Delete empties a share and totals again.
+        Assert.Equal(31, gases.Rows.GetRowCount(DataGridViewElementStates.Visible))
+        Clipboard.SetText("85" & vbCrLf & "5" & vbCrLf)
+        PressKeys(gases, Keys.Control Or Keys.V)
+        Assert.Equal("10", CStr(gases.Item(8, 2).Value))
+        Assert.Equal("100.000000%", totals.Columns(1).HeaderText)
+        gases.CurrentCell = gases.Item(8, 2)
+        PressKeys(gases, Keys.Delete)
+        Assert.Equal("N/A", CStr(totals.Item(1, 0).Value))
         f.Close()
     End Sub
 

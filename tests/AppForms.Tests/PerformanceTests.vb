@@ -305,10 +305,12 @@ Public Class PerformanceTests
     Public Sub QuickReportWritesAPdfWithTheModelsFiguresAndFollowsChanges()
         Dim w = TwoStageWindow()
         w.txtProjName.Text = "Report check"
+        w.txtCustomer.Text = "Acme {North}"
         w.cmdQuickPerfRpt.PerformClick()
         Dim first As String = ReportText()
         Assert.StartsWith("%PDF", first)
         Assert.Contains("Report check", first)
+        Assert.Contains("Acme {North}", first)
         Assert.Contains("Stage 1", first)
         Assert.Contains("Ps @ Gage: " & CStr(w.gridStgPerf.Item(1, 0).Value), first)
         Assert.Contains("Flow per Stage: " & CStr(w.gridStgPerf.Item(2, 10).Value), first)
