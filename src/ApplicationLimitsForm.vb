@@ -12,16 +12,16 @@ Public Class ApplicationLimitsForm
         unitConverter.AtmPressure = AppInfo.Analysis.PerformanceData.ucAtmPress.ReturnValue
 
         'transfer current 
-        txtTdLimit.Text = Format(unitConverter.Convert(SharedData.PointerX, UnitTypeEnum.TypeTemperature, "deg F", SharedData.DefaultUnit), "#####0.00")
-        lblTemperatureUnits.Text = SharedData.DefaultUnit
-        lblTemperatureUnits2.Text = SharedData.DefaultUnit
+        txtTdLimit.Text = Format(unitConverter.Convert(SharedData.PointerX, UnitTypeEnum.TypeTemperature, "deg F", SharedData.InputTemperatureUnit), "#####0.00")
+        lblTemperatureUnits.Text = SharedData.InputTemperatureUnit
+        lblTemperatureUnits2.Text = SharedData.InputTemperatureUnit
 
         txtMinAllowSuctVE.Text = SharedData.ViewHeight
         txtMinAllowedDischVE.Text = SharedData.ScaleFactor
         txtMinAllowedPinRev.Text = SharedData.PointerY
         txtMinAllowedOppForcePinRev.Text = SharedData.DrawAreaHeight
 
-        txtTdWarning.Text = Format(unitConverter.Convert(SharedData.OffsetX, UnitTypeEnum.TypeTemperature, "deg F", SharedData.DefaultUnit), "#####0.00")
+        txtTdWarning.Text = Format(unitConverter.Convert(SharedData.OffsetX, UnitTypeEnum.TypeTemperature, "deg F", SharedData.InputTemperatureUnit), "#####0.00")
         txtMinAllowedPinRevWarning.Text = SharedData.OffsetY
 
         ''make sure there is a item to select
@@ -29,7 +29,7 @@ Public Class ApplicationLimitsForm
         Dim x As Single
         For i = 0 To cmbTdWarning.Items.Count - 1
             x = cmbTdWarning.Items(i).ToString
-            If (SharedData.DefaultUnit.Contains("C")) Then
+            If (SharedData.InputTemperatureUnit.Contains("C")) Then
                 ' Warning margins are temperature differences, so only the 5/9 factor applies and
                 ' there is no 32 degree shift. For example, a margin of 25 °F becomes 13.89 °C.
                 x = Format(0.5555555555555556 * x, "######0.00")
@@ -44,7 +44,7 @@ Public Class ApplicationLimitsForm
             x = .Offsets(0) 'grab the current setting
             ' The stored margin is converted the same way and rounded the same way, so it can
             ' equal one of the rewritten items.
-            If (SharedData.DefaultUnit.Contains("C")) Then
+            If (SharedData.InputTemperatureUnit.Contains("C")) Then
                 x = Format(0.5555555555555556 * x, "######0.00")
             End If
 
@@ -98,20 +98,20 @@ Public Class ApplicationLimitsForm
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
 
         'transfer values to our program variables
-        SharedData.PointerX = unitConverter.Convert(SharedData.ParseFloatOrZero(txtTdLimit.Text), UnitTypeEnum.TypeTemperature, SharedData.DefaultUnit, "deg F")
+        SharedData.PointerX = unitConverter.Convert(SharedData.ParseFloatOrZero(txtTdLimit.Text), UnitTypeEnum.TypeTemperature, SharedData.InputTemperatureUnit, "deg F")
         SharedData.ViewHeight = SharedData.ParseFloatOrZero(txtMinAllowSuctVE.Text)
         SharedData.ScaleFactor = SharedData.ParseFloatOrZero(txtMinAllowedDischVE.Text)
         SharedData.PointerY = SharedData.ParseFloatOrZero(txtMinAllowedPinRev.Text)
         SharedData.DrawAreaHeight = SharedData.ParseFloatOrZero(txtMinAllowedOppForcePinRev.Text)
 
         ' Temperatures are stored in deg F and converted only for display.
-        SharedData.OffsetX = unitConverter.Convert(SharedData.ParseFloatOrZero(txtTdWarning.Text), UnitTypeEnum.TypeTemperature, SharedData.DefaultUnit, "deg F")
+        SharedData.OffsetX = unitConverter.Convert(SharedData.ParseFloatOrZero(txtTdWarning.Text), UnitTypeEnum.TypeTemperature, SharedData.InputTemperatureUnit, "deg F")
         SharedData.OffsetY = SharedData.ParseFloatOrZero(txtMinAllowedPinRevWarning.Text)
 
         With SharedData.Project.FrameSpec
             Dim x As Single
             x = SharedData.ParseFloatOrZero(cmbTdWarning.Text)
-            If (SharedData.DefaultUnit.Contains("C")) Then
+            If (SharedData.InputTemperatureUnit.Contains("C")) Then
                 ' Converts the Celsius margin back to a Fahrenheit difference, so Offsets(0) is
                 ' always stored in °F. For example, 13.89 becomes 25.00.
                 x = Format(1.8 * x, "######0.00")
@@ -205,10 +205,10 @@ Public Class ApplicationLimitsForm
 
         ' The warning boxes are read back from OffsetX and OffsetY after UpdateOffsets, so they
         ' show whatever that call leaves there.
-        SharedData.PointerX = unitConverter.Convert(SharedData.ParseFloatOrZero(txtTdLimit.Text), UnitTypeEnum.TypeTemperature, SharedData.DefaultUnit, "deg F")
+        SharedData.PointerX = unitConverter.Convert(SharedData.ParseFloatOrZero(txtTdLimit.Text), UnitTypeEnum.TypeTemperature, SharedData.InputTemperatureUnit, "deg F")
         SharedData.PointerY = SharedData.ParseFloatOrZero(txtMinAllowedPinRev.Text)
         SharedData.UpdateOffsets()
-        txtTdWarning.Text = Format(unitConverter.Convert(SharedData.OffsetX, UnitTypeEnum.TypeTemperature, "deg F", SharedData.DefaultUnit), "######0.00")
+        txtTdWarning.Text = Format(unitConverter.Convert(SharedData.OffsetX, UnitTypeEnum.TypeTemperature, "deg F", SharedData.InputTemperatureUnit), "######0.00")
         txtMinAllowedPinRevWarning.Text = SharedData.OffsetY
 
 

@@ -57,17 +57,17 @@ Partial Public Class CurvePlotForm
             ' There are five labels at quarter steps, so 0 to 400 gives 0, 100, 200, 300 and 400.
             nextSpace = (maxPress - minPress) / 4
             If _convertAxisLabels Then
-                lblYAxis0.Text = Format(ucDynAnalysis0.Convert(minPress, UnitTypeEnum.TypePressure, "psiG", SharedData.ReportFooter), "##,##0.00")
-                lblYAxis1.Text = Format(ucDynAnalysis0.Convert(minPress + nextSpace, UnitTypeEnum.TypePressure, "psiG", SharedData.ReportFooter), "##,##0.00")
-                lblYAxis2.Text = Format(ucDynAnalysis0.Convert(minPress + 2 * nextSpace, UnitTypeEnum.TypePressure, "psiG", SharedData.ReportFooter), "##,##0.00")
-                lblYAxis3.Text = Format(ucDynAnalysis0.Convert(minPress + 3 * nextSpace, UnitTypeEnum.TypePressure, "psiG", SharedData.ReportFooter), "##,##0.00")
-                lblYAxis4.Text = Format(ucDynAnalysis0.Convert(maxPress, UnitTypeEnum.TypePressure, "psiG", SharedData.ReportFooter), "##,##0.00")
+                lblYAxis0.Text = Format(ucDynAnalysis0.Convert(minPress, UnitTypeEnum.TypePressure, "psiG", SharedData.InputPressureUnit), "##,##0.00")
+                lblYAxis1.Text = Format(ucDynAnalysis0.Convert(minPress + nextSpace, UnitTypeEnum.TypePressure, "psiG", SharedData.InputPressureUnit), "##,##0.00")
+                lblYAxis2.Text = Format(ucDynAnalysis0.Convert(minPress + 2 * nextSpace, UnitTypeEnum.TypePressure, "psiG", SharedData.InputPressureUnit), "##,##0.00")
+                lblYAxis3.Text = Format(ucDynAnalysis0.Convert(minPress + 3 * nextSpace, UnitTypeEnum.TypePressure, "psiG", SharedData.InputPressureUnit), "##,##0.00")
+                lblYAxis4.Text = Format(ucDynAnalysis0.Convert(maxPress, UnitTypeEnum.TypePressure, "psiG", SharedData.InputPressureUnit), "##,##0.00")
             Else
                 ' Here the scale comes back from the label text, converted from the display unit
                 ' to psiG, so the labels must hold numbers. This is the only path where minPress
                 ' can reach or pass maxPress.
-                maxPress = ucDynAnalysis0.Convert(CSng(lblYAxis4.Text), UnitTypeEnum.TypePressure, SharedData.ReportFooter, "psiG")
-                minPress = ucDynAnalysis0.Convert(CSng(lblYAxis0.Text), UnitTypeEnum.TypePressure, SharedData.ReportFooter, "psiG")
+                maxPress = ucDynAnalysis0.Convert(CSng(lblYAxis4.Text), UnitTypeEnum.TypePressure, SharedData.InputPressureUnit, "psiG")
+                minPress = ucDynAnalysis0.Convert(CSng(lblYAxis0.Text), UnitTypeEnum.TypePressure, SharedData.InputPressureUnit, "psiG")
             End If
             _curveGraphics.Clear(System.Drawing.Color.White)
             SharedData.DrawGrid(pbCurves, _curveGraphics, _gridPen, 4, 4)
@@ -158,8 +158,8 @@ Partial Public Class CurvePlotForm
 
         ' The scale is read back from the axis labels, so this must run after RedrawCurves has set
         ' them.
-        maxPress = ucDynAnalysis0.Convert(CSng(lblYAxis4.Text), UnitTypeEnum.TypePressure, SharedData.ReportFooter, "psig")
-        minPress = ucDynAnalysis0.Convert(CSng(lblYAxis0.Text), UnitTypeEnum.TypePressure, SharedData.ReportFooter, "psig")
+        maxPress = ucDynAnalysis0.Convert(CSng(lblYAxis4.Text), UnitTypeEnum.TypePressure, SharedData.InputPressureUnit, "psig")
+        minPress = ucDynAnalysis0.Convert(CSng(lblYAxis0.Text), UnitTypeEnum.TypePressure, SharedData.InputPressureUnit, "psig")
 
         _axisPen.Width = 1
         If radioPVCard.Checked = True And minPress <> maxPress Then

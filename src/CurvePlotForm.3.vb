@@ -213,8 +213,8 @@ Partial Public Class CurvePlotForm
 
         ' The Y range comes from the top and bottom axis labels, converted from the current
         ' display unit into psiG.
-        sngMaxRange = CSng(ucXCrossHair.Convert(SharedData.ParseFloatOrZero(lblYAxis4.Text), UnitTypeEnum.TypePressure, SharedData.ReportFooter, "psiG"))
-        sngMinRange = CSng(ucXCrossHair.Convert(SharedData.ParseFloatOrZero(lblYAxis0.Text), UnitTypeEnum.TypePressure, SharedData.ReportFooter, "psiG"))
+        sngMaxRange = CSng(ucXCrossHair.Convert(SharedData.ParseFloatOrZero(lblYAxis4.Text), UnitTypeEnum.TypePressure, SharedData.InputPressureUnit, "psiG"))
+        sngMinRange = CSng(ucXCrossHair.Convert(SharedData.ParseFloatOrZero(lblYAxis0.Text), UnitTypeEnum.TypePressure, SharedData.InputPressureUnit, "psiG"))
 
         sngMin = 0.0
         ' The PV card maps X over 0 to 1, a fraction of swept volume. The crank-angle plot maps X
@@ -425,16 +425,16 @@ Partial Public Class CurvePlotForm
         _rawDataVisible = True
 
         ucYCrossHair.DisplayUnit = ChangeUnits.DisplayUnit
-        ' The old unit has to be captured before ReportFooter is overwritten, because every
+        ' The old unit has to be captured before InputPressureUnit is overwritten, because every
         ' conversion below goes from the old unit to the new one.
-        OldUnits = SharedData.ReportFooter
-        SharedData.ReportFooter = ChangeUnits.DisplayUnit
+        OldUnits = SharedData.InputPressureUnit
+        SharedData.InputPressureUnit = ChangeUnits.DisplayUnit
 
-        lblYAxis0.Text = Format(ucYCrossHair.Convert(SharedData.ParseFloatOrZero(lblYAxis0.Text), UnitTypeEnum.TypePressure, OldUnits, SharedData.ReportFooter), "######0.00")
-        lblYAxis1.Text = Format(ucYCrossHair.Convert(SharedData.ParseFloatOrZero(lblYAxis1.Text), UnitTypeEnum.TypePressure, OldUnits, SharedData.ReportFooter), "######0.00")
-        lblYAxis2.Text = Format(ucYCrossHair.Convert(SharedData.ParseFloatOrZero(lblYAxis2.Text), UnitTypeEnum.TypePressure, OldUnits, SharedData.ReportFooter), "######0.00")
-        lblYAxis3.Text = Format(ucYCrossHair.Convert(SharedData.ParseFloatOrZero(lblYAxis3.Text), UnitTypeEnum.TypePressure, OldUnits, SharedData.ReportFooter), "######0.00")
-        lblYAxis4.Text = Format(ucYCrossHair.Convert(SharedData.ParseFloatOrZero(lblYAxis4.Text), UnitTypeEnum.TypePressure, OldUnits, SharedData.ReportFooter), "######0.00")
+        lblYAxis0.Text = Format(ucYCrossHair.Convert(SharedData.ParseFloatOrZero(lblYAxis0.Text), UnitTypeEnum.TypePressure, OldUnits, SharedData.InputPressureUnit), "######0.00")
+        lblYAxis1.Text = Format(ucYCrossHair.Convert(SharedData.ParseFloatOrZero(lblYAxis1.Text), UnitTypeEnum.TypePressure, OldUnits, SharedData.InputPressureUnit), "######0.00")
+        lblYAxis2.Text = Format(ucYCrossHair.Convert(SharedData.ParseFloatOrZero(lblYAxis2.Text), UnitTypeEnum.TypePressure, OldUnits, SharedData.InputPressureUnit), "######0.00")
+        lblYAxis3.Text = Format(ucYCrossHair.Convert(SharedData.ParseFloatOrZero(lblYAxis3.Text), UnitTypeEnum.TypePressure, OldUnits, SharedData.InputPressureUnit), "######0.00")
+        lblYAxis4.Text = Format(ucYCrossHair.Convert(SharedData.ParseFloatOrZero(lblYAxis4.Text), UnitTypeEnum.TypePressure, OldUnits, SharedData.InputPressureUnit), "######0.00")
 
         SharedData.IsReady = True
         _rawDataVisible = False

@@ -8,12 +8,12 @@ Partial Public Class CylinderClearanceForm
         Dim dsServiceName As New System.Data.DataSet
         Dim strSQL As String
 
-        ucHECylBore.DisplayUnit = SharedData.RotationUnit
-        ucCylHEMAWP.DisplayUnit = SharedData.ReportFooter
-        ucCylTailRodDiam.DisplayUnit = SharedData.RotationUnit
-        ucCECylBore.DisplayUnit = SharedData.RotationUnit
-        ucCylCEMAWP.DisplayUnit = SharedData.ReportFooter
-        ucRodDiam.DisplayUnit = SharedData.RotationUnit
+        ucHECylBore.DisplayUnit = SharedData.InputLengthUnit
+        ucCylHEMAWP.DisplayUnit = SharedData.InputPressureUnit
+        ucCylTailRodDiam.DisplayUnit = SharedData.InputLengthUnit
+        ucCECylBore.DisplayUnit = SharedData.InputLengthUnit
+        ucCylCEMAWP.DisplayUnit = SharedData.InputPressureUnit
+        ucRodDiam.DisplayUnit = SharedData.InputLengthUnit
 
         ' Set before any control is filled so the rest of the form can tell load-time changes from
         ' user edits.

@@ -22,18 +22,18 @@ Public Class InterstageInputsForm
         gridUnits.Rows.Add(12)
         ' Row order must match gridStgItems. Rows 4 to 7 (Zs, Zd, Gas-K, ratio) take no unit. The
         ' unit shown for each row must be the same one passed to Convert in performUpdate.
-        gridUnits.Item(0, 0).Value = SharedData.ReportFooter
-        gridUnits.Item(0, 1).Value = SharedData.ReportFooter
-        gridUnits.Item(0, 2).Value = SharedData.DefaultUnit
-        gridUnits.Item(0, 3).Value = SharedData.DefaultUnit
+        gridUnits.Item(0, 0).Value = SharedData.InputPressureUnit
+        gridUnits.Item(0, 1).Value = SharedData.InputPressureUnit
+        gridUnits.Item(0, 2).Value = SharedData.InputTemperatureUnit
+        gridUnits.Item(0, 3).Value = SharedData.InputTemperatureUnit
         gridUnits.Item(0, 4).Value = ""
         gridUnits.Item(0, 5).Value = ""
         gridUnits.Item(0, 6).Value = ""
         gridUnits.Item(0, 7).Value = ""
-        gridUnits.Item(0, 8).Value = SharedData.ReportFooter
-        gridUnits.Item(0, 9).Value = SharedData.ReportFooter
-        gridUnits.Item(0, 10).Value = SharedData.FlowUnit
-        gridUnits.Item(0, 11).Value = SharedData.PressureUnit
+        gridUnits.Item(0, 8).Value = SharedData.InputPressureUnit
+        gridUnits.Item(0, 9).Value = SharedData.InputPressureUnit
+        gridUnits.Item(0, 10).Value = SharedData.InputPowerUnit
+        gridUnits.Item(0, 11).Value = SharedData.InputFlowUnit
 
         gridStgItems.Rows.Add(12)
 
@@ -115,17 +115,17 @@ Public Class InterstageInputsForm
 
                 'pressures
                 value = AppInfo.Analysis.PerformanceData.ucPerfFlow.Convert(SharedData.ParseFloatOrZero(.Item(c, 0).Value), _
-                        UnitConversion.UnitTypeEnum.TypePressure, SharedData.ReportFooter, "psiG")
+                        UnitConversion.UnitTypeEnum.TypePressure, SharedData.InputPressureUnit, "psiG")
                 SharedData.KernelControl.ACI_ChangeSuctPressG(value, c, True)
                 value = AppInfo.Analysis.PerformanceData.ucPerfFlow.Convert(SharedData.ParseFloatOrZero(.Item(c, 1).Value), _
-                        UnitConversion.UnitTypeEnum.TypePressure, SharedData.ReportFooter, "psiG")
+                        UnitConversion.UnitTypeEnum.TypePressure, SharedData.InputPressureUnit, "psiG")
                 SharedData.KernelControl.ACI_ChangeDischPressG(value, c, True)
                 'temperatures
                 value = AppInfo.Analysis.PerformanceData.ucPerfFlow.Convert(SharedData.ParseFloatOrZero(.Item(c, 2).Value), _
-                        UnitConversion.UnitTypeEnum.TypeTemperature, SharedData.DefaultUnit, "deg F")
+                        UnitConversion.UnitTypeEnum.TypeTemperature, SharedData.InputTemperatureUnit, "deg F")
                 SharedData.KernelControl.ACI_ChangeSuctTempF(value, c, False)
                 value = AppInfo.Analysis.PerformanceData.ucPerfFlow.Convert(SharedData.ParseFloatOrZero(.Item(c, 3).Value), _
-                        UnitConversion.UnitTypeEnum.TypeTemperature, SharedData.DefaultUnit, "deg F")
+                        UnitConversion.UnitTypeEnum.TypeTemperature, SharedData.InputTemperatureUnit, "deg F")
                 SharedData.KernelControl.ACI_SetStageDataDischTempF(c, value)
                 ' Rankine equals Fahrenheit plus 459.67, so 100 deg F is stored as 559.67 R.
                 SharedData.KernelControl.ACI_SetStageDataDischTempR(c, value + 459.67F)
@@ -147,17 +147,17 @@ Public Class InterstageInputsForm
                 ' 100 psiG.
                 value = SharedData.KernelControl.StageInfo(c, 26) - _
                         SharedData.KernelControl.AtmPress
-                value = AppInfo.Analysis.PerformanceData.ucPerfFlow.Convert(value, UnitConversion.UnitTypeEnum.TypePressure, "psiG", SharedData.ReportFooter)
+                value = AppInfo.Analysis.PerformanceData.ucPerfFlow.Convert(value, UnitConversion.UnitTypeEnum.TypePressure, "psiG", SharedData.InputPressureUnit)
                 .Item(c, 8).Value = Format(value, "######0.00")
                 value = SharedData.KernelControl.StageInfo(c, 22) - _
                         SharedData.KernelControl.AtmPress
-                value = AppInfo.Analysis.PerformanceData.ucPerfFlow.Convert(value, UnitConversion.UnitTypeEnum.TypePressure, "psiG", SharedData.ReportFooter)
+                value = AppInfo.Analysis.PerformanceData.ucPerfFlow.Convert(value, UnitConversion.UnitTypeEnum.TypePressure, "psiG", SharedData.InputPressureUnit)
                 .Item(c, 9).Value = Format(value, "######0.00")
                 value = SharedData.KernelControl.ACI_BHPPerCompressor(c)
-                value = AppInfo.Analysis.PerformanceData.ucPerfFlow.Convert(value, UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.FlowUnit)
+                value = AppInfo.Analysis.PerformanceData.ucPerfFlow.Convert(value, UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.InputPowerUnit)
                 .Item(c, 10).Value = Format(value, "######0.00")
                 value = SharedData.KernelControl.ACI_CompressorFlow(c)
-                value = AppInfo.Analysis.PerformanceData.ucPerfFlow.Convert(value, UnitConversion.UnitTypeEnum.TypeFlowRate, "MMscfd", SharedData.PressureUnit)
+                value = AppInfo.Analysis.PerformanceData.ucPerfFlow.Convert(value, UnitConversion.UnitTypeEnum.TypeFlowRate, "MMscfd", SharedData.InputFlowUnit)
                 .Item(c, 11).Value = Format(value, "######0.00")
             Next c
         End With

@@ -163,10 +163,10 @@ Partial Public Class MainForm
             startpos = 0
         End If
 
-        ' Flow is converted from MMscfd into the unit in GroupLabel and shown with two decimals,
+        ' Flow is converted from MMscfd into the unit in ReportFlowUnit and shown with two decimals,
         ' e.g. 12.345 gives "12.35" and 0.5 gives "0.50".
-        temp_string = Format(ucPerfFlow.Convert(ucPerfFlow.ReturnValue, UnitConversion.UnitTypeEnum.TypeFlowRate, "MMscfd", SharedData.GroupLabel), "########0.00")
-        temp_string = temp_string + " " + SharedData.GroupLabel
+        temp_string = Format(ucPerfFlow.Convert(ucPerfFlow.ReturnValue, UnitConversion.UnitTypeEnum.TypeFlowRate, "MMscfd", SharedData.ReportFlowUnit), "########0.00")
+        temp_string = temp_string + " " + SharedData.ReportFlowUnit
         ' A ³ or ² in the unit label becomes an RTF superscript group, e.g. "m³/d" becomes
         ' "m\super 3 \nosupersub/d". Only one is converted: if the label holds ³, any ² in it is
         ' left as is.
@@ -192,8 +192,8 @@ Partial Public Class MainForm
         ' [ACFM].
         flowedit = startpos
 
-        ' Power is converted from HP into the unit in HeaderLabel and shown with one decimal.
-        temp_string = Format(ucPerfFlow.Convert(ucPerfLoad.ReturnValue, UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.HeaderLabel), "########0.0") + " " + SharedData.HeaderLabel
+        ' Power is converted from HP into the unit in ReportPowerUnit and shown with one decimal.
+        temp_string = Format(ucPerfFlow.Convert(ucPerfLoad.ReturnValue, UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.ReportPowerUnit), "########0.0") + " " + SharedData.ReportPowerUnit
         keyword = "[LOAD]"
         startpos = filepath.IndexOf(keyword, startpos)
         If startpos > 0 Then
@@ -214,7 +214,7 @@ Partial Public Class MainForm
             startpos = 0
         End If
 
-        temp_string = Format(ucPerfFlow.Convert(ucDriverAuxLoad.ReturnValue, UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.HeaderLabel), "########0.0") + " " + SharedData.HeaderLabel
+        temp_string = Format(ucPerfFlow.Convert(ucDriverAuxLoad.ReturnValue, UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.ReportPowerUnit), "########0.0") + " " + SharedData.ReportPowerUnit
         keyword = "[AUXLOAD]"
         startpos = filepath.IndexOf(keyword, startpos)
         If startpos > 0 Then
@@ -265,8 +265,8 @@ Partial Public Class MainForm
             startpos = 0
         End If
 
-        ' MaxLoad from the frame row is converted as power from HP into HeaderLabel's unit.
-        temp_string = Format(ucPerfFlow.Convert(CSng(ds.Tables("Results").Rows(0).Item(1)), UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.HeaderLabel), "######0.0") + " " + SharedData.HeaderLabel
+        ' MaxLoad from the frame row is converted as power from HP into ReportPowerUnit's unit.
+        temp_string = Format(ucPerfFlow.Convert(CSng(ds.Tables("Results").Rows(0).Item(1)), UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.ReportPowerUnit), "######0.0") + " " + SharedData.ReportPowerUnit
         keyword = "[RLOAD]"
         ' Searched from the position saved at [FLOW], not from startpos; [STROKE] and the tokens
         ' after it continue from [RLOAD].
@@ -282,7 +282,7 @@ Partial Public Class MainForm
         flowedit = startpos
 
         ' stroke
-        temp_string = Format(ucPerfFlow.Convert(SharedData.GetStroke(), UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.FooterLabel), "######0.00") + " " + SharedData.FooterLabel
+        temp_string = Format(ucPerfFlow.Convert(SharedData.GetStroke(), UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.ReportLengthUnit), "######0.00") + " " + SharedData.ReportLengthUnit
         keyword = "[STROKE]"
         startpos = filepath.IndexOf(keyword, startpos)
         If startpos > 0 Then
@@ -304,7 +304,7 @@ Partial Public Class MainForm
         End If
 
         ' rod diameter
-        temp_string = Format(ucPerfFlow.Convert(SharedData.GetRodDiameter(), UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.FooterLabel), "######0.000") + " " + SharedData.FooterLabel
+        temp_string = Format(ucPerfFlow.Convert(SharedData.GetRodDiameter(), UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.ReportLengthUnit), "######0.000") + " " + SharedData.ReportLengthUnit
         keyword = "[RODDIAM]"
         startpos = filepath.IndexOf(keyword, startpos)
         If startpos > 0 Then
@@ -315,8 +315,8 @@ Partial Public Class MainForm
         End If
 
         ' rod load compressive
-        temp_string = Format(ucPerfFlow.Convert(CSng(ds.Tables("Results").Rows(0).Item(5)), UnitConversion.UnitTypeEnum.TypeForce, "lbf", SharedData.NoteText), "######0.00") + " " + SharedData.NoteText
-        ' The rod loads are converted from lbf into NoteText's unit with two decimals.
+        temp_string = Format(ucPerfFlow.Convert(CSng(ds.Tables("Results").Rows(0).Item(5)), UnitConversion.UnitTypeEnum.TypeForce, "lbf", SharedData.ReportForceUnit), "######0.00") + " " + SharedData.ReportForceUnit
+        ' The rod loads are converted from lbf into ReportForceUnit's unit with two decimals.
         keyword = "[RLCOMP]"
         startpos = filepath.IndexOf(keyword, startpos)
         If startpos > 0 Then
@@ -327,7 +327,7 @@ Partial Public Class MainForm
         End If
 
         ' rod load tension
-        temp_string = Format(ucPerfFlow.Convert(CSng(ds.Tables("Results").Rows(0).Item(6)), UnitConversion.UnitTypeEnum.TypeForce, "lbf", SharedData.NoteText), "######0.00") + " " + SharedData.NoteText
+        temp_string = Format(ucPerfFlow.Convert(CSng(ds.Tables("Results").Rows(0).Item(6)), UnitConversion.UnitTypeEnum.TypeForce, "lbf", SharedData.ReportForceUnit), "######0.00") + " " + SharedData.ReportForceUnit
         keyword = "[RLTENS]"
         startpos = filepath.IndexOf(keyword, startpos)
         If startpos > 0 Then
@@ -338,7 +338,7 @@ Partial Public Class MainForm
         End If
 
         'Total RL
-        temp_string = Format(ucPerfFlow.Convert(CSng(ds.Tables("Results").Rows(0).Item(7)), UnitConversion.UnitTypeEnum.TypeForce, "lbf", SharedData.NoteText), "######0.00") + " " + SharedData.NoteText
+        temp_string = Format(ucPerfFlow.Convert(CSng(ds.Tables("Results").Rows(0).Item(7)), UnitConversion.UnitTypeEnum.TypeForce, "lbf", SharedData.ReportForceUnit), "######0.00") + " " + SharedData.ReportForceUnit
         keyword = "[RLTOTAL]"
         startpos = filepath.IndexOf(keyword, startpos)
         If startpos > 0 Then
@@ -468,7 +468,7 @@ Partial Public Class MainForm
                 End If
 
                 ' horsepower
-                temp_string = Format(ucPerfFlow.Convert(.ValveTiming, UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.HeaderLabel), "########0.0") + " " + SharedData.HeaderLabel
+                temp_string = Format(ucPerfFlow.Convert(.ValveTiming, UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.ReportPowerUnit), "########0.0") + " " + SharedData.ReportPowerUnit
                 ' .ValveTiming is shown as power converted from HP; .PortArea is shown below as
                 ' the speed, unconverted.
                 keyword = "[DRLOAD]"
@@ -492,7 +492,7 @@ Partial Public Class MainForm
                 End If
 
                 ' max power
-                temp_string = Format(ucPerfFlow.Convert(ucPerfMaxLoad.ReturnValue, UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.HeaderLabel), "#####0.0") + " " + SharedData.HeaderLabel
+                temp_string = Format(ucPerfFlow.Convert(ucPerfMaxLoad.ReturnValue, UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.ReportPowerUnit), "#####0.0") + " " + SharedData.ReportPowerUnit
                 keyword = "[MAXPOWER]"
                 startpos = filepath.IndexOf(keyword, startpos)
                 If startpos > 0 Then
@@ -536,7 +536,7 @@ Partial Public Class MainForm
         flowedit = startpos
 
         ' atmospheric pressure
-        temp_string = Format(ucPerfFlow.Convert(ucAtmPress.ReturnValue, UnitConversion.UnitTypeEnum.TypeAbsPressure, "psiA", SharedData.EnergyUnit), "#####0.00") + " " + SharedData.EnergyUnit
+        temp_string = Format(ucPerfFlow.Convert(ucAtmPress.ReturnValue, UnitConversion.UnitTypeEnum.TypeAbsPressure, "psiA", SharedData.ReportAbsPressureUnit), "#####0.00") + " " + SharedData.ReportAbsPressureUnit
         keyword = "[ATMPRESS]"
         startpos = filepath.IndexOf(keyword, startpos)
         If startpos > 0 Then
@@ -547,7 +547,7 @@ Partial Public Class MainForm
         End If
 
         ' ambient temperature
-        temp_string = Format(ucPerfFlow.Convert(ucAmbientTemp.ReturnValue, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", SharedData.ShortLabel), "#####0.00") + " " + SharedData.ShortLabel
+        temp_string = Format(ucPerfFlow.Convert(ucAmbientTemp.ReturnValue, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", SharedData.ReportTemperatureUnit), "#####0.00") + " " + SharedData.ReportTemperatureUnit
         If temp_string.Contains("°") Then
             temp_string = temp_string.Replace("°", "\super \u176 \nosupersub")
         End If
@@ -574,7 +574,7 @@ Partial Public Class MainForm
         End If
 
         ' base temperature
-        temp_string = Format(ucPerfFlow.Convert(ucTempBase.ReturnValue, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", SharedData.ShortLabel), "#####0.00") + " " + SharedData.ShortLabel
+        temp_string = Format(ucPerfFlow.Convert(ucTempBase.ReturnValue, UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", SharedData.ReportTemperatureUnit), "#####0.00") + " " + SharedData.ReportTemperatureUnit
         If temp_string.Contains("°") Then
             temp_string = temp_string.Replace("°", "\super \u176 \nosupersub")
         End If
@@ -588,7 +588,7 @@ Partial Public Class MainForm
         End If
 
         ' base pressure
-        temp_string = Format(ucPerfFlow.Convert(ucPressBase.ReturnValue, UnitConversion.UnitTypeEnum.TypeAbsPressure, "psiA", SharedData.EnergyUnit), "#####0.00") + " " + SharedData.EnergyUnit
+        temp_string = Format(ucPerfFlow.Convert(ucPressBase.ReturnValue, UnitConversion.UnitTypeEnum.TypeAbsPressure, "psiA", SharedData.ReportAbsPressureUnit), "#####0.00") + " " + SharedData.ReportAbsPressureUnit
         keyword = "[PBASE]"
         startpos = filepath.IndexOf(keyword, startpos)
         If startpos > 0 Then
@@ -660,7 +660,7 @@ Partial Public Class MainForm
         linkstrpos = startpos
         ' Unit tokens are filled with Replace, so every occurrence is changed wherever it lies,
         ' independent of the search position.
-        temp_string = SharedData.GroupLabel
+        temp_string = SharedData.ReportFlowUnit
         If (temp_string.Contains("³") Or temp_string.Contains("²")) Then
             indx = temp_string.IndexOf("³")
             If indx <> -1 Then
@@ -672,11 +672,11 @@ Partial Public Class MainForm
         keyword = "[uFLOW]"
         filepath = filepath.Replace(keyword, temp_string)
 
-        temp_string = SharedData.HeaderLabel
+        temp_string = SharedData.ReportPowerUnit
         keyword = "[uLOAD]"
         filepath = filepath.Replace(keyword, temp_string)
 
-        temp_string = SharedData.FuelUnit
+        temp_string = SharedData.ReportPressureUnit
         If (temp_string.Contains("³") Or temp_string.Contains("²")) Then
             indx = temp_string.IndexOf("³")
             If indx <> -1 Then
@@ -688,22 +688,22 @@ Partial Public Class MainForm
         keyword = "[uPRESS]"
         filepath = filepath.Replace(keyword, temp_string)
 
-        temp_string = SharedData.ShortLabel
+        temp_string = SharedData.ReportTemperatureUnit
         If temp_string.Contains("°") Then
             temp_string = temp_string.Replace("°", "\super \u176 \nosupersub")
         End If
         keyword = "[uTEMP]"
         filepath = filepath.Replace(keyword, temp_string)
 
-        ' While _isDirty is set, the force unit token shows "%" instead of NoteText.
+        ' While _isDirty is set, the force unit token shows "%" instead of ReportForceUnit.
         If _isDirty Then
             temp_string = "%"
         Else
-            temp_string = SharedData.NoteText
+            temp_string = SharedData.ReportForceUnit
         End If
         keyword = "[uFORCE]"
         filepath = filepath.Replace(keyword, temp_string)
-        temp_string = SharedData.FooterLabel
+        temp_string = SharedData.ReportLengthUnit
         keyword = "[uLEN]"
         filepath = filepath.Replace(keyword, temp_string)
 

@@ -167,7 +167,7 @@ Partial Public Class MainForm
                 adapter.Fill(mDataSet, "Results")
                 'Display Results
                 toShow = Format(ucPerfFlow.Convert(SharedData.GetBore(throwNum, cylinderId),
-                                            UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.FooterLabel), "#####0.000")
+                                            UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.ReportLengthUnit), "#####0.000")
 
                 token = "[" & label & "BORE]"
                 position = template.IndexOf(token, startIndex)
@@ -300,12 +300,12 @@ Partial Public Class MainForm
                 End If
 
                 ' Converted to the same unit as MAWP so FormatAgainstMinimum compares like units.
-                value = CSng(ucPerfFlow.Convert(value, UnitConversion.UnitTypeEnum.TypePressure, "psig", SharedData.FuelUnit))
+                value = CSng(ucPerfFlow.Convert(value, UnitConversion.UnitTypeEnum.TypePressure, "psig", SharedData.ReportPressureUnit))
 
                 ' The MAWP is formatted to two decimals, then checked against the converted kernel
                 ' value.
                 toShow = FormatAgainstMinimum(Format(ucPerfFlow.Convert(CSng(SharedData.GetMawp(throwNum, cylinderId)),
-                                            UnitConversion.UnitTypeEnum.TypePressure, "psig", SharedData.FuelUnit), "#######0.00"), value)
+                                            UnitConversion.UnitTypeEnum.TypePressure, "psig", SharedData.ReportPressureUnit), "#######0.00"), value)
 
                 token = "[" & label & "MAWP]"
                 position = template.IndexOf(token, startIndex)
@@ -317,7 +317,7 @@ Partial Public Class MainForm
                 End If
 
                 toShow = Format(ucPerfFlow.Convert(CSng(mDataSet.Tables("Results").Rows(0).Item(2)), UnitConversion.UnitTypeEnum.TypePressure,
-                                                                              "psig", SharedData.FuelUnit),
+                                                                              "psig", SharedData.ReportPressureUnit),
                                                         "########0.00")
                 token = "[" & label & "RDP]"
                 position = template.IndexOf(token, startIndex)
@@ -336,24 +336,24 @@ Partial Public Class MainForm
                 ' Rounded to one decimal like the displayed temperatures, then used as the limit
                 ' for the second temperature below.
                 value = CSng(Format(ucPerfFlow.Convert(value, UnitConversion.UnitTypeEnum.TypeTemperature,
-                                                        "deg F", SharedData.ShortLabel),
+                                                        "deg F", SharedData.ReportTemperatureUnit),
                                            "######0.0"))
                 If endIndex = 0 Then
 
                     ' The check is case-insensitive. An "N/A" cell shows the kernel temperature
                     ' followed by "/n/a" with no limit check. Otherwise the grid value is
-                    ' converted from SharedData.DefaultUnit and checked against value.
+                    ' converted from SharedData.InputTemperatureUnit and checked against value.
                     If gridCylPerf(6, rowIndex).Value.ToString.ToUpper = "N/A" Then
                         toShow =
                         Format(ucPerfFlow.Convert(CSng(KERNEL_Input.HECylinderInfo(heCylinderNum, 3)), UnitConversion.UnitTypeEnum.TypeTemperature,
-                                                        "deg F", SharedData.ShortLabel),
+                                                        "deg F", SharedData.ReportTemperatureUnit),
                                "#####0.0") & "/n/a"
                     Else
                         toShow =
                         Format(ucPerfFlow.Convert(CSng(KERNEL_Input.HECylinderInfo(heCylinderNum, 3)), UnitConversion.UnitTypeEnum.TypeTemperature,
-                                                      "deg F", SharedData.ShortLabel),
+                                                      "deg F", SharedData.ReportTemperatureUnit),
                                "#####0.0") & "/" & FormatAgainstLimit(Format(ucPerfFlow.Convert(
-                        SharedData.ParseFloatOrZero(CStr(gridCylPerf(6, rowIndex).Value)), UnitConversion.UnitTypeEnum.TypeTemperature, SharedData.DefaultUnit, SharedData.ShortLabel),
+                        SharedData.ParseFloatOrZero(CStr(gridCylPerf(6, rowIndex).Value)), UnitConversion.UnitTypeEnum.TypeTemperature, SharedData.InputTemperatureUnit, SharedData.ReportTemperatureUnit),
                                "#####0.0"), value)
                     End If
                 Else
@@ -361,14 +361,14 @@ Partial Public Class MainForm
                     If gridCylPerf(6, rowIndex).Value.ToString.ToUpper = "N/A" Then
                         toShow =
                         Format(ucPerfFlow.Convert(CSng(KERNEL_Input.CECylinderInfo(ceCylinderNum, 3)), UnitConversion.UnitTypeEnum.TypeTemperature,
-                                                        "deg F", SharedData.ShortLabel),
+                                                        "deg F", SharedData.ReportTemperatureUnit),
                                "#####0.0") & "/n/a"
                     Else
                         toShow =
                         Format(ucPerfFlow.Convert(CSng(KERNEL_Input.CECylinderInfo(ceCylinderNum, 3)), UnitConversion.UnitTypeEnum.TypeTemperature,
-                                                      "deg F", SharedData.ShortLabel),
+                                                      "deg F", SharedData.ReportTemperatureUnit),
                                "#####0.0") & "/" & FormatAgainstLimit(Format(ucPerfFlow.Convert(
-                        SharedData.ParseFloatOrZero(CStr(gridCylPerf(6, rowIndex).Value)), UnitConversion.UnitTypeEnum.TypeTemperature, SharedData.DefaultUnit, SharedData.ShortLabel),
+                        SharedData.ParseFloatOrZero(CStr(gridCylPerf(6, rowIndex).Value)), UnitConversion.UnitTypeEnum.TypeTemperature, SharedData.InputTemperatureUnit, SharedData.ReportTemperatureUnit),
                                "#####0.0"), value)
                     End If
                 End If
@@ -514,7 +514,7 @@ Partial Public Class MainForm
                     adapter.Fill(mDataSet, "Results")
                     ' Unlike the other fields, the rod diameter is converted but not formatted.
                     toShow = CStr(ucPerfFlow.Convert(SharedData.GetRodDiameter(),
-                                            UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.FooterLabel))
+                                            UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.ReportLengthUnit))
                     token = "[" & label & "ROD]"
                     position = template.IndexOf(token, startIndex)
                     If position > 0 Then
@@ -530,7 +530,7 @@ Partial Public Class MainForm
                         value = vvcpControl.ReturnValue
                         toShow = Format(ucPerfFlow.Convert(value,
                                                                           UnitConversion.UnitTypeEnum.TypeDistance,
-                                                                          "in", SharedData.FooterLabel),
+                                                                          "in", SharedData.ReportLengthUnit),
                                                                 "###0.00")
 
 
@@ -601,7 +601,7 @@ Partial Public Class MainForm
                 ' The limit is rounded to one decimal through Format and CSng, so it is compared
                 ' at the precision that is displayed.
                 value = CSng(Format(ucPerfFlow.Convert(CSng(SharedData.KernelControl.ThrowInfo(throwNum, 15)),
-                                                        UnitConversion.UnitTypeEnum.TypeForce, "lbf", SharedData.NoteText), "########0.0"))
+                                                        UnitConversion.UnitTypeEnum.TypeForce, "lbf", SharedData.ReportForceUnit), "########0.0"))
             End If
 
             If _isDirty Then
@@ -609,13 +609,13 @@ Partial Public Class MainForm
             Else
                 ' Keeps the text before the unit, dropping the unit and the one character before
                 ' it. With "12345.6 " followed by the unit, IndexOf is 8 and Substring(0, 7) gives
-                ' "12345.6". The cell must contain SharedData.SpeedUnit at index 1 or later.
+                ' "12345.6". The cell must contain SharedData.InputForceUnit at index 1 or later.
                 label =
                 CStr(gridThrowsPerf(throwNum, 2).Value).
-                Substring(0, CStr(gridThrowsPerf(throwNum, 2).Value).IndexOf(SharedData.SpeedUnit) - 1)
+                Substring(0, CStr(gridThrowsPerf(throwNum, 2).Value).IndexOf(SharedData.InputForceUnit) - 1)
                 label =
                     Format(ucPerfFlow.Convert(SharedData.ParseFloatOrZero(label), UnitConversion.UnitTypeEnum.TypeForce,
-                                                        SharedData.SpeedUnit, SharedData.NoteText),
+                                                        SharedData.InputForceUnit, SharedData.ReportForceUnit),
                            "##########0.0")
             End If
             toShow = FormatAgainstLimit(label, value)
@@ -632,17 +632,17 @@ Partial Public Class MainForm
                 value = SharedData.Project.FrameSpec.Offsets(2)
             Else
                 value = CSng(Format(ucPerfFlow.Convert(CSng(SharedData.KernelControl.ThrowInfo(throwNum, 16)),
-                                                        UnitConversion.UnitTypeEnum.TypeForce, "lbf", SharedData.NoteText), "########0.0"))
+                                                        UnitConversion.UnitTypeEnum.TypeForce, "lbf", SharedData.ReportForceUnit), "########0.0"))
             End If
             If _isDirty Then
                 label = CStr(gridThrowsPerf(throwNum, 3).Value)
             Else
                 label =
                     CStr(gridThrowsPerf(throwNum, 3).Value).
-                    Substring(0, CStr(gridThrowsPerf(throwNum, 3).Value).IndexOf(SharedData.SpeedUnit) - 1)
+                    Substring(0, CStr(gridThrowsPerf(throwNum, 3).Value).IndexOf(SharedData.InputForceUnit) - 1)
                 label =
                     Format(ucPerfFlow.Convert(SharedData.ParseFloatOrZero(label), UnitConversion.UnitTypeEnum.TypeForce,
-                                                        SharedData.SpeedUnit, SharedData.NoteText),
+                                                        SharedData.InputForceUnit, SharedData.ReportForceUnit),
                            "##########0.0")
             End If
             toShow = FormatAgainstLimit(label, value)
@@ -691,10 +691,10 @@ Partial Public Class MainForm
         Next cylinderIndex
 
         ' label is reused to hold the formatted throw power.
-        label = Format(ucPerfFlow.Convert(value, UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.HeaderLabel), ucPerfLoad.FormatNumber)
+        label = Format(ucPerfFlow.Convert(value, UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.ReportPowerUnit), ucPerfLoad.FormatNumber)
         value =
             CSng(ucPerfFlow.Convert(CSng(KERNEL_Input.ACI_FrameBHPLimitPerThrow()),
-                               UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.HeaderLabel))
+                               UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.ReportPowerUnit))
         If isBlank Then
 
             toShow = ""

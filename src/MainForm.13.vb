@@ -32,8 +32,8 @@ Partial Public Class MainForm
 
         'if there's no provided value (top-level call to this)
         If one_stage_flowrate_mmscfd = -1 Then
-            sInput = InputBx.Display("Enter desired flow (" & SharedData.PressureUnit & ").", "Northwind Compression", SharedData.Translations.GetString("sOk"), CStr(0), Nothing, Nothing, False) 'capture input
-            dDesiredFlow_1stage = CSng(ucPerfFlow.Convert(SharedData.ParseFloatOrZero(sInput), UnitConversion.UnitTypeEnum.TypeFlowRate, SharedData.PressureUnit, "MMscfd"))
+            sInput = InputBx.Display("Enter desired flow (" & SharedData.InputFlowUnit & ").", "Northwind Compression", SharedData.Translations.GetString("sOk"), CStr(0), Nothing, Nothing, False) 'capture input
+            dDesiredFlow_1stage = CSng(ucPerfFlow.Convert(SharedData.ParseFloatOrZero(sInput), UnitConversion.UnitTypeEnum.TypeFlowRate, SharedData.InputFlowUnit, "MMscfd"))
             ' A blank or unparsable entry converts to 0, and both are treated as a cancelled
             ' prompt before any state is changed.
             If Trim(sInput) = "" Or dDesiredFlow_1stage = 0 Then
@@ -226,8 +226,8 @@ Partial Public Class MainForm
 
         If Not Unattended Then
             'capture input
-            Dim dTempVar As String = InputBx.Display("Enter desired Flow Rate (" & SharedData.PressureUnit & ").", "Northwind Compression", SharedData.Translations.GetString("sOk"), "0", Nothing, Nothing, False)
-            fldesired = CDbl(ucPerfFlow.Convert(SharedData.ParseFloatOrZero(dTempVar), UnitConversion.UnitTypeEnum.TypeFlowRate, SharedData.PressureUnit, "MMscfd"))
+            Dim dTempVar As String = InputBx.Display("Enter desired Flow Rate (" & SharedData.InputFlowUnit & ").", "Northwind Compression", SharedData.Translations.GetString("sOk"), "0", Nothing, Nothing, False)
+            fldesired = CDbl(ucPerfFlow.Convert(SharedData.ParseFloatOrZero(dTempVar), UnitConversion.UnitTypeEnum.TypeFlowRate, SharedData.InputFlowUnit, "MMscfd"))
             'cancelled the form
             If Trim(dTempVar) = "" Or fldesired = 0 Then
                 Return 0

@@ -69,62 +69,62 @@ Partial Public Class MainForm
                         ' Each shared unit value is copied from the control after assignment, not
                         ' from the raw string. The torque units have no shared copy.
                         ucLoadUnits1.DisplayUnit = reader.ReadString
-                        SharedData.FlowUnit = ucLoadUnits1.DisplayUnit
+                        SharedData.InputPowerUnit = ucLoadUnits1.DisplayUnit
                         ucLoadUnits2.DisplayUnit = reader.ReadString
-                        SharedData.HeaderLabel = ucLoadUnits2.DisplayUnit
+                        SharedData.ReportPowerUnit = ucLoadUnits2.DisplayUnit
                         ucFlowUnits1.DisplayUnit = reader.ReadString
-                        SharedData.PressureUnit = ucFlowUnits1.DisplayUnit
+                        SharedData.InputFlowUnit = ucFlowUnits1.DisplayUnit
                         ucFlowUnits2.DisplayUnit = reader.ReadString
-                        SharedData.GroupLabel = ucFlowUnits2.DisplayUnit
+                        SharedData.ReportFlowUnit = ucFlowUnits2.DisplayUnit
                         ucPressureUnits1.DisplayUnit = reader.ReadString
-                        SharedData.ReportFooter = ucPressureUnits1.DisplayUnit
+                        SharedData.InputPressureUnit = ucPressureUnits1.DisplayUnit
                         ucPressureUnits2.DisplayUnit = reader.ReadString
-                        SharedData.FuelUnit = ucPressureUnits2.DisplayUnit
+                        SharedData.ReportPressureUnit = ucPressureUnits2.DisplayUnit
                         ucTemperatureUnits1.DisplayUnit = reader.ReadString
-                        SharedData.DefaultUnit = ucTemperatureUnits1.DisplayUnit
+                        SharedData.InputTemperatureUnit = ucTemperatureUnits1.DisplayUnit
                         ucTemperatureUnits2.DisplayUnit = reader.ReadString
-                        SharedData.ShortLabel = ucTemperatureUnits2.DisplayUnit
+                        SharedData.ReportTemperatureUnit = ucTemperatureUnits2.DisplayUnit
                         ucTorqueUnits1.DisplayUnit = reader.ReadString
                         ucTorqueUnits2.DisplayUnit = reader.ReadString
 
                         ucForceUnits1.DisplayUnit = reader.ReadString
-                        SharedData.SpeedUnit = ucForceUnits1.DisplayUnit
+                        SharedData.InputForceUnit = ucForceUnits1.DisplayUnit
                         ucForceUnits2.DisplayUnit = reader.ReadString
-                        SharedData.NoteText = ucForceUnits2.DisplayUnit
+                        SharedData.ReportForceUnit = ucForceUnits2.DisplayUnit
                         ucLengthUnits1.DisplayUnit = reader.ReadString
-                        SharedData.RotationUnit = ucLengthUnits1.DisplayUnit
+                        SharedData.InputLengthUnit = ucLengthUnits1.DisplayUnit
                         ucLengthUnits2.DisplayUnit = reader.ReadString
-                        SharedData.FooterLabel = ucLengthUnits2.DisplayUnit
+                        SharedData.ReportLengthUnit = ucLengthUnits2.DisplayUnit
 
                         ' Set unit variables
                         ' Base pressure unit
-                        Select Case SharedData.ReportFooter.ToUpper
+                        Select Case SharedData.InputPressureUnit.ToUpper
                             Case "PSIG", "PSIA", "INH2OG", "INH2OA", "INHGG", "INHGA", "OZ/IN²G", "OZ/IN²A"
-                                SharedData.ReportHeader = "psiA"
+                                SharedData.InputAbsPressureUnit = "psiA"
 
                             Case "KPAG", "KPA", "MMHGG", "MMHGA", "CMHGG", "CMHGA"
-                                SharedData.ReportHeader = "KPaA"
+                                SharedData.InputAbsPressureUnit = "KPaA"
 
                             Case "BARG", "BAR", "BARA"
-                                SharedData.ReportHeader = "barA"
+                                SharedData.InputAbsPressureUnit = "barA"
 
                             Case Else
-                                SharedData.ReportHeader = "KPaA"
+                                SharedData.InputAbsPressureUnit = "KPaA"
 
                         End Select
                         ' Override pressure unit
-                        Select Case SharedData.FuelUnit.ToUpper
+                        Select Case SharedData.ReportPressureUnit.ToUpper
                             Case "PSIG", "PSIA", "INH2OG", "INH2OA", "INHGG", "INHGA", "OZ/IN²G", "OZ/IN²A"
-                                SharedData.EnergyUnit = "psiA"
+                                SharedData.ReportAbsPressureUnit = "psiA"
 
                             Case "KPAG", "KPA", "MMHGG", "MMHGA", "CMHGG", "CMHGA"
-                                SharedData.EnergyUnit = "KPaA"
+                                SharedData.ReportAbsPressureUnit = "KPaA"
 
                             Case "BARG", "BAR", "BARA"
-                                SharedData.EnergyUnit = "barA"
+                                SharedData.ReportAbsPressureUnit = "barA"
 
                             Case Else
-                                SharedData.EnergyUnit = "KPaA"
+                                SharedData.ReportAbsPressureUnit = "KPaA"
 
                         End Select
 

@@ -26,16 +26,16 @@ Partial Public Class MainForm
 
                 End If
 
-                Me.ToolTip1.SetToolTip(Me.txtDriver, "Driver's Rated Load (no Derates applied) is: " & Format(ucPerfFlow.Convert(SharedData.Project.CurrentDriver.ValveTiming, UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.FlowUnit), "####0.0") & " " & SharedData.FlowUnit)
+                Me.ToolTip1.SetToolTip(Me.txtDriver, "Driver's Rated Load (no Derates applied) is: " & Format(ucPerfFlow.Convert(SharedData.Project.CurrentDriver.ValveTiming, UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.InputPowerUnit), "####0.0") & " " & SharedData.InputPowerUnit)
                 Me.txtDriver.Text += vbCrLf & "Driver Rating: " & vbCrLf
                 ' Derate is a percentage of rated power: 1000 HP with a 10% derate gives 1000 * (1
                 ' - 10/100) = 900 HP before unit conversion.
                 InputPower = SharedData.Project.CurrentDriver.ValveTiming * (1 - ucDriverDerate.ReturnValue / 100)
                 If InputPower < 0 Then InputPower = 0    ' added to handle a -100% Driver derate.
 
-                InputPower = ucPerfFlow.Convert(InputPower, UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.FlowUnit)
+                InputPower = ucPerfFlow.Convert(InputPower, UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.InputPowerUnit)
 
-                Me.txtDriver.Text += Format(InputPower, "####0") & " " & SharedData.FlowUnit & " @ " & Format(SharedData.Project.CurrentDriver.PortArea, "") & " rpm"
+                Me.txtDriver.Text += Format(InputPower, "####0") & " " & SharedData.InputPowerUnit & " @ " & Format(SharedData.Project.CurrentDriver.PortArea, "") & " rpm"
 
 
             End If
@@ -71,16 +71,16 @@ Partial Public Class MainForm
             ' what the rest of the form uses.
             SharedData.Project.FrameSpec.NumThrows = SharedData.KernelControl.NumberOfThrows
             RetStr = ds.Tables("Results").Rows(0).Item(1) & vbCrLf
-            RetStr += "Stroke=" & Format(ucPerfFlow.Convert(SharedData.GetStroke, UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.RotationUnit), "######0.000") & " " & SharedData.RotationUnit & vbCrLf
-            RetStr += "Rod Diam=" & Format(ucPerfFlow.Convert(SharedData.GetRodDiameter, UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.RotationUnit), "######0.000") & " " & SharedData.RotationUnit & vbCrLf
-            RetStr += "Max Rated Load=" & Format(ucPerfFlow.Convert(ds.Tables("Results").Rows(0).Item(4), UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.FlowUnit), "######0.00") & " " & SharedData.FlowUnit & vbCrLf
-            RetStr += "Frame Friction= " & Format(ucPerfFlow.Convert(ds.Tables("Results").Rows(0).Item(9), UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.FlowUnit), "######0.00") & " " & SharedData.FlowUnit & vbCrLf
+            RetStr += "Stroke=" & Format(ucPerfFlow.Convert(SharedData.GetStroke, UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.InputLengthUnit), "######0.000") & " " & SharedData.InputLengthUnit & vbCrLf
+            RetStr += "Rod Diam=" & Format(ucPerfFlow.Convert(SharedData.GetRodDiameter, UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.InputLengthUnit), "######0.000") & " " & SharedData.InputLengthUnit & vbCrLf
+            RetStr += "Max Rated Load=" & Format(ucPerfFlow.Convert(ds.Tables("Results").Rows(0).Item(4), UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.InputPowerUnit), "######0.00") & " " & SharedData.InputPowerUnit & vbCrLf
+            RetStr += "Frame Friction= " & Format(ucPerfFlow.Convert(ds.Tables("Results").Rows(0).Item(9), UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.InputPowerUnit), "######0.00") & " " & SharedData.InputPowerUnit & vbCrLf
             RetStr += "Max Speed=" & CStr(SharedData.GetMaxSpeed) & " rpm" & vbCrLf
 
-            ' Rod load forces are stored in LBF and shown in SharedData.SpeedUnit.
-            RetStr += "Compression= " & Format(ucPerfFlow.Convert(ds.Tables("Results").Rows(0).Item(6), UnitConversion.UnitTypeEnum.TypeForce, "LBF", SharedData.SpeedUnit), "######0.00") & " " & SharedData.SpeedUnit & vbCrLf
-            RetStr += "Tension= " & Format(ucPerfFlow.Convert(ds.Tables("Results").Rows(0).Item(7), UnitConversion.UnitTypeEnum.TypeForce, "LBF", SharedData.SpeedUnit), "######0.00") & " " & SharedData.SpeedUnit & vbCrLf
-            RetStr += "Total= " & Format(ucPerfFlow.Convert(ds.Tables("Results").Rows(0).Item(8), UnitConversion.UnitTypeEnum.TypeForce, "LBF", SharedData.SpeedUnit), "######0.00") & " " & SharedData.SpeedUnit & vbCrLf
+            ' Rod load forces are stored in LBF and shown in SharedData.InputForceUnit.
+            RetStr += "Compression= " & Format(ucPerfFlow.Convert(ds.Tables("Results").Rows(0).Item(6), UnitConversion.UnitTypeEnum.TypeForce, "LBF", SharedData.InputForceUnit), "######0.00") & " " & SharedData.InputForceUnit & vbCrLf
+            RetStr += "Tension= " & Format(ucPerfFlow.Convert(ds.Tables("Results").Rows(0).Item(7), UnitConversion.UnitTypeEnum.TypeForce, "LBF", SharedData.InputForceUnit), "######0.00") & " " & SharedData.InputForceUnit & vbCrLf
+            RetStr += "Total= " & Format(ucPerfFlow.Convert(ds.Tables("Results").Rows(0).Item(8), UnitConversion.UnitTypeEnum.TypeForce, "LBF", SharedData.InputForceUnit), "######0.00") & " " & SharedData.InputForceUnit & vbCrLf
 
             Me.lblThrow1.Text = "1"
             Me.lblThrow2.Text = "2"
@@ -219,12 +219,12 @@ Partial Public Class MainForm
                 End If
                 DispStr += vbCrLf & vbCrLf
 
-                CFLoad = ucPerfFlow.Convert(SharedData.GetBore(ThrowNum, ThrowCID), UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.RotationUnit)
+                CFLoad = ucPerfFlow.Convert(SharedData.GetBore(ThrowNum, ThrowCID), UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.InputLengthUnit)
 
-                DispStr += Format(CFLoad, "##0.000") & "-" & SharedData.RotationUnit & " Bore" & vbCrLf
+                DispStr += Format(CFLoad, "##0.000") & "-" & SharedData.InputLengthUnit & " Bore" & vbCrLf
 
-                CFLoad = ucPerfFlow.Convert(SharedData.GetMawp(ThrowNum, ThrowCID), UnitConversion.UnitTypeEnum.TypePressure, "psig", SharedData.ReportFooter)
-                DispStr += Format(CFLoad, "###0") & "-" & SharedData.ReportFooter & vbCrLf
+                CFLoad = ucPerfFlow.Convert(SharedData.GetMawp(ThrowNum, ThrowCID), UnitConversion.UnitTypeEnum.TypePressure, "psig", SharedData.InputPressureUnit)
+                DispStr += Format(CFLoad, "###0") & "-" & SharedData.InputPressureUnit & vbCrLf
                 ' The upper box shows ValveCount as its stage and the lower box shows RowCount.
                 DispStr += "Stg-" & Format(SharedData.Project.Throws(ThrowNum).ValveCount, "")
 
@@ -247,11 +247,11 @@ Partial Public Class MainForm
                     End If
                     DispStr += vbCrLf & vbCrLf
 
-                    CFLoad = ucPerfFlow.Convert(SharedData.GetBore(ThrowNum, ThrottleController), UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.RotationUnit)
-                    DispStr += Format(CFLoad, "##0.000") & "-" & SharedData.RotationUnit & " Bore" & vbCrLf
+                    CFLoad = ucPerfFlow.Convert(SharedData.GetBore(ThrowNum, ThrottleController), UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.InputLengthUnit)
+                    DispStr += Format(CFLoad, "##0.000") & "-" & SharedData.InputLengthUnit & " Bore" & vbCrLf
 
-                    CFLoad = ucPerfFlow.Convert(SharedData.GetMawp(ThrowNum, ThrottleController), UnitConversion.UnitTypeEnum.TypePressure, "psig", SharedData.ReportFooter)
-                    DispStr += Format(CFLoad, "###0") & "-" & SharedData.ReportFooter & vbCrLf
+                    CFLoad = ucPerfFlow.Convert(SharedData.GetMawp(ThrowNum, ThrottleController), UnitConversion.UnitTypeEnum.TypePressure, "psig", SharedData.InputPressureUnit)
+                    DispStr += Format(CFLoad, "###0") & "-" & SharedData.InputPressureUnit & vbCrLf
                     DispStr += "Stg-" & Format(SharedData.Project.Throws(ThrowNum).RowCount, "")
                 Else
                     ' When CE and HE are the same cylinder, no second query runs. Column 3 still

@@ -370,12 +370,12 @@ Partial Public Class MainForm
             ThrowCnt = StgCnt - 1
 
             If Not StageVars.UseDynamicPDrops Then
-                StageVars.FixedPressDropIntoThisStage = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridPressureDrops.Item(1, ThrowCnt).Value), TypeAbsPressure, SharedData.ReportHeader, "psi")
+                StageVars.FixedPressDropIntoThisStage = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridPressureDrops.Item(1, ThrowCnt).Value), TypeAbsPressure, SharedData.InputAbsPressureUnit, "psi")
                 ' Percent drops become fractions: 2 becomes 0.02. Dynamic drops zero all fixed and
                 ' percent inputs.
                 StageVars.PercentPressDropIntoThisStage = SharedData.ParseFloatOrZero(gridPressureDrops.Item(2, ThrowCnt).Value) * 0.01
 
-                StageVars.FixedPressDropOutofThisStage = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridPressureDrops.Item(3, ThrowCnt).Value), TypeAbsPressure, SharedData.ReportHeader, "psi")
+                StageVars.FixedPressDropOutofThisStage = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridPressureDrops.Item(3, ThrowCnt).Value), TypeAbsPressure, SharedData.InputAbsPressureUnit, "psi")
                 StageVars.PercentPressDropOutofThisStage = SharedData.ParseFloatOrZero(gridPressureDrops.Item(4, ThrowCnt).Value) * 0.01
             Else
                 StageVars.FixedPressDropIntoThisStage = 0
@@ -390,39 +390,39 @@ Partial Public Class MainForm
             ' inflow with a blank temperature stops setup.
             If StgCnt + 1 <= SharedData.KernelControl.CompressorModel.NumStages Then
                 If SharedData.Project.SelectedGasModel = 0 Then
-                    StageVars.SideStreamVolumeIn = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridUserEnterGasProp.Item(StgCnt + 2, 2).Value), TypeFlowRate, SharedData.PressureUnit, "MMscfd")
+                    StageVars.SideStreamVolumeIn = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridUserEnterGasProp.Item(StgCnt + 2, 2).Value), TypeFlowRate, SharedData.InputFlowUnit, "MMscfd")
                     If StageVars.SideStreamVolumeIn > 0 And Trim(gridUserEnterGasProp.Item(StgCnt + 2, 3).Value) = "" Then
                         MessStr = MessStr & "Sidestream-In Temperature not defined!" & vbCrLf
                         Errors = False
                         GoTo ExitSection
                     Else
-                        StageVars.SideStreamTempFIn = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridUserEnterGasProp.Item(StgCnt + 2, 3).Value), TypeTemperature, SharedData.DefaultUnit, "deg F")
+                        StageVars.SideStreamTempFIn = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridUserEnterGasProp.Item(StgCnt + 2, 3).Value), TypeTemperature, SharedData.InputTemperatureUnit, "deg F")
                     End If
 
-                    StageVars.SideStreamVolumeOut = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridUserEnterGasProp.Item(StgCnt + 2, 4).Value), TypeFlowRate, SharedData.PressureUnit, "MMscfd")
+                    StageVars.SideStreamVolumeOut = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridUserEnterGasProp.Item(StgCnt + 2, 4).Value), TypeFlowRate, SharedData.InputFlowUnit, "MMscfd")
 
                 ElseIf SharedData.Project.SelectedGasModel = 1 Then
-                    StageVars.SideStreamVolumeIn = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridGasCompInfo.Item(StgCnt + 1, 4).Value), TypeFlowRate, SharedData.PressureUnit, "MMscfd")
+                    StageVars.SideStreamVolumeIn = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridGasCompInfo.Item(StgCnt + 1, 4).Value), TypeFlowRate, SharedData.InputFlowUnit, "MMscfd")
                     If StageVars.SideStreamVolumeIn > 0 And Trim(gridGasCompInfo.Item(StgCnt + 1, 5).Value) = "" Then
                         MessStr = MessStr & "AGA8 Sidestream-In Temperature not defined!" & vbCrLf
                         Errors = False
                         GoTo ExitSection
                     Else
-                        StageVars.SideStreamTempFIn = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridGasCompInfo.Item(StgCnt + 1, 5).Value), TypeTemperature, SharedData.DefaultUnit, "deg F")
+                        StageVars.SideStreamTempFIn = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridGasCompInfo.Item(StgCnt + 1, 5).Value), TypeTemperature, SharedData.InputTemperatureUnit, "deg F")
                     End If
 
-                    StageVars.SideStreamVolumeOut = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridGasCompInfo.Item(StgCnt + 1, 6).Value), TypeFlowRate, SharedData.PressureUnit, "MMscfd")
+                    StageVars.SideStreamVolumeOut = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridGasCompInfo.Item(StgCnt + 1, 6).Value), TypeFlowRate, SharedData.InputFlowUnit, "MMscfd")
                 Else
-                    StageVars.SideStreamVolumeIn = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridGasCompInfo.Item(StgCnt + 1, 4).Value), TypeFlowRate, SharedData.PressureUnit, "MMscfd")
+                    StageVars.SideStreamVolumeIn = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridGasCompInfo.Item(StgCnt + 1, 4).Value), TypeFlowRate, SharedData.InputFlowUnit, "MMscfd")
                     If StageVars.SideStreamVolumeIn > 0 And Trim(gridGasCompInfo.Item(StgCnt + 1, 5).Value) = "" Then
                         MessStr = MessStr & "NIST Sidestream-In Temperature not defined!" & vbCrLf
                         Errors = False
                         GoTo ExitSection
                     Else
-                        StageVars.SideStreamTempFIn = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridGasCompInfo.Item(StgCnt + 1, 5).Value), TypeTemperature, SharedData.DefaultUnit, "deg F")
+                        StageVars.SideStreamTempFIn = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridGasCompInfo.Item(StgCnt + 1, 5).Value), TypeTemperature, SharedData.InputTemperatureUnit, "deg F")
                     End If
 
-                    StageVars.SideStreamVolumeOut = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridGasCompInfo.Item(StgCnt + 1, 6).Value), TypeFlowRate, SharedData.PressureUnit, "MMscfd")
+                    StageVars.SideStreamVolumeOut = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridGasCompInfo.Item(StgCnt + 1, 6).Value), TypeFlowRate, SharedData.InputFlowUnit, "MMscfd")
                 End If
             Else
                 StageVars.SideStreamTempFIn = 0

@@ -370,11 +370,11 @@ Partial Public Class MainForm
                     ' The design point is used only when row 3 is above 0. Row 4 is Ps, row 5 Pd,
                     ' row 6 speed, and row 6+r the temperature of stage r.
                     If SharedData.ParseFloatOrZero(.Item(1, 3).Value) > 0 Then
-                        ucPerfPs.ReturnValue = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(.Item(1, 4).Value), TypePressure, SharedData.ReportFooter, "psiG")
-                        ucPerfPd.ReturnValue = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(.Item(1, 5).Value), TypePressure, SharedData.ReportFooter, "psiG")
+                        ucPerfPs.ReturnValue = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(.Item(1, 4).Value), TypePressure, SharedData.InputPressureUnit, "psiG")
+                        ucPerfPd.ReturnValue = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(.Item(1, 5).Value), TypePressure, SharedData.InputPressureUnit, "psiG")
                         For r = 1 To SharedData.KernelControl.NumberOfStages
                             ucTemp = DirectCast(SharedData.FindControlByName(Me.Panel22, "ucPerfTs" & CStr(r)), UnitConvert)
-                            ucTemp.ReturnValue = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(.Item(1, 6 + r).Value), TypeTemperature, SharedData.DefaultUnit, "deg F")
+                            ucTemp.ReturnValue = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(.Item(1, 6 + r).Value), TypeTemperature, SharedData.InputTemperatureUnit, "deg F")
                         Next
                         ' A saved design point takes priority over the case set, so GetCases below
                         ' is skipped.
@@ -460,15 +460,15 @@ Partial Public Class MainForm
                         .Item(4, r).Value = "?"
 
                         .Item(5, r).Value = SharedData.SeriesList(r).StartValue
-                        ' Pressures are shown in SharedData.ReportFooter units with two decimals,
+                        ' Pressures are shown in SharedData.InputPressureUnit units with two decimals,
                         ' e.g. 14.7 gives "14.70".
-                        .Item(6, r).Value = Format((ucPerfFlow.Convert(SharedData.SeriesList(r).EndValue, TypePressure, "psiG", SharedData.ReportFooter)), "######0.00")
-                        .Item(7, r).Value = Format((ucPerfFlow.Convert(SharedData.SeriesList(r).StepValue, TypePressure, "psiG", SharedData.ReportFooter)), "######0.00")
+                        .Item(6, r).Value = Format((ucPerfFlow.Convert(SharedData.SeriesList(r).EndValue, TypePressure, "psiG", SharedData.InputPressureUnit)), "######0.00")
+                        .Item(7, r).Value = Format((ucPerfFlow.Convert(SharedData.SeriesList(r).StepValue, TypePressure, "psiG", SharedData.InputPressureUnit)), "######0.00")
 
                         ' Columns 8 to 13 hold stage temperatures 1 to 6; columns 14 to 19
                         ' unloading per throw; columns 20 to 25 VVCP per throw.
                         For c = 8 To 13
-                            .Item(c, r).Value = Format((ucPerfFlow.Convert(SharedData.SeriesList(r).XValues(c - 8), TypeTemperature, "deg F", SharedData.DefaultUnit)), "######0.00")
+                            .Item(c, r).Value = Format((ucPerfFlow.Convert(SharedData.SeriesList(r).XValues(c - 8), TypeTemperature, "deg F", SharedData.InputTemperatureUnit)), "######0.00")
                         Next
 
                         For c = 14 To 19

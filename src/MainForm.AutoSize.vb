@@ -65,8 +65,8 @@ Partial Public Class MainForm
   ''' Shows the units of the results grid's flow and load columns.
   ''' </summary>
   Private Sub cSetupDataBankUnits()
-    lblAutoSizeUnits.Text = "Flow: " & If(String.IsNullOrEmpty(SharedData.PressureUnit), "MMscfd", SharedData.PressureUnit) &
-      "    Load: " & If(String.IsNullOrEmpty(SharedData.FlowUnit), "HP", SharedData.FlowUnit) & "    Speed: rpm"
+    lblAutoSizeUnits.Text = "Flow: " & If(String.IsNullOrEmpty(SharedData.InputFlowUnit), "MMscfd", SharedData.InputFlowUnit) &
+      "    Load: " & If(String.IsNullOrEmpty(SharedData.InputPowerUnit), "HP", SharedData.InputPowerUnit) & "    Speed: rpm"
   End Sub
 
   ''' <summary>
@@ -91,16 +91,16 @@ Partial Public Class MainForm
       For col = 1 To 3
         If DesignPointValid(col) Then
           _asColumn(n) = col
-          _asFlow(n) = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(.Item(col, 3).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, SharedData.PressureUnit, "MMscfd")
-          _asPs(n) = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(.Item(col, 4).Value), UnitConversion.UnitTypeEnum.TypePressure, SharedData.ReportFooter, "psiG")
-          _asPd(n) = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(.Item(col, 5).Value), UnitConversion.UnitTypeEnum.TypePressure, SharedData.ReportFooter, "psiG")
+          _asFlow(n) = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(.Item(col, 3).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, SharedData.InputFlowUnit, "MMscfd")
+          _asPs(n) = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(.Item(col, 4).Value), UnitConversion.UnitTypeEnum.TypePressure, SharedData.InputPressureUnit, "psiG")
+          _asPd(n) = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(.Item(col, 5).Value), UnitConversion.UnitTypeEnum.TypePressure, SharedData.InputPressureUnit, "psiG")
           _asSpeed(n) = SharedData.ParseFloatOrZero(.Item(col, 6).Value)
           ' A stage without its own suction temperature takes stage 1's.
           For s = 1 To 6
             If Trim(.Item(col, 6 + s).Value) = "" Then
               _asTs(n, s) = _asTs(n, 1)
             Else
-              _asTs(n, s) = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(.Item(col, 6 + s).Value), UnitConversion.UnitTypeEnum.TypeTemperature, SharedData.DefaultUnit, "deg F")
+              _asTs(n, s) = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(.Item(col, 6 + s).Value), UnitConversion.UnitTypeEnum.TypeTemperature, SharedData.InputTemperatureUnit, "deg F")
             End If
           Next s
           maxRatio = Math.Max(maxRatio, (_asPd(n) + atm) / (_asPs(n) + atm))
@@ -290,12 +290,12 @@ Partial Public Class MainForm
           If r < .RowCount Then
             .Item(0, r).Value = CStr(r + 1)
             .Item(1, r).Value = frameRow("FrameName")
-            .Item(2, r).Value = Format(ucPerfFlow.Convert(stroke, UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.RotationUnit), "0.00")
+            .Item(2, r).Value = Format(ucPerfFlow.Convert(stroke, UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.InputLengthUnit), "0.00")
             .Item(3, r).Value = Format(frameRow("MaxSpeed"), "0")
             .Item(4, r).Value = CStr(labels.Length - 1)
             .Item(5, r).Value = layout
             For s = 1 To _asStages
-              .Item(5 + s, r).Value = Format(ucPerfFlow.Convert(estimate(s), UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.RotationUnit), "0.00")
+              .Item(5 + s, r).Value = Format(ucPerfFlow.Convert(estimate(s), UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.InputLengthUnit), "0.00")
             Next s
             _chartTheme.PendingValue = r + 1
           End If
@@ -599,8 +599,8 @@ Partial Public Class MainForm
             End If
             If .Scale > 0 Then
               gridAutoSizeResults.Item(4, r).Value = Format(.Scale, "0")
-              gridAutoSizeResults.Item(5, r).Value = Format(ucPerfFlow.Convert(.Threshold, UnitConversion.UnitTypeEnum.TypeFlowRate, "MMscfd", SharedData.PressureUnit), "0.000")
-              gridAutoSizeResults.Item(6, r).Value = Format(ucPerfFlow.Convert(.Maximum, UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.FlowUnit), "0.0")
+              gridAutoSizeResults.Item(5, r).Value = Format(ucPerfFlow.Convert(.Threshold, UnitConversion.UnitTypeEnum.TypeFlowRate, "MMscfd", SharedData.InputFlowUnit), "0.000")
+              gridAutoSizeResults.Item(6, r).Value = Format(ucPerfFlow.Convert(.Maximum, UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.InputPowerUnit), "0.0")
             End If
             If .Priority < _designPointCount Then gridAutoSizeResults.Rows(r).DefaultCellStyle.ForeColor = Color.Red
           End With
@@ -611,7 +611,7 @@ Partial Public Class MainForm
 
   Private Function AutoSizeBoreText(ByVal cylinderId As Integer) As String
     Dim bore As Single = AutoSizeTable("SELECT Cylinders.[Bore Inch] FROM Cylinders WHERE Cylinders.Cylinder_ID = ?", cylinderId).Rows(0)(0)
-    Return Format(ucPerfFlow.Convert(bore, UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.RotationUnit), "0.0#")
+    Return Format(ucPerfFlow.Convert(bore, UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.InputLengthUnit), "0.0#")
   End Function
 
   ''' <summary>
@@ -624,7 +624,7 @@ Partial Public Class MainForm
     Dim item As SharedData.Section
     Dim target As Single
 
-    target = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridDesignPoints.Item(1, 3).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, SharedData.PressureUnit, "MMscfd")
+    target = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridDesignPoints.Item(1, 3).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, SharedData.InputFlowUnit, "MMscfd")
     For i = 1 To _resultCount
       item = SharedData.Sections(i)
       j = i - 1
@@ -714,8 +714,8 @@ Partial Public Class MainForm
         outcome = Trim(Replace(Replace(SharedData.KernelControl.BriefEnglishErrors(errors), vbCr, " "), vbLf, " "))
         If flow < _asFlow(p) * 0.999 Then outcome &= " Low flow"
         If power > SharedData.KernelControl.ACI_FindMaxAllowedBHP(speed) * 1.001 Then outcome &= " Overload"
-        gridDesignPoints.Item(col, 0).Value = Format(ucPerfFlow.Convert(flow, UnitConversion.UnitTypeEnum.TypeFlowRate, "MMscfd", SharedData.PressureUnit), "0.000")
-        gridDesignPoints.Item(col, 1).Value = Format(ucPerfFlow.Convert(power, UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.FlowUnit), "0.0")
+        gridDesignPoints.Item(col, 0).Value = Format(ucPerfFlow.Convert(flow, UnitConversion.UnitTypeEnum.TypeFlowRate, "MMscfd", SharedData.InputFlowUnit), "0.000")
+        gridDesignPoints.Item(col, 1).Value = Format(ucPerfFlow.Convert(power, UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.InputPowerUnit), "0.0")
         gridDesignPoints.Item(col, 2).Value = If(met, "OK", Trim(outcome))
       Else
         met = False

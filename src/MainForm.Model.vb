@@ -271,8 +271,8 @@ Partial Public Class MainForm
 
     ''' <summary>
     ''' Copies the rows edited on the cases tab back into SeriesList, in the layout UpdateTabPage
-    ''' shows: column 0 "title:n", 5 speed, 6/7 Ps/Pd in ReportFooter units, 8-13 suction
-    ''' temperatures in DefaultUnit, 14-19 unloading (UNDEF, DA, SACE, SAHE, Bypass), 20-25 VVCP.
+    ''' shows: column 0 "title:n", 5 speed, 6/7 Ps/Pd in InputPressureUnit units, 8-13 suction
+    ''' temperatures in InputTemperatureUnit, 14-19 unloading (UNDEF, DA, SACE, SAHE, Bypass), 20-25 VVCP.
     ''' Gas-fit cases are read-only and are not taken.
     ''' </summary>
     Private Sub CheckGridCasesForChanges()
@@ -289,10 +289,10 @@ Partial Public Class MainForm
                     End If
                     .Title = Trim(sTemp)
                     .StartValue = SharedData.ParseFloatOrZero(CStr(gridCases.Item(5, r).Value))
-                    .EndValue = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(CStr(gridCases.Item(6, r).Value)), UnitConversion.UnitTypeEnum.TypePressure, SharedData.ReportFooter, "psiG")
-                    .StepValue = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(CStr(gridCases.Item(7, r).Value)), UnitConversion.UnitTypeEnum.TypePressure, SharedData.ReportFooter, "psiG")
+                    .EndValue = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(CStr(gridCases.Item(6, r).Value)), UnitConversion.UnitTypeEnum.TypePressure, SharedData.InputPressureUnit, "psiG")
+                    .StepValue = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(CStr(gridCases.Item(7, r).Value)), UnitConversion.UnitTypeEnum.TypePressure, SharedData.InputPressureUnit, "psiG")
                     For c = 0 To 5
-                        .XValues(c) = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(CStr(gridCases.Item(8 + c, r).Value)), UnitConversion.UnitTypeEnum.TypeTemperature, SharedData.DefaultUnit, "deg F")
+                        .XValues(c) = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(CStr(gridCases.Item(8 + c, r).Value)), UnitConversion.UnitTypeEnum.TypeTemperature, SharedData.InputTemperatureUnit, "deg F")
                         Select Case Trim(CStr(gridCases.Item(14 + c, r).Value)).ToUpper()
                             Case "UNDEF" : .Indices(c) = -1
                             Case "DA" : .Indices(c) = 0
@@ -331,10 +331,10 @@ Partial Public Class MainForm
                     Else
                         .StartValue = ucPerfSpeed.Max
                     End If
-                    .EndValue = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridDesignPoints.Item(col, 4).Value), UnitConversion.UnitTypeEnum.TypePressure, SharedData.ReportFooter, "psiG")
-                    .StepValue = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridDesignPoints.Item(col, 5).Value), UnitConversion.UnitTypeEnum.TypePressure, SharedData.ReportFooter, "psiG")
+                    .EndValue = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridDesignPoints.Item(col, 4).Value), UnitConversion.UnitTypeEnum.TypePressure, SharedData.InputPressureUnit, "psiG")
+                    .StepValue = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridDesignPoints.Item(col, 5).Value), UnitConversion.UnitTypeEnum.TypePressure, SharedData.InputPressureUnit, "psiG")
                     For r = 1 To 6
-                        .XValues(r - 1) = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridDesignPoints.Item(col, 6 + r).Value), UnitConversion.UnitTypeEnum.TypeTemperature, SharedData.DefaultUnit, "deg F")
+                        .XValues(r - 1) = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridDesignPoints.Item(col, 6 + r).Value), UnitConversion.UnitTypeEnum.TypeTemperature, SharedData.InputTemperatureUnit, "deg F")
                         .YValues(r - 1) = 0
                     Next
                 End With

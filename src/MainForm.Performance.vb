@@ -107,17 +107,17 @@ Partial Public Class MainForm
                     gridStgPerf.Item(stage, row).Value = ""
                 Next
                 If stage <= .NumberOfStages Then
-                    gridStgPerf.Item(stage, 0).Value = Format(ucPerfFlow.Convert(CSng(.StageInfo(stage, 1)), UnitConversion.UnitTypeEnum.TypePressure, "psiG", SharedData.ReportFooter), "######0.00")
-                    gridStgPerf.Item(stage, 1).Value = Format(ucPerfFlow.Convert(CSng(.StageInfo(stage, 2)), UnitConversion.UnitTypeEnum.TypePressure, "psiG", SharedData.ReportFooter), "######0.00")
-                    gridStgPerf.Item(stage, 2).Value = Format(ucPerfFlow.Convert(CSng(.StageInfo(stage, 4)), UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", SharedData.DefaultUnit), "######0.0")
+                    gridStgPerf.Item(stage, 0).Value = Format(ucPerfFlow.Convert(CSng(.StageInfo(stage, 1)), UnitConversion.UnitTypeEnum.TypePressure, "psiG", SharedData.InputPressureUnit), "######0.00")
+                    gridStgPerf.Item(stage, 1).Value = Format(ucPerfFlow.Convert(CSng(.StageInfo(stage, 2)), UnitConversion.UnitTypeEnum.TypePressure, "psiG", SharedData.InputPressureUnit), "######0.00")
+                    gridStgPerf.Item(stage, 2).Value = Format(ucPerfFlow.Convert(CSng(.StageInfo(stage, 4)), UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", SharedData.InputTemperatureUnit), "######0.0")
                     gridStgPerf.Item(stage, 3).Value = Format(.StageInfo(stage, 5), "0.0000")
                     gridStgPerf.Item(stage, 4).Value = Format(.StageInfo(stage, 6), "0.0000")
                     gridStgPerf.Item(stage, 5).Value = Format(.StageInfo(stage, 7), "0.0000")
                     gridStgPerf.Item(stage, 6).Value = Format(.StageInfo(stage, 8), "#0.0000")
-                    gridStgPerf.Item(stage, 7).Value = Format(ucPerfFlow.Convert(CSng(.StageInfo(stage, 26) - .AtmPress), UnitConversion.UnitTypeEnum.TypePressure, "psiG", SharedData.ReportFooter), "######0.00")
-                    gridStgPerf.Item(stage, 8).Value = Format(ucPerfFlow.Convert(CSng(.StageInfo(stage, 22) - .AtmPress), UnitConversion.UnitTypeEnum.TypePressure, "psiG", SharedData.ReportFooter), "######0.00")
-                    gridStgPerf.Item(stage, 9).Value = Format(ucPerfFlow.Convert(CSng(.ACI_BHPPerCompressor(stage)), UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.FlowUnit), "######0.00")
-                    gridStgPerf.Item(stage, 10).Value = Format(ucPerfFlow.Convert(CSng(.ACI_CompressorFlow(stage)), UnitConversion.UnitTypeEnum.TypeFlowRate, "MMscfd", SharedData.PressureUnit), "######0.00")
+                    gridStgPerf.Item(stage, 7).Value = Format(ucPerfFlow.Convert(CSng(.StageInfo(stage, 26) - .AtmPress), UnitConversion.UnitTypeEnum.TypePressure, "psiG", SharedData.InputPressureUnit), "######0.00")
+                    gridStgPerf.Item(stage, 8).Value = Format(ucPerfFlow.Convert(CSng(.StageInfo(stage, 22) - .AtmPress), UnitConversion.UnitTypeEnum.TypePressure, "psiG", SharedData.InputPressureUnit), "######0.00")
+                    gridStgPerf.Item(stage, 9).Value = Format(ucPerfFlow.Convert(CSng(.ACI_BHPPerCompressor(stage)), UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.InputPowerUnit), "######0.00")
+                    gridStgPerf.Item(stage, 10).Value = Format(ucPerfFlow.Convert(CSng(.ACI_CompressorFlow(stage)), UnitConversion.UnitTypeEnum.TypeFlowRate, "MMscfd", SharedData.InputFlowUnit), "######0.00")
                 End If
             Next
 
@@ -132,12 +132,12 @@ Partial Public Class MainForm
                     Next
                 Next
                 If throwNum <= .NumberOfThrows AndAlso .ThrowInfo(throwNum, 128) > 0 AndAlso Not .ACI_ThrowLeftBlank(throwNum) Then
-                    gridThrowsPerf.Item(throwNum, 0).Value = Format(ucPerfFlow.Convert(CSng(.CompressorModel.Cylinders(CInt(.ThrowInfo(throwNum, 128))).HE.BoreDiam), UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.RotationUnit), "##0.00") &
-                        "/" & Format(ucPerfFlow.Convert(CSng(.CompressorModel.Cylinders(CInt(.ThrowInfo(throwNum, 133))).CE.BoreDiam), UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.RotationUnit), "##0.00")
+                    gridThrowsPerf.Item(throwNum, 0).Value = Format(ucPerfFlow.Convert(CSng(.CompressorModel.Cylinders(CInt(.ThrowInfo(throwNum, 128))).HE.BoreDiam), UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.InputLengthUnit), "##0.00") &
+                        "/" & Format(ucPerfFlow.Convert(CSng(.CompressorModel.Cylinders(CInt(.ThrowInfo(throwNum, 133))).CE.BoreDiam), UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.InputLengthUnit), "##0.00")
                     gridThrowsPerf.Item(throwNum, 1).Value = CStr(.ACI_CylinderStage(CInt(.ThrowInfo(throwNum, 128)))) & "/" & CStr(.ACI_CylinderStage(CInt(.ThrowInfo(throwNum, 133))))
                     ' "value unit", as the report reads the rod loads back.
-                    gridThrowsPerf.Item(throwNum, 2).Value = Format(ucPerfFlow.Convert(CSng(.ThrowInfo(throwNum, 12)), UnitConversion.UnitTypeEnum.TypeForce, "lbf", SharedData.SpeedUnit), "########0.0") & " " & SharedData.SpeedUnit
-                    gridThrowsPerf.Item(throwNum, 3).Value = Format(ucPerfFlow.Convert(CSng(.ThrowInfo(throwNum, 11)), UnitConversion.UnitTypeEnum.TypeForce, "lbf", SharedData.SpeedUnit), "########0.0") & " " & SharedData.SpeedUnit
+                    gridThrowsPerf.Item(throwNum, 2).Value = Format(ucPerfFlow.Convert(CSng(.ThrowInfo(throwNum, 12)), UnitConversion.UnitTypeEnum.TypeForce, "lbf", SharedData.InputForceUnit), "########0.0") & " " & SharedData.InputForceUnit
+                    gridThrowsPerf.Item(throwNum, 3).Value = Format(ucPerfFlow.Convert(CSng(.ThrowInfo(throwNum, 11)), UnitConversion.UnitTypeEnum.TypeForce, "lbf", SharedData.InputForceUnit), "########0.0") & " " & SharedData.InputForceUnit
                     ' "<" marks a pin reversal below the frame's minimum.
                     value = CSng(.ThrowInfo(throwNum, 13))
                     gridThrowsPerf.Item(throwNum, 4).Value = If(value < .ACI_FrameMinDegreesOfReversal, "< ", "") & Format(value, "##0.0")
@@ -150,12 +150,12 @@ Partial Public Class MainForm
                         If swept > 0 Then
                             stage = .ACI_CylinderStage(cyl)
                             gridCylPerf.Item(1, row).Value = CStr(stage)
-                            gridCylPerf.Item(2, row).Value = Format(ucPerfFlow.Convert(CSng(ce.BoreDiam), UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.RotationUnit), "##0.000")
-                            gridCylPerf.Item(3, row).Value = Format(ucPerfFlow.Convert(CSng(EndInfo(cyl, cylEnd, 1)), UnitConversion.UnitTypeEnum.TypePressure, "psiG", SharedData.ReportFooter), "######0.00")
-                            gridCylPerf.Item(4, row).Value = Format(ucPerfFlow.Convert(CSng(EndInfo(cyl, cylEnd, 2)), UnitConversion.UnitTypeEnum.TypePressure, "psiG", SharedData.ReportFooter), "######0.00")
-                            gridCylPerf.Item(5, row).Value = Format(ucPerfFlow.Convert(CSng(.StageInfo(stage, 21)), UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", SharedData.DefaultUnit), "#####0.0")
+                            gridCylPerf.Item(2, row).Value = Format(ucPerfFlow.Convert(CSng(ce.BoreDiam), UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.InputLengthUnit), "##0.000")
+                            gridCylPerf.Item(3, row).Value = Format(ucPerfFlow.Convert(CSng(EndInfo(cyl, cylEnd, 1)), UnitConversion.UnitTypeEnum.TypePressure, "psiG", SharedData.InputPressureUnit), "######0.00")
+                            gridCylPerf.Item(4, row).Value = Format(ucPerfFlow.Convert(CSng(EndInfo(cyl, cylEnd, 2)), UnitConversion.UnitTypeEnum.TypePressure, "psiG", SharedData.InputPressureUnit), "######0.00")
+                            gridCylPerf.Item(5, row).Value = Format(ucPerfFlow.Convert(CSng(.StageInfo(stage, 21)), UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", SharedData.InputTemperatureUnit), "#####0.0")
                             If EndInfo(cyl, cylEnd, 20) <> 0 Then
-                                gridCylPerf.Item(6, row).Value = Format(ucPerfFlow.Convert(CSng(EndInfo(cyl, cylEnd, 3)), UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", SharedData.DefaultUnit), "#####0.0")
+                                gridCylPerf.Item(6, row).Value = Format(ucPerfFlow.Convert(CSng(EndInfo(cyl, cylEnd, 3)), UnitConversion.UnitTypeEnum.TypeTemperature, "deg F", SharedData.InputTemperatureUnit), "#####0.0")
                                 gridCylPerf.Item(7, row).Value = Format((EndInfo(cyl, cylEnd, 2) + .AtmPress) / (EndInfo(cyl, cylEnd, 1) + .AtmPress), "#0.000")
                             Else
                                 gridCylPerf.Item(6, row).Value = "N/A"
@@ -173,8 +173,8 @@ Partial Public Class MainForm
                             End If
                             gridCylPerf.Item(12, row).Value = Format(value, "####0.00")
                             gridCylPerf.Item(15, row).Value = Format(ucPerfAvgPistonVel.ReturnValue, "####0")
-                            gridCylPerf.Item(16, row).Value = Format(ucPerfFlow.Convert(CSng(EndInfo(cyl, cylEnd, 5)), UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.FlowUnit), "######0.00")
-                            gridCylPerf.Item(17, row).Value = Format(ucPerfFlow.Convert(CSng(EndInfo(cyl, cylEnd, 4)), UnitConversion.UnitTypeEnum.TypeFlowRate, "MMscfd", SharedData.PressureUnit), "######0.000")
+                            gridCylPerf.Item(16, row).Value = Format(ucPerfFlow.Convert(CSng(EndInfo(cyl, cylEnd, 5)), UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.InputPowerUnit), "######0.00")
+                            gridCylPerf.Item(17, row).Value = Format(ucPerfFlow.Convert(CSng(EndInfo(cyl, cylEnd, 4)), UnitConversion.UnitTypeEnum.TypeFlowRate, "MMscfd", SharedData.InputFlowUnit), "######0.000")
                             If stage = 1 Then acfm += CSng(EndInfo(cyl, cylEnd, 8))
                         Else
                             gridCylPerf.Item(6, row).Value = "N/A"
@@ -330,8 +330,8 @@ Partial Public Class MainForm
                 If load > maxLoad * 1.001 Then status = If(errors = 0, "", status & ", ") & "Overload"
                 gridCases.Item(1, r).Value = status
                 gridCases.Item(2, r).Value = If(flow > 0 And load <= maxLoad * 1.001 And errors = 0, "Yes", "No")
-                gridCases.Item(3, r).Value = Format(ucPerfFlow.Convert(load, UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.FlowUnit), "######0.0")
-                gridCases.Item(4, r).Value = Format(ucPerfFlow.Convert(flow, UnitConversion.UnitTypeEnum.TypeFlowRate, "MMscfd", SharedData.PressureUnit), "######0.000")
+                gridCases.Item(3, r).Value = Format(ucPerfFlow.Convert(load, UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.InputPowerUnit), "######0.0")
+                gridCases.Item(4, r).Value = Format(ucPerfFlow.Convert(flow, UnitConversion.UnitTypeEnum.TypeFlowRate, "MMscfd", SharedData.InputFlowUnit), "######0.000")
             End If
         Next
         runl_ReComputePerformance()
@@ -432,18 +432,18 @@ Partial Public Class MainForm
         End With
 
         lblXAxisTitle.Text = If(sweepPd, "Discharge pressure", "Suction pressure")
-        lblXAxisUnits.Text = SharedData.ReportFooter
+        lblXAxisUnits.Text = SharedData.InputPressureUnit
         lblYAxisTitle.Text = If(showFlow, "Flow", "Load")
-        lblYAxisUnits.Text = If(showFlow, SharedData.PressureUnit, SharedData.FlowUnit)
+        lblYAxisUnits.Text = If(showFlow, SharedData.InputFlowUnit, SharedData.InputPowerUnit)
         For i = 0 To 5
             SharedData.FindControlByName(pnlPlots, "lblXAxis" & CStr(i)).Text =
-                Format(ucPerfFlow.Convert(xMin + i * (xMax - xMin) / 5, UnitConversion.UnitTypeEnum.TypePressure, "psiG", SharedData.ReportFooter), "#####0.0")
+                Format(ucPerfFlow.Convert(xMin + i * (xMax - xMin) / 5, UnitConversion.UnitTypeEnum.TypePressure, "psiG", SharedData.InputPressureUnit), "#####0.0")
             If showFlow Then
                 SharedData.FindControlByName(pnlPlots, "lblYAxis" & CStr(i)).Text =
-                    Format(ucPerfFlow.Convert(yMin + i * (yMax - yMin) / 5, UnitConversion.UnitTypeEnum.TypeFlowRate, "MMscfd", SharedData.PressureUnit), "####0.00")
+                    Format(ucPerfFlow.Convert(yMin + i * (yMax - yMin) / 5, UnitConversion.UnitTypeEnum.TypeFlowRate, "MMscfd", SharedData.InputFlowUnit), "####0.00")
             Else
                 SharedData.FindControlByName(pnlPlots, "lblYAxis" & CStr(i)).Text =
-                    Format(ucPerfFlow.Convert(yMin + i * (yMax - yMin) / 5, UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.FlowUnit), "#####0")
+                    Format(ucPerfFlow.Convert(yMin + i * (yMax - yMin) / 5, UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.InputPowerUnit), "#####0")
             End If
         Next
 
@@ -485,8 +485,8 @@ Partial Public Class MainForm
                 If load = -2000000000 Then
                     lblPerfLoad.Text = "" : lblPerfFlow.Text = "" : lblPerfTorque.Text = ""
                 Else
-                    lblPerfLoad.Text = Format(ucPerfFlow.Convert(CSng(load), UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.FlowUnit), "######0.0") & " " & SharedData.FlowUnit
-                    lblPerfFlow.Text = Format(ucPerfFlow.Convert(CSng(Math.Abs(flow)), UnitConversion.UnitTypeEnum.TypeFlowRate, "MMscfd", SharedData.PressureUnit), "######0.000") & " " & SharedData.PressureUnit
+                    lblPerfLoad.Text = Format(ucPerfFlow.Convert(CSng(load), UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.InputPowerUnit), "######0.0") & " " & SharedData.InputPowerUnit
+                    lblPerfFlow.Text = Format(ucPerfFlow.Convert(CSng(Math.Abs(flow)), UnitConversion.UnitTypeEnum.TypeFlowRate, "MMscfd", SharedData.InputFlowUnit), "######0.000") & " " & SharedData.InputFlowUnit
                     If .ACI_FrameMaxAllowedBHP() > 0 Then lblPerfTorque.Text = Format(100 * load / .ACI_FrameMaxAllowedBHP(), "##0.0") & " %"
                 End If
             End With

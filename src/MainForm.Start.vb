@@ -33,20 +33,20 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub CopyUnitNames()
-        SharedData.FlowUnit = ucLoadUnits1.DisplayUnit
-        SharedData.HeaderLabel = ucLoadUnits2.DisplayUnit
-        SharedData.PressureUnit = ucFlowUnits1.DisplayUnit
-        SharedData.GroupLabel = ucFlowUnits2.DisplayUnit
-        SharedData.ReportFooter = ucPressureUnits1.DisplayUnit
-        SharedData.FuelUnit = ucPressureUnits2.DisplayUnit
-        SharedData.DefaultUnit = ucTemperatureUnits1.DisplayUnit
-        SharedData.ShortLabel = ucTemperatureUnits2.DisplayUnit
-        SharedData.SpeedUnit = ucForceUnits1.DisplayUnit
-        SharedData.NoteText = ucForceUnits2.DisplayUnit
-        SharedData.RotationUnit = ucLengthUnits1.DisplayUnit
-        SharedData.FooterLabel = ucLengthUnits2.DisplayUnit
-        SharedData.ReportHeader = AbsolutePressureUnit(SharedData.ReportFooter)
-        SharedData.EnergyUnit = AbsolutePressureUnit(SharedData.FuelUnit)
+        SharedData.InputPowerUnit = ucLoadUnits1.DisplayUnit
+        SharedData.ReportPowerUnit = ucLoadUnits2.DisplayUnit
+        SharedData.InputFlowUnit = ucFlowUnits1.DisplayUnit
+        SharedData.ReportFlowUnit = ucFlowUnits2.DisplayUnit
+        SharedData.InputPressureUnit = ucPressureUnits1.DisplayUnit
+        SharedData.ReportPressureUnit = ucPressureUnits2.DisplayUnit
+        SharedData.InputTemperatureUnit = ucTemperatureUnits1.DisplayUnit
+        SharedData.ReportTemperatureUnit = ucTemperatureUnits2.DisplayUnit
+        SharedData.InputForceUnit = ucForceUnits1.DisplayUnit
+        SharedData.ReportForceUnit = ucForceUnits2.DisplayUnit
+        SharedData.InputLengthUnit = ucLengthUnits1.DisplayUnit
+        SharedData.ReportLengthUnit = ucLengthUnits2.DisplayUnit
+        SharedData.InputAbsPressureUnit = AbsolutePressureUnit(SharedData.InputPressureUnit)
+        SharedData.ReportAbsPressureUnit = AbsolutePressureUnit(SharedData.ReportPressureUnit)
     End Sub
 
     Private Function AbsolutePressureUnit(ByVal unitName As String) As String

@@ -198,11 +198,11 @@ Partial Public Class RodLoadsForm
       End If
       If limitedToScreen <= 0 Then limitedToScreen = 1
 
-      lblYAxis0.Text = ucRecipWt.Convert(limitedToScreen, UnitConversion.UnitTypeEnum.TypeForce, "lbf", SharedData.SpeedUnit)
-      lblYAxis1.Text = ucRecipWt.Convert(limitedToScreen / 2, UnitConversion.UnitTypeEnum.TypeForce, "lbf", SharedData.SpeedUnit)
-      lblYAxis2.Text = ucRecipWt.Convert(0, UnitConversion.UnitTypeEnum.TypeForce, "lbf", SharedData.SpeedUnit)
-      lblYAxis3.Text = ucRecipWt.Convert(limitedToScreen / 2, UnitConversion.UnitTypeEnum.TypeForce, "lbf", SharedData.SpeedUnit)
-      lblYAxis4.Text = ucRecipWt.Convert(limitedToScreen, UnitConversion.UnitTypeEnum.TypeForce, "lbf", SharedData.SpeedUnit)
+      lblYAxis0.Text = ucRecipWt.Convert(limitedToScreen, UnitConversion.UnitTypeEnum.TypeForce, "lbf", SharedData.InputForceUnit)
+      lblYAxis1.Text = ucRecipWt.Convert(limitedToScreen / 2, UnitConversion.UnitTypeEnum.TypeForce, "lbf", SharedData.InputForceUnit)
+      lblYAxis2.Text = ucRecipWt.Convert(0, UnitConversion.UnitTypeEnum.TypeForce, "lbf", SharedData.InputForceUnit)
+      lblYAxis3.Text = ucRecipWt.Convert(limitedToScreen / 2, UnitConversion.UnitTypeEnum.TypeForce, "lbf", SharedData.InputForceUnit)
+      lblYAxis4.Text = ucRecipWt.Convert(limitedToScreen, UnitConversion.UnitTypeEnum.TypeForce, "lbf", SharedData.InputForceUnit)
 
       DrawArea.Clear(Color.White)
 
@@ -604,7 +604,7 @@ Partial Public Class RodLoadsForm
                         If CylIsCombined = 0 Then
                             Dim drawStage As Integer = CInt(.ACI_CylinderStage(FrameFound))
 
-                            lblPressures.Text = "Ps = " & Format(.StageInfo(drawStage, 1), "####0.0") & " " & SharedData.ReportFooter & ", Pd = " & Format(.StageInfo(drawStage, 2), "####0.0") & " " & SharedData.ReportFooter
+                            lblPressures.Text = "Ps = " & Format(.StageInfo(drawStage, 1), "####0.0") & " " & SharedData.InputPressureUnit & ", Pd = " & Format(.StageInfo(drawStage, 2), "####0.0") & " " & SharedData.InputPressureUnit
 
                         Else
                             lblPressures.Text = "Tandem Cylinder"
@@ -692,7 +692,7 @@ Partial Public Class RodLoadsForm
         XYCrossHair.Y = y + pbCurves.Location.Y 'y variable is the Y position relative to the picture box upper left corner.  So, pbCurves.Location.y tells the relative position within the window
 
         'Get Max Y value of Graph in lbf
-        YLabel = ucRecipWt.Convert(SharedData.ParseFloatOrZero(lblYAxis4.Text), UnitConversion.UnitTypeEnum.TypeForce, SharedData.SpeedUnit, "lbf")
+        YLabel = ucRecipWt.Convert(SharedData.ParseFloatOrZero(lblYAxis4.Text), UnitConversion.UnitTypeEnum.TypeForce, SharedData.InputForceUnit, "lbf")
 
         XLabel = -YLabel
 
@@ -791,14 +791,14 @@ Partial Public Class RodLoadsForm
         ' Blocks re-entry and redraws while the axis labels are rewritten in the new unit.
         NoRedraw = True
         ' UpdatePlot and PlotACrossHair read this field as the force unit for the axis labels.
-        SharedData.SpeedUnit = ucYCrossHair.DisplayUnit
+        SharedData.InputForceUnit = ucYCrossHair.DisplayUnit
 
         'Y-axis convert
-        lblYAxis0.Text = Format(ucYCrossHair.Convert(SharedData.ParseFloatOrZero(lblYAxis0.Text), UnitConversion.UnitTypeEnum.TypeForce, ucYCrossHair.PreviousUnit, SharedData.SpeedUnit), "########0.0")
-        lblYAxis1.Text = Format(ucYCrossHair.Convert(SharedData.ParseFloatOrZero(lblYAxis1.Text), UnitConversion.UnitTypeEnum.TypeForce, ucYCrossHair.PreviousUnit, SharedData.SpeedUnit), "########0.0")
-        lblYAxis2.Text = Format(ucYCrossHair.Convert(SharedData.ParseFloatOrZero(lblYAxis2.Text), UnitConversion.UnitTypeEnum.TypeForce, ucYCrossHair.PreviousUnit, SharedData.SpeedUnit), "########0.0")
-        lblYAxis3.Text = Format(ucYCrossHair.Convert(SharedData.ParseFloatOrZero(lblYAxis3.Text), UnitConversion.UnitTypeEnum.TypeForce, ucYCrossHair.PreviousUnit, SharedData.SpeedUnit), "########0.0")
-        lblYAxis4.Text = Format(ucYCrossHair.Convert(SharedData.ParseFloatOrZero(lblYAxis4.Text), UnitConversion.UnitTypeEnum.TypeForce, ucYCrossHair.PreviousUnit, SharedData.SpeedUnit), "########0.0")
+        lblYAxis0.Text = Format(ucYCrossHair.Convert(SharedData.ParseFloatOrZero(lblYAxis0.Text), UnitConversion.UnitTypeEnum.TypeForce, ucYCrossHair.PreviousUnit, SharedData.InputForceUnit), "########0.0")
+        lblYAxis1.Text = Format(ucYCrossHair.Convert(SharedData.ParseFloatOrZero(lblYAxis1.Text), UnitConversion.UnitTypeEnum.TypeForce, ucYCrossHair.PreviousUnit, SharedData.InputForceUnit), "########0.0")
+        lblYAxis2.Text = Format(ucYCrossHair.Convert(SharedData.ParseFloatOrZero(lblYAxis2.Text), UnitConversion.UnitTypeEnum.TypeForce, ucYCrossHair.PreviousUnit, SharedData.InputForceUnit), "########0.0")
+        lblYAxis3.Text = Format(ucYCrossHair.Convert(SharedData.ParseFloatOrZero(lblYAxis3.Text), UnitConversion.UnitTypeEnum.TypeForce, ucYCrossHair.PreviousUnit, SharedData.InputForceUnit), "########0.0")
+        lblYAxis4.Text = Format(ucYCrossHair.Convert(SharedData.ParseFloatOrZero(lblYAxis4.Text), UnitConversion.UnitTypeEnum.TypeForce, ucYCrossHair.PreviousUnit, SharedData.InputForceUnit), "########0.0")
 
         SharedData.IsReady = True
         NoRedraw = False

@@ -22,13 +22,13 @@ Public Class RunnabilityMapForm
         Call Add_50x50_Grid_to_DataGridView()
 
         ' Setup user controls
-        ucMapRegion0.DisplayUnit = SharedData.ReportFooter
-        ucMapRegion1.DisplayUnit = SharedData.ReportFooter
-        ucMapRegion2.DisplayUnit = SharedData.ReportFooter
-        ucMapRegion3.DisplayUnit = SharedData.ReportFooter
+        ucMapRegion0.DisplayUnit = SharedData.InputPressureUnit
+        ucMapRegion1.DisplayUnit = SharedData.InputPressureUnit
+        ucMapRegion2.DisplayUnit = SharedData.InputPressureUnit
+        ucMapRegion3.DisplayUnit = SharedData.InputPressureUnit
 
-        lblXAxis.Text = "Ps (" & SharedData.ReportFooter & ")"
-        lblYAxis.Text = "Pd (" & SharedData.ReportFooter & ")"
+        lblXAxis.Text = "Ps (" & SharedData.InputPressureUnit & ")"
+        lblYAxis.Text = "Pd (" & SharedData.InputPressureUnit & ")"
 
         ' Setup Text boxes
         ucMapRegion0.Min = CSng(SharedData.KernelControl.RangeInfo(1, 1))
@@ -82,9 +82,9 @@ Public Class RunnabilityMapForm
 
         Dim cvt_unit As UnitConvert = DirectCast(sender, UnitConvert)
         Dim cvt_value As Single
-        ' The old unit is captured before ReportFooter is overwritten, because it is the source
+        ' The old unit is captured before InputPressureUnit is overwritten, because it is the source
         ' unit for converting the scale labels.
-        Dim old_unit As String = SharedData.ReportFooter
+        Dim old_unit As String = SharedData.InputPressureUnit
 
         ' Set the current user_pressure to the changed-to value
         ucMapRegion0.DisplayUnit = cvt_unit.DisplayUnit
@@ -94,34 +94,34 @@ Public Class RunnabilityMapForm
 
         lblYAxis.Text = "Pd (" & cvt_unit.DisplayUnit & ")"
         lblXAxis.Text = "Ps (" & cvt_unit.DisplayUnit & ")"
-        SharedData.ReportFooter = cvt_unit.DisplayUnit
+        SharedData.InputPressureUnit = cvt_unit.DisplayUnit
         SharedData.IsReady = True
 
         ' Convert the axis labels to the new unit
         cvt_value = SharedData.ParseFloatOrZero(lblYScale0.Text)
-        lblYScale0.Text = Format(ucMapRegion0.Convert(cvt_value, UnitTypeEnum.TypePressure, old_unit, SharedData.ReportFooter), "####0.0")
+        lblYScale0.Text = Format(ucMapRegion0.Convert(cvt_value, UnitTypeEnum.TypePressure, old_unit, SharedData.InputPressureUnit), "####0.0")
         cvt_value = SharedData.ParseFloatOrZero(lblYScale1.Text)
-        lblYScale1.Text = Format(ucMapRegion0.Convert(cvt_value, UnitTypeEnum.TypePressure, old_unit, SharedData.ReportFooter), "####0.0")
+        lblYScale1.Text = Format(ucMapRegion0.Convert(cvt_value, UnitTypeEnum.TypePressure, old_unit, SharedData.InputPressureUnit), "####0.0")
         cvt_value = SharedData.ParseFloatOrZero(lblYScale2.Text)
-        lblYScale2.Text = Format(ucMapRegion2.Convert(cvt_value, UnitTypeEnum.TypePressure, old_unit, SharedData.ReportFooter), "####0.0")
+        lblYScale2.Text = Format(ucMapRegion2.Convert(cvt_value, UnitTypeEnum.TypePressure, old_unit, SharedData.InputPressureUnit), "####0.0")
         cvt_value = SharedData.ParseFloatOrZero(lblYScale3.Text)
-        lblYScale3.Text = Format(ucMapRegion3.Convert(cvt_value, UnitTypeEnum.TypePressure, old_unit, SharedData.ReportFooter), "####0.0")
+        lblYScale3.Text = Format(ucMapRegion3.Convert(cvt_value, UnitTypeEnum.TypePressure, old_unit, SharedData.InputPressureUnit), "####0.0")
         cvt_value = SharedData.ParseFloatOrZero(lblYScale4.Text)
-        lblYScale4.Text = Format(ucMapRegion4.Convert(cvt_value, UnitTypeEnum.TypePressure, old_unit, SharedData.ReportFooter), "####0.0")
+        lblYScale4.Text = Format(ucMapRegion4.Convert(cvt_value, UnitTypeEnum.TypePressure, old_unit, SharedData.InputPressureUnit), "####0.0")
         cvt_value = SharedData.ParseFloatOrZero(lblYScale5.Text)
-        lblYScale5.Text = Format(ucMapRegion5.Convert(cvt_value, UnitTypeEnum.TypePressure, old_unit, SharedData.ReportFooter), "####0.0")
+        lblYScale5.Text = Format(ucMapRegion5.Convert(cvt_value, UnitTypeEnum.TypePressure, old_unit, SharedData.InputPressureUnit), "####0.0")
         cvt_value = SharedData.ParseFloatOrZero(lblXScale0.Text)
-        lblXScale0.Text = Format(ucMapRegion0.Convert(cvt_value, UnitTypeEnum.TypePressure, old_unit, SharedData.ReportFooter), "####0.0")
+        lblXScale0.Text = Format(ucMapRegion0.Convert(cvt_value, UnitTypeEnum.TypePressure, old_unit, SharedData.InputPressureUnit), "####0.0")
         cvt_value = SharedData.ParseFloatOrZero(lblXScale1.Text)
-        lblXScale1.Text = Format(ucMapRegion0.Convert(cvt_value, UnitTypeEnum.TypePressure, old_unit, SharedData.ReportFooter), "####0.0")
+        lblXScale1.Text = Format(ucMapRegion0.Convert(cvt_value, UnitTypeEnum.TypePressure, old_unit, SharedData.InputPressureUnit), "####0.0")
         cvt_value = SharedData.ParseFloatOrZero(lblXScale2.Text)
-        lblXScale2.Text = Format(ucMapRegion2.Convert(cvt_value, UnitTypeEnum.TypePressure, old_unit, SharedData.ReportFooter), "####0.0")
+        lblXScale2.Text = Format(ucMapRegion2.Convert(cvt_value, UnitTypeEnum.TypePressure, old_unit, SharedData.InputPressureUnit), "####0.0")
         cvt_value = SharedData.ParseFloatOrZero(lblXScale3.Text)
-        lblXScale3.Text = Format(ucMapRegion3.Convert(cvt_value, UnitTypeEnum.TypePressure, old_unit, SharedData.ReportFooter), "####0.0")
+        lblXScale3.Text = Format(ucMapRegion3.Convert(cvt_value, UnitTypeEnum.TypePressure, old_unit, SharedData.InputPressureUnit), "####0.0")
         cvt_value = SharedData.ParseFloatOrZero(lblXScale4.Text)
-        lblXScale4.Text = Format(ucMapRegion4.Convert(cvt_value, UnitTypeEnum.TypePressure, old_unit, SharedData.ReportFooter), "####0.0")
+        lblXScale4.Text = Format(ucMapRegion4.Convert(cvt_value, UnitTypeEnum.TypePressure, old_unit, SharedData.InputPressureUnit), "####0.0")
         cvt_value = SharedData.ParseFloatOrZero(lblXScale5.Text)
-        lblXScale5.Text = Format(ucMapRegion5.Convert(cvt_value, UnitTypeEnum.TypePressure, old_unit, SharedData.ReportFooter), "####0.0")
+        lblXScale5.Text = Format(ucMapRegion5.Convert(cvt_value, UnitTypeEnum.TypePressure, old_unit, SharedData.InputPressureUnit), "####0.0")
 
         m_Rn_semaphore = False
     End Sub
@@ -261,10 +261,10 @@ Public Class RunnabilityMapForm
                 ' Six axis ticks are placed at fifths of each range. For example, Ps 0 to 500
                 ' gives 0, 100, 200, 300, 400 and 500. They are shown in the current report unit.
                 scale_value = Ps_Sta + tempL * (ps - Ps_Sta) / 5
-                scale_value = CSng(ucMapRegion0.Convert(scale_value, UnitTypeEnum.TypePressure, "psig", SharedData.ReportFooter))
+                scale_value = CSng(ucMapRegion0.Convert(scale_value, UnitTypeEnum.TypePressure, "psig", SharedData.InputPressureUnit))
                 DirectCast(SharedData.FindControlByName(Me, "lblXScale" & tempL), Label).Text = Format(scale_value, "####0.0")
                 scale_value = pd + tempL * (ml_pd - pd) / 5
-                scale_value = CSng(ucMapRegion0.Convert(scale_value, UnitTypeEnum.TypePressure, "psig", SharedData.ReportFooter))
+                scale_value = CSng(ucMapRegion0.Convert(scale_value, UnitTypeEnum.TypePressure, "psig", SharedData.InputPressureUnit))
                 DirectCast(SharedData.FindControlByName(Me, "lblYScale" & tempL), Label).Text = Format(scale_value, "####0.0")
             Next
 

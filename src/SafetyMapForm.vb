@@ -25,13 +25,13 @@ Public Class SafetyMapForm
 
         Call SetupGrid()
 
-        ucMapRegion0.DisplayUnit = SharedData.ReportFooter
-        ucMapRegion1.DisplayUnit = SharedData.ReportFooter
-        ucMapRegion2.DisplayUnit = SharedData.ReportFooter
-        ucMapRegion3.DisplayUnit = SharedData.ReportFooter
+        ucMapRegion0.DisplayUnit = SharedData.InputPressureUnit
+        ucMapRegion1.DisplayUnit = SharedData.InputPressureUnit
+        ucMapRegion2.DisplayUnit = SharedData.InputPressureUnit
+        ucMapRegion3.DisplayUnit = SharedData.InputPressureUnit
 
-        lblXAxis.Text = "Ps (" & SharedData.ReportFooter & ")"
-        lblYAxis.Text = "Pd (" & SharedData.ReportFooter & ")"
+        lblXAxis.Text = "Ps (" & SharedData.InputPressureUnit & ")"
+        lblYAxis.Text = "Pd (" & SharedData.InputPressureUnit & ")"
         ' RangeInfo row 1 columns 1-2, 3-4 and 5-6 are the Ps, Pd and speed limits. Seeding
         ' ReturnValue from them makes the first map cover the full range.
         ucMapRegion0.Min = SharedData.KernelControl.RangeInfo(1, 1)
@@ -90,9 +90,9 @@ Public Class SafetyMapForm
         bInternalUnitUpdate = True
 
         UnitObj = CType(sender, UnitConversion.UnitConvert)
-        ' The old unit is read before ReportFooter is overwritten below, since every label
+        ' The old unit is read before InputPressureUnit is overwritten below, since every label
         ' converts from it to the new one.
-        CurrentUnit = SharedData.ReportFooter
+        CurrentUnit = SharedData.InputPressureUnit
 
         ucMapRegion0.DisplayUnit = UnitObj.DisplayUnit
         ucMapRegion1.DisplayUnit = UnitObj.DisplayUnit
@@ -101,41 +101,41 @@ Public Class SafetyMapForm
         lblYAxis.Text = "Pd (" & UnitObj.DisplayUnit & ")"
         lblXAxis.Text = "Ps (" & UnitObj.DisplayUnit & ")"
 
-        SharedData.ReportFooter = UnitObj.DisplayUnit
+        SharedData.InputPressureUnit = UnitObj.DisplayUnit
         SharedData.IsReady = True
 
         ' Each label is reconverted from its one-decimal text, so that rounding carries into the
         ' new unit.
         OutputText = SharedData.ParseFloatOrZero(lblYScale0.Text)
-        lblYScale0.Text = Format(ucMapRegion0.Convert(OutputText, UnitTypeEnum.TypePressure, CurrentUnit, SharedData.ReportFooter), "####0.0")
+        lblYScale0.Text = Format(ucMapRegion0.Convert(OutputText, UnitTypeEnum.TypePressure, CurrentUnit, SharedData.InputPressureUnit), "####0.0")
         OutputText = SharedData.ParseFloatOrZero(lblYScale1.Text)
-        lblYScale1.Text = Format(ucMapRegion0.Convert(OutputText, UnitTypeEnum.TypePressure, CurrentUnit, SharedData.ReportFooter), "####0.0")
+        lblYScale1.Text = Format(ucMapRegion0.Convert(OutputText, UnitTypeEnum.TypePressure, CurrentUnit, SharedData.InputPressureUnit), "####0.0")
 
         OutputText = SharedData.ParseFloatOrZero(lblYScale2.Text)
-        lblYScale2.Text = Format(ucMapRegion2.Convert(OutputText, UnitTypeEnum.TypePressure, CurrentUnit, SharedData.ReportFooter), "####0.0")
+        lblYScale2.Text = Format(ucMapRegion2.Convert(OutputText, UnitTypeEnum.TypePressure, CurrentUnit, SharedData.InputPressureUnit), "####0.0")
 
         OutputText = SharedData.ParseFloatOrZero(lblYScale3.Text)
-        lblYScale3.Text = Format(ucMapRegion3.Convert(OutputText, UnitTypeEnum.TypePressure, CurrentUnit, SharedData.ReportFooter), "####0.0")
+        lblYScale3.Text = Format(ucMapRegion3.Convert(OutputText, UnitTypeEnum.TypePressure, CurrentUnit, SharedData.InputPressureUnit), "####0.0")
 
         OutputText = SharedData.ParseFloatOrZero(lblYScale4.Text)
-        lblYScale4.Text = Format(ucMapRegion4.Convert(OutputText, UnitTypeEnum.TypePressure, CurrentUnit, SharedData.ReportFooter), "####0.0")
+        lblYScale4.Text = Format(ucMapRegion4.Convert(OutputText, UnitTypeEnum.TypePressure, CurrentUnit, SharedData.InputPressureUnit), "####0.0")
 
         OutputText = SharedData.ParseFloatOrZero(lblYScale5.Text)
-        lblYScale5.Text = Format(ucMapRegion5.Convert(OutputText, UnitTypeEnum.TypePressure, CurrentUnit, SharedData.ReportFooter), "####0.0")
+        lblYScale5.Text = Format(ucMapRegion5.Convert(OutputText, UnitTypeEnum.TypePressure, CurrentUnit, SharedData.InputPressureUnit), "####0.0")
 
         OutputText = SharedData.ParseFloatOrZero(lblXScale0.Text)
-        lblXScale0.Text = Format(ucMapRegion0.Convert(OutputText, UnitTypeEnum.TypePressure, CurrentUnit, SharedData.ReportFooter), "####0.0")
+        lblXScale0.Text = Format(ucMapRegion0.Convert(OutputText, UnitTypeEnum.TypePressure, CurrentUnit, SharedData.InputPressureUnit), "####0.0")
         OutputText = SharedData.ParseFloatOrZero(lblXScale1.Text)
-        lblXScale1.Text = Format(ucMapRegion0.Convert(OutputText, UnitTypeEnum.TypePressure, CurrentUnit, SharedData.ReportFooter), "####0.0")
+        lblXScale1.Text = Format(ucMapRegion0.Convert(OutputText, UnitTypeEnum.TypePressure, CurrentUnit, SharedData.InputPressureUnit), "####0.0")
 
         OutputText = SharedData.ParseFloatOrZero(lblXScale2.Text)
-        lblXScale2.Text = Format(ucMapRegion2.Convert(OutputText, UnitTypeEnum.TypePressure, CurrentUnit, SharedData.ReportFooter), "####0.0")
+        lblXScale2.Text = Format(ucMapRegion2.Convert(OutputText, UnitTypeEnum.TypePressure, CurrentUnit, SharedData.InputPressureUnit), "####0.0")
         OutputText = SharedData.ParseFloatOrZero(lblXScale3.Text)
-        lblXScale3.Text = Format(ucMapRegion3.Convert(OutputText, UnitTypeEnum.TypePressure, CurrentUnit, SharedData.ReportFooter), "####0.0")
+        lblXScale3.Text = Format(ucMapRegion3.Convert(OutputText, UnitTypeEnum.TypePressure, CurrentUnit, SharedData.InputPressureUnit), "####0.0")
         OutputText = SharedData.ParseFloatOrZero(lblXScale4.Text)
-        lblXScale4.Text = Format(ucMapRegion4.Convert(OutputText, UnitTypeEnum.TypePressure, CurrentUnit, SharedData.ReportFooter), "####0.0")
+        lblXScale4.Text = Format(ucMapRegion4.Convert(OutputText, UnitTypeEnum.TypePressure, CurrentUnit, SharedData.InputPressureUnit), "####0.0")
         OutputText = SharedData.ParseFloatOrZero(lblXScale5.Text)
-        lblXScale5.Text = Format(ucMapRegion5.Convert(OutputText, UnitTypeEnum.TypePressure, CurrentUnit, SharedData.ReportFooter), "####0.0")
+        lblXScale5.Text = Format(ucMapRegion5.Convert(OutputText, UnitTypeEnum.TypePressure, CurrentUnit, SharedData.InputPressureUnit), "####0.0")
 
         bInternalUnitUpdate = False
     End Sub
@@ -289,12 +289,12 @@ Public Class SafetyMapForm
                     ' Example: Ps 0 to 100 psig gives labels 0, 20, ..., 100 while cells step by
                     ' 2. ReturnValue is treated as psig and converted to the display unit.
                     S8 = sYs2 + j * (sYs1 - sYs2) / 5
-                    S8 = CSng(ucMapRegion0.Convert(S8, UnitTypeEnum.TypePressure, "psig", SharedData.ReportFooter))
+                    S8 = CSng(ucMapRegion0.Convert(S8, UnitTypeEnum.TypePressure, "psig", SharedData.InputPressureUnit))
                     .Text = Format(S8, "####0.0")
                 End With
                 With CType(SharedData.FindControlByName(Me, "lblYScale" & j), Label)
                     S8 = sXs2 + j * (sXs1 - sXs2) / 5
-                    S8 = CSng(ucMapRegion0.Convert(S8, UnitTypeEnum.TypePressure, "psig", SharedData.ReportFooter))
+                    S8 = CSng(ucMapRegion0.Convert(S8, UnitTypeEnum.TypePressure, "psig", SharedData.InputPressureUnit))
                     .Text = Format(S8, "####0.0")
                 End With
             Next j

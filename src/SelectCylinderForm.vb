@@ -68,13 +68,13 @@ Public Class SelectCylinderForm
             For i = 0 To .ColumnCount - 1
                 .Item(i, 0).Style.BackColor = Color.PeachPuff
             Next i
-            ' The labels use the same unit names passed as conversion targets below: RotationUnit
-            ' for bore and ReportFooter for MAWP and RDP. Columns 4 and 5 are the clearance
+            ' The labels use the same unit names passed as conversion targets below: InputLengthUnit
+            ' for bore and InputPressureUnit for MAWP and RDP. Columns 4 and 5 are the clearance
             ' percentages.
-            .Item(0, 0).Value = SharedData.RotationUnit
-            .Item(1, 0).Value = SharedData.RotationUnit
-            .Item(2, 0).Value = SharedData.ReportFooter
-            .Item(3, 0).Value = SharedData.ReportFooter
+            .Item(0, 0).Value = SharedData.InputLengthUnit
+            .Item(1, 0).Value = SharedData.InputLengthUnit
+            .Item(2, 0).Value = SharedData.InputPressureUnit
+            .Item(3, 0).Value = SharedData.InputPressureUnit
             .Item(4, 0).Value = "%"
             .Item(5, 0).Value = "%"
         End With
@@ -83,10 +83,10 @@ Public Class SelectCylinderForm
             For i = 0 To .ColumnCount - 1
                 .Item(i, 0).Style.BackColor = Color.PeachPuff
             Next i
-            .Item(0, 0).Value = SharedData.RotationUnit
-            .Item(1, 0).Value = SharedData.RotationUnit
-            .Item(2, 0).Value = SharedData.ReportFooter
-            .Item(3, 0).Value = SharedData.ReportFooter
+            .Item(0, 0).Value = SharedData.InputLengthUnit
+            .Item(1, 0).Value = SharedData.InputLengthUnit
+            .Item(2, 0).Value = SharedData.InputPressureUnit
+            .Item(3, 0).Value = SharedData.InputPressureUnit
             .Item(4, 0).Value = "%"
             .Item(5, 0).Value = "%"
         End With
@@ -95,10 +95,10 @@ Public Class SelectCylinderForm
             For i = 0 To .ColumnCount - 1
                 .Item(i, 0).Style.BackColor = Color.PeachPuff
             Next i
-            .Item(0, 0).Value = SharedData.RotationUnit
-            .Item(1, 0).Value = SharedData.RotationUnit
-            .Item(2, 0).Value = SharedData.ReportFooter
-            .Item(3, 0).Value = SharedData.ReportFooter
+            .Item(0, 0).Value = SharedData.InputLengthUnit
+            .Item(1, 0).Value = SharedData.InputLengthUnit
+            .Item(2, 0).Value = SharedData.InputPressureUnit
+            .Item(3, 0).Value = SharedData.InputPressureUnit
             .Item(4, 0).Value = "%"
             .Item(5, 0).Value = "%"
         End With
@@ -136,7 +136,7 @@ Public Class SelectCylinderForm
                             Case 0
                                 'bore
                                 fConvert = CSng(DataSet.Tables("Results").Rows(j).Item(k))
-                                fConvert = UnitConverter.Convert(fConvert, UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.RotationUnit)
+                                fConvert = UnitConverter.Convert(fConvert, UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.InputLengthUnit)
                                 ' "######0.000" keeps three decimals and at least one integer
                                 ' digit. For example, 0.5 becomes "0.500" and 12.25 becomes
                                 ' "12.250".
@@ -144,7 +144,7 @@ Public Class SelectCylinderForm
                             Case 2, 3
                                 'mawp & rdp
                                 fConvert = CSng(DataSet.Tables("Results").Rows(j).Item(k))
-                                fConvert = UnitConverter.Convert(fConvert, UnitConversion.UnitTypeEnum.TypePressure, "psiG", SharedData.ReportFooter)
+                                fConvert = UnitConverter.Convert(fConvert, UnitConversion.UnitTypeEnum.TypePressure, "psiG", SharedData.InputPressureUnit)
                                 .Item(k, j).Value = Format(fConvert, "######0.000")
                             Case Else
                                 ' Columns 9 and 10 also land here, so the hidden ID column holds
@@ -276,11 +276,11 @@ Public Class SelectCylinderForm
                                 Select Case j
                                     Case 0
                                         fConvert = CSng(TempDataSet.Tables("Results").Rows(0).Item(j))
-                                        fConvert = UnitConverter.Convert(fConvert, UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.RotationUnit)
+                                        fConvert = UnitConverter.Convert(fConvert, UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.InputLengthUnit)
                                         .Item(j, k).Value = Format(fConvert, "######0.000")
                                     Case 2, 3   'mawp & rdp
                                         fConvert = CSng(TempDataSet.Tables("Results").Rows(0).Item(j))
-                                        fConvert = UnitConverter.Convert(fConvert, UnitConversion.UnitTypeEnum.TypePressure, "psiG", SharedData.ReportFooter)
+                                        fConvert = UnitConverter.Convert(fConvert, UnitConversion.UnitTypeEnum.TypePressure, "psiG", SharedData.InputPressureUnit)
                                         .Item(j, k).Value = Format(fConvert, "######0.000")
 
                                     Case Else
@@ -724,11 +724,11 @@ Public Class SelectCylinderForm
                                 Select Case i
                                     Case 0
                                         fConvert = CSng(DataSet.Tables("Results").Rows(0).Item(i))
-                                        fConvert = UnitConverter.Convert(fConvert, UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.RotationUnit)
+                                        fConvert = UnitConverter.Convert(fConvert, UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.InputLengthUnit)
                                         .Item(i, k).Value = Format(fConvert, "######0.000")
                                     Case 2, 3
                                         fConvert = CSng(DataSet.Tables("Results").Rows(0).Item(i))
-                                        fConvert = UnitConverter.Convert(fConvert, UnitConversion.UnitTypeEnum.TypePressure, "psiG", SharedData.ReportFooter)
+                                        fConvert = UnitConverter.Convert(fConvert, UnitConversion.UnitTypeEnum.TypePressure, "psiG", SharedData.InputPressureUnit)
                                         .Item(i, k).Value = Format(fConvert, "######0.000")
                                     Case Else
                                         .Item(i, k).Value = CStr(DataSet.Tables("Results").Rows(0).Item(i))

@@ -322,14 +322,14 @@ Module SharedData
 
 #Region " Translation uses this stuff elsewhere "
 
-    Public ReportHeader As String
-    Public ReportFooter As String
-    Public DefaultUnit As String
+    Public InputAbsPressureUnit As String
+    Public InputPressureUnit As String
+    Public InputTemperatureUnit As String
     Public TemperatureUnit As String
-    Public PressureUnit As String
-    Public FlowUnit As String
-    Public RotationUnit As String
-    Public SpeedUnit As String
+    Public InputFlowUnit As String
+    Public InputPowerUnit As String
+    Public InputLengthUnit As String
+    Public InputForceUnit As String
     Public LengthUnit As String
     Public VolumeUnit As String
     Public MassUnit As String
@@ -340,14 +340,14 @@ Module SharedData
     Public TimeUnit As String
     Public DensityUnit As String
     Public ViscosityUnit As String
-    Public EnergyUnit As String
-    Public FuelUnit As String
-    Public ShortLabel As String
+    Public ReportAbsPressureUnit As String
+    Public ReportPressureUnit As String
+    Public ReportTemperatureUnit As String
     Public LongLabel As String
-    Public GroupLabel As String
-    Public HeaderLabel As String
-    Public FooterLabel As String
-    Public NoteText As String
+    Public ReportFlowUnit As String
+    Public ReportPowerUnit As String
+    Public ReportLengthUnit As String
+    Public ReportForceUnit As String
     Public CommentText As String
 
 #End Region
@@ -763,16 +763,16 @@ UnitTypeEnum.TypeSpecificHeatConst}
             For stage = 1 To .NumberOfStages
                 text = text & "Stg#" & Format(stage, "0") & "="
                 ' 99999 in column 3 marks a stage whose value prints as "varies" instead of a
-                ' number. Column 21 is read as degF and converted to DefaultUnit.
+                ' number. Column 21 is read as degF and converted to InputTemperatureUnit.
                 If .StageInfo(stage, 3) <> 99999 Then
-                    temperature = CSng(converter.Convert(CSng(.StageInfo(stage, 21)), UnitTypeEnum.TypeTemperature, "degF", DefaultUnit))
+                    temperature = CSng(converter.Convert(CSng(.StageInfo(stage, 21)), UnitTypeEnum.TypeTemperature, "degF", InputTemperatureUnit))
                     text &= Format(temperature, "##0.0")
                 Else
                     text &= "varies"
                 End If
                 text &= ","
             Next
-            text &= DefaultUnit
+            text &= InputTemperatureUnit
         End With
         Return " - SuctTemps: " & text
     End Function

@@ -179,8 +179,8 @@ Public Class StartUpReviewForm
                 ' Strips carriage returns so each step stays on one report line.
                 strTemp = Replace(strTemp, Chr(13), "")
 
-                ' Pd is converted from psig to the ReportFooter unit shown in the header.
-                strTemp = "  Pd=" & Format(DischargePressureInput.Convert(dblTemp, UnitTypeEnum.TypePressure, "psig", SharedData.ReportFooter), "#####0.000") & ", Issues: " & strTemp
+                ' Pd is converted from psig to the InputPressureUnit unit shown in the header.
+                strTemp = "  Pd=" & Format(DischargePressureInput.Convert(dblTemp, UnitTypeEnum.TypePressure, "psig", SharedData.InputPressureUnit), "#####0.000") & ", Issues: " & strTemp
 
                 ' A short report drops the per-step lines and keeps only the summaries added after
                 ' each loop.
@@ -310,7 +310,7 @@ Public Class StartUpReviewForm
         strResults &= "Start Up Speed = " & Format(ucMinSpeed.ReturnValue, "#####0") & Chr(13) & Chr(10)
         strResults &= "  Online Speed = " & Format(ucOnlineSpeed.ReturnValue, "#####0") & Chr(13) & Chr(10) & Chr(13) & Chr(10)
 
-        strResults &= "Inlet Pressure = " & Format(SuctionPressureInput.Convert(SuctionPressureInput.ReturnValue, UnitTypeEnum.TypePressure, "psig", SharedData.ReportFooter), "#####0.000") & " " & SharedData.ReportFooter & Chr(13) & Chr(10) & Chr(13) & Chr(10)
+        strResults &= "Inlet Pressure = " & Format(SuctionPressureInput.Convert(SuctionPressureInput.ReturnValue, UnitTypeEnum.TypePressure, "psig", SharedData.InputPressureUnit), "#####0.000") & " " & SharedData.InputPressureUnit & Chr(13) & Chr(10) & Chr(13) & Chr(10)
         strResults &= "Hardware Settings During Start Up:" & Chr(13) & Chr(10)
         'Write hardware settings into strResults
         For i = 1 To SharedData.KernelControl.NumberOfCylinders
@@ -333,7 +333,7 @@ Public Class StartUpReviewForm
             End With
         Next i
         ' The header ends with the Pd unit line that the bypass-closing step lines follow.
-        GetHwList = strResults & Chr(13) & Chr(10) & "Results of Closing Bypass: (Pd pressure units: " & SharedData.ReportFooter & ")" & Chr(13) & Chr(10)
+        GetHwList = strResults & Chr(13) & Chr(10) & "Results of Closing Bypass: (Pd pressure units: " & SharedData.InputPressureUnit & ")" & Chr(13) & Chr(10)
     End Function
 
     Private Sub cmdCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCopy.Click
