@@ -12,17 +12,17 @@ Public Class ApplicationLimitsForm
         unitConverter.AtmPressure = AppInfo.Analysis.PerformanceData.ucAtmPress.ReturnValue
 
         'transfer current 
-        txtTdLimit.Text = Format(unitConverter.Convert(SharedData.PointerX, UnitTypeEnum.TypeTemperature, "deg F", SharedData.InputTemperatureUnit), "#####0.00")
+        txtTdLimit.Text = Format(unitConverter.Convert(SharedData.MaxDischargeTemp, UnitTypeEnum.TypeTemperature, "deg F", SharedData.InputTemperatureUnit), "#####0.00")
         lblTemperatureUnits.Text = SharedData.InputTemperatureUnit
         lblTemperatureUnits2.Text = SharedData.InputTemperatureUnit
 
-        txtMinAllowSuctVE.Text = SharedData.ViewHeight
-        txtMinAllowedDischVE.Text = SharedData.ScaleFactor
-        txtMinAllowedPinRev.Text = SharedData.PointerY
-        txtMinAllowedOppForcePinRev.Text = SharedData.DrawAreaHeight
+        txtMinAllowSuctVE.Text = SharedData.MinSuctionVE
+        txtMinAllowedDischVE.Text = SharedData.MinDischargeVE
+        txtMinAllowedPinRev.Text = SharedData.MinPinReversal
+        txtMinAllowedOppForcePinRev.Text = SharedData.MinOppositeForce
 
-        txtTdWarning.Text = Format(unitConverter.Convert(SharedData.OffsetX, UnitTypeEnum.TypeTemperature, "deg F", SharedData.InputTemperatureUnit), "#####0.00")
-        txtMinAllowedPinRevWarning.Text = SharedData.OffsetY
+        txtTdWarning.Text = Format(unitConverter.Convert(SharedData.DischargeTempWarning, UnitTypeEnum.TypeTemperature, "deg F", SharedData.InputTemperatureUnit), "#####0.00")
+        txtMinAllowedPinRevWarning.Text = SharedData.PinReversalWarning
 
         ''make sure there is a item to select
         Dim i As Integer
@@ -98,15 +98,15 @@ Public Class ApplicationLimitsForm
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
 
         'transfer values to our program variables
-        SharedData.PointerX = unitConverter.Convert(SharedData.ParseFloatOrZero(txtTdLimit.Text), UnitTypeEnum.TypeTemperature, SharedData.InputTemperatureUnit, "deg F")
-        SharedData.ViewHeight = SharedData.ParseFloatOrZero(txtMinAllowSuctVE.Text)
-        SharedData.ScaleFactor = SharedData.ParseFloatOrZero(txtMinAllowedDischVE.Text)
-        SharedData.PointerY = SharedData.ParseFloatOrZero(txtMinAllowedPinRev.Text)
-        SharedData.DrawAreaHeight = SharedData.ParseFloatOrZero(txtMinAllowedOppForcePinRev.Text)
+        SharedData.MaxDischargeTemp = unitConverter.Convert(SharedData.ParseFloatOrZero(txtTdLimit.Text), UnitTypeEnum.TypeTemperature, SharedData.InputTemperatureUnit, "deg F")
+        SharedData.MinSuctionVE = SharedData.ParseFloatOrZero(txtMinAllowSuctVE.Text)
+        SharedData.MinDischargeVE = SharedData.ParseFloatOrZero(txtMinAllowedDischVE.Text)
+        SharedData.MinPinReversal = SharedData.ParseFloatOrZero(txtMinAllowedPinRev.Text)
+        SharedData.MinOppositeForce = SharedData.ParseFloatOrZero(txtMinAllowedOppForcePinRev.Text)
 
         ' Temperatures are stored in deg F and converted only for display.
-        SharedData.OffsetX = unitConverter.Convert(SharedData.ParseFloatOrZero(txtTdWarning.Text), UnitTypeEnum.TypeTemperature, SharedData.InputTemperatureUnit, "deg F")
-        SharedData.OffsetY = SharedData.ParseFloatOrZero(txtMinAllowedPinRevWarning.Text)
+        SharedData.DischargeTempWarning = unitConverter.Convert(SharedData.ParseFloatOrZero(txtTdWarning.Text), UnitTypeEnum.TypeTemperature, SharedData.InputTemperatureUnit, "deg F")
+        SharedData.PinReversalWarning = SharedData.ParseFloatOrZero(txtMinAllowedPinRevWarning.Text)
 
         With SharedData.Project.FrameSpec
             Dim x As Single
@@ -203,13 +203,13 @@ Public Class ApplicationLimitsForm
     Handles txtMinAllowedOppForcePinRev.Leave, txtMinAllowedPinRev.Leave, txtMinAllowSuctVE.Leave, txtMinAllowedDischVE.Leave, txtTdLimit.Leave
         selectAllDone = False
 
-        ' The warning boxes are read back from OffsetX and OffsetY after UpdateOffsets, so they
-        ' show whatever that call leaves there.
-        SharedData.PointerX = unitConverter.Convert(SharedData.ParseFloatOrZero(txtTdLimit.Text), UnitTypeEnum.TypeTemperature, SharedData.InputTemperatureUnit, "deg F")
-        SharedData.PointerY = SharedData.ParseFloatOrZero(txtMinAllowedPinRev.Text)
-        SharedData.UpdateOffsets()
-        txtTdWarning.Text = Format(unitConverter.Convert(SharedData.OffsetX, UnitTypeEnum.TypeTemperature, "deg F", SharedData.InputTemperatureUnit), "######0.00")
-        txtMinAllowedPinRevWarning.Text = SharedData.OffsetY
+        ' The warning boxes are read back from DischargeTempWarning and PinReversalWarning after
+        ' UpdateWarnings, so they show whatever that call leaves there.
+        SharedData.MaxDischargeTemp = unitConverter.Convert(SharedData.ParseFloatOrZero(txtTdLimit.Text), UnitTypeEnum.TypeTemperature, SharedData.InputTemperatureUnit, "deg F")
+        SharedData.MinPinReversal = SharedData.ParseFloatOrZero(txtMinAllowedPinRev.Text)
+        SharedData.UpdateWarnings()
+        txtTdWarning.Text = Format(unitConverter.Convert(SharedData.DischargeTempWarning, UnitTypeEnum.TypeTemperature, "deg F", SharedData.InputTemperatureUnit), "######0.00")
+        txtMinAllowedPinRevWarning.Text = SharedData.PinReversalWarning
 
 
     End Sub

@@ -55,7 +55,7 @@ Partial Public Class GasPropertiesForm
         Dim messageDialog As New ACI_Message_Box.ACIMsgBox
         Dim rowIndex As Integer, gasK As Single
 
-        Dim fileName = SharedData.ReportFileName & "\GeneralGases_Properties.dat"
+        Dim fileName = SharedData.DataFolder & "\GeneralGases_Properties.dat"
         Dim parser As Microsoft.VisualBasic.FileIO.TextFieldParser = Nothing
         Try
             parser = New Microsoft.VisualBasic.FileIO.TextFieldParser(fileName)

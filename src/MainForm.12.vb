@@ -467,10 +467,10 @@ Partial Public Class MainForm
                 End If
 
                 'VolumeEffic. & Delivery/Event
-                value = SharedData.ViewHeight
+                value = SharedData.MinSuctionVE
 
-                ' The volumetric efficiency text is checked against SharedData.ViewHeight and the
-                ' delivery text against SharedData.ScaleFactor, as minimums.
+                ' The volumetric efficiency text is checked against SharedData.MinSuctionVE and the
+                ' delivery text against SharedData.MinDischargeVE, as minimums.
                 toShow = FormatAgainstMinimum(CStr(gridCylPerf(9, rowIndex).Value), value)
 
                 token = "[" & label & "VES]"
@@ -482,7 +482,7 @@ Partial Public Class MainForm
                     position = 0
                 End If
 
-                value = SharedData.ScaleFactor
+                value = SharedData.MinDischargeVE
                 toShow = FormatAgainstMinimum(CStr(gridCylPerf(10, rowIndex).Value), value)
 
                 token = "[" & label & "DEVENT]"

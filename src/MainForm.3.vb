@@ -44,13 +44,13 @@ Partial Public Class MainForm
             If Warn = vbNo Then Return False
         End If
 
-        SharedData.PointerX = 325
-        SharedData.ViewHeight = 15
-        SharedData.ScaleFactor = 10
-        SharedData.DrawAreaHeight = 15
-        SharedData.PointerY = 30
-        SharedData.OffsetX = 300
-        SharedData.OffsetY = 30
+        SharedData.MaxDischargeTemp = 325
+        SharedData.MinSuctionVE = 15
+        SharedData.MinDischargeVE = 10
+        SharedData.MinOppositeForce = 15
+        SharedData.MinPinReversal = 30
+        SharedData.DischargeTempWarning = 300
+        SharedData.PinReversalWarning = 30
         ' Same defaults as the "670" and "350" written to rows 5 and 6 of gridUserEnterGasProp
         ' below.
         _pressureRatioValue = 350
@@ -506,7 +506,7 @@ Partial Public Class MainForm
             SharedData.KernelControl.ACI_SetCylinderToGraph(-1)
         End If
         ' Runs after the frame offsets near the top have been reset to their defaults.
-        Call SharedData.UpdateOffsets()
+        Call SharedData.UpdateWarnings()
 
         If _isCaseLocked = True Then Call UpdateFormControls()
 

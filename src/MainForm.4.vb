@@ -57,11 +57,11 @@ Partial Public Class MainForm
                         txtCustomerEmail.Text = reader.ReadString
                         txtCustomerMisc.Text = reader.ReadString
 
-                        SharedData.PointerX = reader.ReadSingle
-                        SharedData.ScaleFactor = reader.ReadSingle
-                        SharedData.ViewHeight = reader.ReadSingle
-                        SharedData.PointerY = reader.ReadSingle
-                        SharedData.DrawAreaHeight = reader.ReadSingle
+                        SharedData.MaxDischargeTemp = reader.ReadSingle
+                        SharedData.MinDischargeVE = reader.ReadSingle
+                        SharedData.MinSuctionVE = reader.ReadSingle
+                        SharedData.MinPinReversal = reader.ReadSingle
+                        SharedData.MinOppositeForce = reader.ReadSingle
 
                         cmbSetAllInput.SelectedIndex = reader.ReadInt32
                         cmbSetAllOutput.SelectedIndex = reader.ReadInt32
@@ -533,7 +533,7 @@ Partial Public Class MainForm
                     SharedData.ShowWarnings = False
                     SharedData.IsLoaded = False
                     Call CoolResetValues()
-                    Call SharedData.UpdateOffsets()
+                    Call SharedData.UpdateWarnings()
                     ' The working folder follows the loaded file's folder.
                     Call ChangeDirectory(Path.GetDirectoryName(SharedData.ProjectName))
                     Call GUIChangesEnableControls(SharedData.ProjectName)

@@ -35,7 +35,7 @@ Partial Public Class MainForm
     ' GasAnalysisOK runs with the user name as project name and metric units on. Both settings are
     ' restored right after it.
     TempString = SharedData.ProjectName
-    SharedData.ProjectName = SharedData.UserName
+    SharedData.ProjectName = SharedData.UserSetupFile
     SharedData.UseMetricUnits = True
     GasAnalysisOK()
     SharedData.UseMetricUnits = False

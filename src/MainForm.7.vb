@@ -123,10 +123,10 @@ Partial Public Class MainForm
         FrameVars.MaxRatioForVE = 3
         FrameVars.MaxVolumetricEfficiency = 1
         FrameVars.MechEfficiency = 0.95
-        FrameVars.MinDegreesOfReversal = SharedData.PointerY
-        FrameVars.MinReversalOppForce = SharedData.DrawAreaHeight / 100
-        FrameVars.MinVE = SharedData.ViewHeight / 100
-        FrameVars.MinVEd = SharedData.ScaleFactor / 100
+        FrameVars.MinDegreesOfReversal = SharedData.MinPinReversal
+        FrameVars.MinReversalOppForce = SharedData.MinOppositeForce / 100
+        FrameVars.MinVE = SharedData.MinSuctionVE / 100
+        FrameVars.MinVEd = SharedData.MinDischargeVE / 100
         FrameVars.ModelName = DocaeSys.Tables("Results").Rows(0).Item(0)
         FrameVars.PLAdjustment = 1
         FrameVars.PulsationAdjustmentCAP = 1

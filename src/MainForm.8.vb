@@ -34,7 +34,7 @@ Partial Public Class MainForm
                 .CompressorModel.Cylinders(count).RefStage = 1
                 .CompressorModel.Cylinders(count).Omitted = True
                 .CompressorModel.Cylinders(count).ThrowNumber = x
-                .CompressorModel.Cylinders(count).HE.MaxDischargeTempF = SharedData.PointerX - SharedData.Project.FrameSpec.Offsets(0)
+                .CompressorModel.Cylinders(count).HE.MaxDischargeTempF = SharedData.MaxDischargeTemp - SharedData.Project.FrameSpec.Offsets(0)
                 .CompressorModel.Cylinders(count).CE.MaxDischargeTempF = .CompressorModel.Cylinders(count).HE.MaxDischargeTempF
                 Return True
             End If
@@ -215,7 +215,7 @@ Partial Public Class MainForm
                     .PulsationAdjustmentCAP = 1
                     .PulsationAdjustmentHP = 1
                     .ValveLossAdjustment = 1
-                    .MaxDischargeTempF = SharedData.PointerX - SharedData.Project.FrameSpec.Offsets(0)
+                    .MaxDischargeTempF = SharedData.MaxDischargeTemp - SharedData.Project.FrameSpec.Offsets(0)
 
                     .SuctValvesPerCorner = nomSuctions
                     .DeactSuctValvesPerCorner = .SuctValvesPerCorner
@@ -452,7 +452,7 @@ Partial Public Class MainForm
                     .PulsationAdjustmentCAP = 1
                     .PulsationAdjustmentHP = 1
                     .ValveLossAdjustment = 1
-                    .MaxDischargeTempF = SharedData.PointerX - SharedData.Project.FrameSpec.Offsets(0)
+                    .MaxDischargeTempF = SharedData.MaxDischargeTemp - SharedData.Project.FrameSpec.Offsets(0)
 
 
                     .SuctValvesPerCorner = nomSuctions

@@ -109,7 +109,7 @@ Partial Public Class MainForm
             ' RefreshStgArrays runs with the user name in ProjectName, and the project name is put
             ' back right after it.
             sTemp = SharedData.ProjectName
-            SharedData.ProjectName = SharedData.UserName
+            SharedData.ProjectName = SharedData.UserSetupFile
             Call RefreshStgArrays()
             SharedData.ProjectName = sTemp
 

@@ -34,11 +34,11 @@ Partial Public Class MainForm
             writer.Write(txtCustomerEmail.Text)
             writer.Write(txtCustomerMisc.Text)
 
-            writer.Write(SharedData.PointerX)
-            writer.Write(SharedData.ScaleFactor)
-            writer.Write(SharedData.ViewHeight)
-            writer.Write(SharedData.PointerY)
-            writer.Write(SharedData.DrawAreaHeight)
+            writer.Write(SharedData.MaxDischargeTemp)
+            writer.Write(SharedData.MinDischargeVE)
+            writer.Write(SharedData.MinSuctionVE)
+            writer.Write(SharedData.MinPinReversal)
+            writer.Write(SharedData.MinOppositeForce)
 
             writer.Write(cmbSetAllInput.SelectedIndex)
             writer.Write(cmbSetAllOutput.SelectedIndex)
@@ -359,7 +359,7 @@ Partial Public Class MainForm
         ChDir(folder)
         OpenFileDialog1.InitialDirectory = folder
         SaveFileDialog1.InitialDirectory = folder
-        If folder <> System.IO.Path.GetDirectoryName(SharedData.UserName) Then
+        If folder <> System.IO.Path.GetDirectoryName(SharedData.UserSetupFile) Then
             AddRecentItem("RecentPlace", folder)
         End If
     End Sub
@@ -370,7 +370,7 @@ Partial Public Class MainForm
     ''' </summary>
     Private Sub GUIChangesEnableControls(ByVal fileName As String)
         Call UpdateDriverAndFrameInformation()
-        If fileName <> SharedData.UserName Then
+        If fileName <> SharedData.UserSetupFile Then
             AddRecentItem("RecentFile", fileName)
         End If
     End Sub

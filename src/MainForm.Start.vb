@@ -11,11 +11,11 @@ Partial Public Class MainForm
         SharedData.ShowWarnings = False
         TryStartNewModel()
         CopyUnitNames()
-        If System.IO.File.Exists(SharedData.UserName) Then
+        If System.IO.File.Exists(SharedData.UserSetupFile) Then
             Dim caption As String = Me.Text
-            SharedData.ProjectName = SharedData.UserName
+            SharedData.ProjectName = SharedData.UserSetupFile
             LoadSavedFile()
-            System.IO.File.Delete(SharedData.UserName)
+            System.IO.File.Delete(SharedData.UserSetupFile)
             SharedData.ProjectName = ""
             Me.Text = caption
         End If

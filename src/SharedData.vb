@@ -12,8 +12,8 @@ Module SharedData
     Public Project As Project2
     Public KernelControl As New eRCM_Kernel.eRCM_KernelControl
     Public ProjectName As String
-    Public UserName As String
-    Public ReportFileName As String
+    Public UserSetupFile As String
+    Public DataFolder As String
     Public ReportDirectory As String
     Public ShowWarnings As Boolean
     Public UseMetricUnits As Boolean
@@ -37,13 +37,13 @@ Module SharedData
     ' dim a global Reverse Polish Notation object for autocomplete decimal calculator
     Public Calculator As SubSystems.RP.Rpn
     Public ReportDocument As PDFTech.PDFDocument
-    Public PointerX As Single
-    Public ViewHeight As Single
-    Public ScaleFactor As Single
-    Public DrawAreaHeight As Single
-    Public PointerY As Single
-    Public OffsetX As Single
-    Public OffsetY As Single
+    Public MaxDischargeTemp As Single
+    Public MinSuctionVE As Single
+    Public MinDischargeVE As Single
+    Public MinOppositeForce As Single
+    Public MinPinReversal As Single
+    Public DischargeTempWarning As Single
+    Public PinReversalWarning As Single
     ''' <summary>
     ''' Adding this to a Fahrenheit temperature gives Rankine, e.g. 60 °F is 519.67 °R.
     ''' </summary>
@@ -695,11 +695,12 @@ UnitTypeEnum.TypeSpecificHeatConst}
         Return result
     End Function
 
-    Public Sub UpdateOffsets()
+    Public Sub UpdateWarnings()
         With Project.FrameSpec
-            ' Offsets needs at least 4 entries. X subtracts entry 0, while Y adds entry 3.
-            OffsetX = PointerX - .Offsets(0)
-            OffsetY = PointerY + .Offsets(3)
+            ' Offsets needs at least 4 entries. The temperature warning subtracts entry 0, while the
+            ' pin-reversal warning adds entry 3.
+            DischargeTempWarning = MaxDischargeTemp - .Offsets(0)
+            PinReversalWarning = MinPinReversal + .Offsets(3)
         End With
     End Sub
 

@@ -35,7 +35,7 @@ Public Class UserRightsForm
             Dim oButtonPress As New ACI_Message_Box.ACIMsgBox
             Call oButtonPress.Display("The program needs to restart to take this change into affect. Current work will be saved and restored when the program starts up again.", vbOKOnly, "Contoso Industrial", "", SharedData.Translations.GetString("sOk"), "", Nothing, Nothing)
             Dim sOldScenario As String = SharedData.ProjectName
-            SharedData.ProjectName = SharedData.UserName
+            SharedData.ProjectName = SharedData.UserSetupFile
             SharedData.UseMetricUnits = True
             AppInfo.Analysis.PerformanceData.SaveSetupFile()
             SharedData.UseMetricUnits = False

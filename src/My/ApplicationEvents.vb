@@ -25,16 +25,16 @@ Namespace My
 
             Dim setupFolder As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "MiveRo")
             IO.Directory.CreateDirectory(setupFolder)
-            SharedData.UserName = IO.Path.Combine(setupFolder, "UserSetup.aeps")
-            SharedData.ReportFileName = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(MyApplication).Assembly.Location), "Data")
-            SharedData.Database = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & IO.Path.Combine(SharedData.ReportFileName, "Compressors.sql"))
+            SharedData.UserSetupFile = IO.Path.Combine(setupFolder, "UserSetup.aeps")
+            SharedData.DataFolder = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(MyApplication).Assembly.Location), "Data")
+            SharedData.Database = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & IO.Path.Combine(SharedData.DataFolder, "Compressors.sql"))
             SharedData.Database.Open()
             AllocateSharedArrays()
             SharedData.Calculator = New SubSystems.RP.Rpn
             ' The report's logo texts: blank placeholders.
             SharedData.SelectedEngine = ""
             SharedData.EngineModel = ""
-            SharedData.StageValues(0) = IO.File.ReadAllText(IO.Path.Combine(SharedData.ReportFileName, "ReportTemplate.rtf"))
+            SharedData.StageValues(0) = IO.File.ReadAllText(IO.Path.Combine(SharedData.DataFolder, "ReportTemplate.rtf"))
         End Sub
 
         ' The shared structures hold arrays that nothing else allocates; sizes are those the code indexes.

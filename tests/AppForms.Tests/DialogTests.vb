@@ -194,13 +194,13 @@ Public Class DialogTests
         Assert.Equal({25.0F, 100.0F, 100.0F, 0.0F, 100.0F}, {SharedData.Project.FrameSpec.Offsets(0), SharedData.Project.FrameSpec.Offsets(1), SharedData.Project.FrameSpec.Offsets(2), SharedData.Project.FrameSpec.Offsets(3), SharedData.Project.FrameSpec.Offsets(4)})
 
         ' Shown in Celsius, leaving the limit box keeps the limit in Fahrenheit and the warning 25 °F below it.
-        Dim limit As Single = SharedData.PointerX
+        Dim limit As Single = SharedData.MaxDischargeTemp
         w.ucTemperatureUnits1.DisplayUnit = "deg C"
         Try
             TestStart.Answer("ApplicationLimitsForm", "cmdClose", Sub(f) TestStart.Invoke(Find(Of TextBox)(f, "txtTdLimit"), "OnLeave", EventArgs.Empty))
             w.mnuAppLimits.PerformClick()
-            Assert.Equal(limit, SharedData.PointerX, 1)
-            Assert.Equal(limit - 25, SharedData.OffsetX, 1)
+            Assert.Equal(limit, SharedData.MaxDischargeTemp, 1)
+            Assert.Equal(limit - 25, SharedData.DischargeTempWarning, 1)
         Finally
             w.ucTemperatureUnits1.DisplayUnit = "deg F"
         End Try

@@ -19,7 +19,7 @@ Friend Module TestStart
             key.Close()
             Answer("LicenseForm", "cmdAccept")
             App.Forms.My.MyApplication.StartProgram()
-            If IO.File.Exists(SharedData.UserName) Then IO.File.Delete(SharedData.UserName)
+            If IO.File.Exists(SharedData.UserSetupFile) Then IO.File.Delete(SharedData.UserSetupFile)
             _started = True
         End If
         For Each waiting As Timer In _pending
