@@ -135,7 +135,7 @@ Partial Public Class MainForm
                         ucAtmPress.DisplayValue = reader.ReadSingle
                         ' Elevation is derived from the atmospheric pressure just read, so it must
                         ' follow that read.
-                        ucElevation.ReturnValue = SharedData.AltitudeToPressure(ucAtmPress.ReturnValue)
+                        ucElevation.ReturnValue = SharedData.PressureToAltitude(ucAtmPress.ReturnValue)
                         ' This second read replaces the value set two lines above. Both reads must
                         ' stay so the stream stays aligned.
                         ucTempBase.DisplayValue = reader.ReadSingle

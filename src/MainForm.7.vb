@@ -743,7 +743,7 @@ Partial Public Class MainForm
         'Setup atmospheric pressure in station
         AtmPress = ucAtmPress.ReturnValue
         SharedData.KernelControl.TheStation.AtmPressure = AtmPress
-        ucElevation.ReturnValue = SharedData.AltitudeToPressure(AtmPress)
+        ucElevation.ReturnValue = SharedData.PressureToAltitude(AtmPress)
         SharedData.KernelControl.TheStation.Elevation = ucElevation.ReturnValue
 
         SharedData.IsLoaded = TmpDeviceOpt

@@ -474,7 +474,7 @@ UnitTypeEnum.TypeSpecificHeatConst}
     ''' taking the smaller root. Example: value 14.69595 gives a discriminant of 0.0005385^2, so h =
     ''' 0.
     ''' </summary>
-    Public Function AltitudeToPressure(ByVal value As Single) As Single
+    Public Function PressureToAltitude(ByVal value As Single) As Single
         Dim discriminant As Single
         Select Case KernelControl.OEMID()
             Case 3, 4
@@ -502,10 +502,10 @@ UnitTypeEnum.TypeSpecificHeatConst}
     End Function
 
     ''' <summary>
-    ''' For OEM ids 3 and 4 this evaluates the quadratic that AltitudeToPressure solves. Example: 0
+    ''' For OEM ids 3 and 4 this evaluates the quadratic that PressureToAltitude solves. Example: 0
     ''' gives 14.69595, and 1000 gives 14.16545.
     ''' </summary>
-    Public Function PressureToAltitude(ByVal value As Single) As Single
+    Public Function AltitudeToPressure(ByVal value As Single) As Single
         Select Case KernelControl.OEMID()
             Case 3, 4
                 ' Inputs at or below -560 return a flat 15 instead of evaluating the quadratic.
