@@ -350,10 +350,10 @@ Partial Public Class MainForm
 
         ' driver data
         With SharedData.Project.CurrentDriver
-            ' When either .ValveTiming or .PortArea is zero, the driver shows as "None Selected".
+            ' When either .RatedPower or .RatedSpeed is zero, the driver shows as "None Selected".
             ' Every other driver token is then replaced with an empty string, so no raw token is
             ' left in the page.
-            If .ValveTiming = 0 Or .PortArea = 0 Then
+            If .RatedPower = 0 Or .RatedSpeed = 0 Then
                 temp_string = "None Selected"
                 keyword = "[DTYPE]"
                 ' [DTYPE] is searched from the position saved at [RLOAD]; its own position is then
@@ -446,7 +446,7 @@ Partial Public Class MainForm
                 flowedit = startpos
 
                 ' driver manufacturer
-                temp_string = .ShortName
+                temp_string = .Oem
                 keyword = "[DMAN]"
                 startpos = filepath.IndexOf(keyword, startpos)
                 If startpos > 0 Then
@@ -457,7 +457,7 @@ Partial Public Class MainForm
                 End If
 
                 ' driver model
-                temp_string = .LongName
+                temp_string = .Model
                 keyword = "[DMODEL]"
                 startpos = filepath.IndexOf(keyword, startpos)
                 If startpos > 0 Then
@@ -468,8 +468,8 @@ Partial Public Class MainForm
                 End If
 
                 ' horsepower
-                temp_string = Format(ucPerfFlow.Convert(.ValveTiming, UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.ReportPowerUnit), "########0.0") + " " + SharedData.ReportPowerUnit
-                ' .ValveTiming is shown as power converted from HP; .PortArea is shown below as
+                temp_string = Format(ucPerfFlow.Convert(.RatedPower, UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.ReportPowerUnit), "########0.0") + " " + SharedData.ReportPowerUnit
+                ' .RatedPower is shown as power converted from HP; .RatedSpeed is shown below as
                 ' the speed, unconverted.
                 keyword = "[DRLOAD]"
                 startpos = filepath.IndexOf(keyword, startpos)
@@ -481,7 +481,7 @@ Partial Public Class MainForm
                 End If
 
                 ' rpm
-                temp_string = .PortArea
+                temp_string = .RatedSpeed
                 keyword = "[DRSPEED]"
                 startpos = filepath.IndexOf(keyword, startpos)
                 If startpos > 0 Then

@@ -349,11 +349,11 @@ Partial Public Class MainForm
 
     Private Sub OnResetClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuClearDriver.Click
         With SharedData.Project.CurrentDriver
-            .ShortName = ""
-            .LongName = ""
-            .PortArea = 0
-            .ValveTiming = 0
-            .TableColumns = 0
+            .Oem = ""
+            .Model = ""
+            .RatedSpeed = 0
+            .RatedPower = 0
+            .DriverId = 0
         End With
         ' The driver's names and numeric fields are blanked first, then cp_ClearDriverInfo
         ' clears the rest of the driver data.

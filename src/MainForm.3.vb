@@ -384,13 +384,13 @@ Partial Public Class MainForm
                 .TableRows = 0
                 .InletDiameter = 100
                 .ValveLift = 120
-                .ShortName = ""
-                .LongName = ""
+                .Oem = ""
+                .Model = ""
                 .ValveSeat = 0
-                .ValveTiming = 0
-                .PortArea = 0
+                .RatedPower = 0
+                .RatedSpeed = 0
                 .IsEnabled = False
-                .TableColumns = 0
+                .DriverId = 0
             End With
             ' Cylinders are indexed 1 to 6, and index 0 is not touched. Counts, ids and states are
             ' reset to -1, while ranks, sizes and flags go to 0 or False.

@@ -289,12 +289,12 @@ Partial Public Class MainForm
                                 .TableRows = reader.ReadInt32
                                 .InletDiameter = reader.ReadSingle
                                 .ValveLift = reader.ReadSingle
-                                .ShortName = reader.ReadString
-                                .LongName = reader.ReadString
+                                .Oem = reader.ReadString
+                                .Model = reader.ReadString
                                 .ValveSeat = reader.ReadSingle
-                                .ValveTiming = reader.ReadSingle
-                                .PortArea = reader.ReadSingle
-                                .TableColumns = reader.ReadInt32
+                                .RatedPower = reader.ReadSingle
+                                .RatedSpeed = reader.ReadSingle
+                                .DriverId = reader.ReadInt32
                             End With
 
                             ' Seven cylinder records (0 to 6) are stored. The later LastStage
@@ -396,15 +396,15 @@ Partial Public Class MainForm
                                     .InletDiameter = reader.ReadSingle
                                     .ValveLift = reader.ReadSingle
 
-                                    .ShortName = reader.ReadString
+                                    .Oem = reader.ReadString
 
-                                    .LongName = reader.ReadString
+                                    .Model = reader.ReadString
 
                                     .ValveSeat = reader.ReadSingle
-                                    .ValveTiming = reader.ReadSingle
-                                    .PortArea = reader.ReadSingle
+                                    .RatedPower = reader.ReadSingle
+                                    .RatedSpeed = reader.ReadSingle
 
-                                    .TableColumns = reader.ReadInt32
+                                    .DriverId = reader.ReadInt32
 
                                 End With
                             End With

@@ -202,11 +202,11 @@ Partial Public Class MainForm
           .Scale = 0.0
           .Maximum = 0.0
           With .SectionConfig
-            .TableColumns = 0
-            .ShortName = ""
-            .LongName = ""
-            .ValveTiming = 0.0
-            .PortArea = 0.0
+            .DriverId = 0
+            .Oem = ""
+            .Model = ""
+            .RatedPower = 0.0
+            .RatedSpeed = 0.0
           End With
         End With
 
@@ -279,47 +279,47 @@ Partial Public Class MainForm
     Dim AutoSizeCoolerPA() As Integer = {-9, -8, -9, -26, -26, -14}
     Dim n As Integer 'looping variable
 
-    paAutoSize_Info(0).ShortName = "TorreBex"
-    paAutoSize_Info(0).LongName = "VR330CF"
-    paAutoSize_Info(0).ValveTiming = 72.0!
-    paAutoSize_Info(0).PortArea = 1800.0!
-    paAutoSize_Info(0).TableColumns = 50
+    paAutoSize_Info(0).Oem = "TorreBex"
+    paAutoSize_Info(0).Model = "VR330CF"
+    paAutoSize_Info(0).RatedPower = 72.0!
+    paAutoSize_Info(0).RatedSpeed = 1800.0!
+    paAutoSize_Info(0).DriverId = 50
     ' Gives a 6 by 3 table filled with zeros.
     paAutoSize_Info(0).Table = New Single(5, 2) {}
 
-    paAutoSize_Info(1).ShortName = "TorreBex"
-    paAutoSize_Info(1).LongName = "VR380NA"
-    paAutoSize_Info(1).ValveTiming = 80.0!
-    paAutoSize_Info(1).PortArea = 1800.0!
-    paAutoSize_Info(1).TableColumns = 60
+    paAutoSize_Info(1).Oem = "TorreBex"
+    paAutoSize_Info(1).Model = "VR380NA"
+    paAutoSize_Info(1).RatedPower = 80.0!
+    paAutoSize_Info(1).RatedSpeed = 1800.0!
+    paAutoSize_Info(1).DriverId = 60
     paAutoSize_Info(1).Table = New Single(5, 2) {}
 
-    paAutoSize_Info(2).ShortName = "TorreBex"
-    paAutoSize_Info(2).LongName = "A-90NA"
-    paAutoSize_Info(2).ValveTiming = 109.0!
-    paAutoSize_Info(2).PortArea = 1800.0!
-    paAutoSize_Info(2).TableColumns = 74
+    paAutoSize_Info(2).Oem = "TorreBex"
+    paAutoSize_Info(2).Model = "A-90NA"
+    paAutoSize_Info(2).RatedPower = 109.0!
+    paAutoSize_Info(2).RatedSpeed = 1800.0!
+    paAutoSize_Info(2).DriverId = 74
     paAutoSize_Info(2).Table = New Single(5, 2) {}
 
-    paAutoSize_Info(3).ShortName = "TorreBex"
-    paAutoSize_Info(3).LongName = "A-90TA"
-    paAutoSize_Info(3).ValveTiming = 150.0!
-    paAutoSize_Info(3).PortArea = 1800.0!
-    paAutoSize_Info(3).TableColumns = 83
+    paAutoSize_Info(3).Oem = "TorreBex"
+    paAutoSize_Info(3).Model = "A-90TA"
+    paAutoSize_Info(3).RatedPower = 150.0!
+    paAutoSize_Info(3).RatedSpeed = 1800.0!
+    paAutoSize_Info(3).DriverId = 83
     paAutoSize_Info(3).Table = New Single(5, 2) {}
 
-    paAutoSize_Info(4).ShortName = "Caterpillar"
-    paAutoSize_Info(4).LongName = "G3306NA"
-    paAutoSize_Info(4).ValveTiming = 145.0!
-    paAutoSize_Info(4).PortArea = 1800.0!
-    paAutoSize_Info(4).TableColumns = 110
+    paAutoSize_Info(4).Oem = "Caterpillar"
+    paAutoSize_Info(4).Model = "G3306NA"
+    paAutoSize_Info(4).RatedPower = 145.0!
+    paAutoSize_Info(4).RatedSpeed = 1800.0!
+    paAutoSize_Info(4).DriverId = 110
     paAutoSize_Info(4).Table = New Single(5, 2) {}
 
-    paAutoSize_Info(5).ShortName = "Caterpillar"
-    paAutoSize_Info(5).LongName = "G3306NA"
-    paAutoSize_Info(5).ValveTiming = 215.0!
-    paAutoSize_Info(5).PortArea = 1800.0!
-    paAutoSize_Info(5).TableColumns = 142
+    paAutoSize_Info(5).Oem = "Caterpillar"
+    paAutoSize_Info(5).Model = "G3306NA"
+    paAutoSize_Info(5).RatedPower = 215.0!
+    paAutoSize_Info(5).RatedSpeed = 1800.0!
+    paAutoSize_Info(5).DriverId = 142
     paAutoSize_Info(5).Table = New Single(5, 2) {}
 
     _cachedItems = New Object() {1, 1, 1, 1, 1, 1}

@@ -13,29 +13,29 @@ Partial Public Class MainForm
         If SharedData.UseMetricUnits = False Then
 
             ' A rated power or rpm under 10 counts as no driver at all, not as a small driver.
-            If SharedData.Project.CurrentDriver.ValveTiming < 10 Or SharedData.Project.CurrentDriver.PortArea < 10 Then
+            If SharedData.Project.CurrentDriver.RatedPower < 10 Or SharedData.Project.CurrentDriver.RatedSpeed < 10 Then
 
                 Me.txtDriver.Text = "No Driver!" & vbCrLf & "Double click to Set"
 
             Else
 
-                If Trim(SharedData.Project.CurrentDriver.ShortName) = "" Then
+                If Trim(SharedData.Project.CurrentDriver.Oem) = "" Then
                     Me.txtDriver.Text = "Custom Driver"
                 Else
-                    Me.txtDriver.Text = UCase(Microsoft.VisualBasic.Left(SharedData.Project.CurrentDriver.ShortName, 3)) & "_" & Microsoft.VisualBasic.Left(SharedData.Project.CurrentDriver.LongName, 10)
+                    Me.txtDriver.Text = UCase(Microsoft.VisualBasic.Left(SharedData.Project.CurrentDriver.Oem, 3)) & "_" & Microsoft.VisualBasic.Left(SharedData.Project.CurrentDriver.Model, 10)
 
                 End If
 
-                Me.ToolTip1.SetToolTip(Me.txtDriver, "Driver's Rated Load (no Derates applied) is: " & Format(ucPerfFlow.Convert(SharedData.Project.CurrentDriver.ValveTiming, UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.InputPowerUnit), "####0.0") & " " & SharedData.InputPowerUnit)
+                Me.ToolTip1.SetToolTip(Me.txtDriver, "Driver's Rated Load (no Derates applied) is: " & Format(ucPerfFlow.Convert(SharedData.Project.CurrentDriver.RatedPower, UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.InputPowerUnit), "####0.0") & " " & SharedData.InputPowerUnit)
                 Me.txtDriver.Text += vbCrLf & "Driver Rating: " & vbCrLf
                 ' Derate is a percentage of rated power: 1000 HP with a 10% derate gives 1000 * (1
                 ' - 10/100) = 900 HP before unit conversion.
-                InputPower = SharedData.Project.CurrentDriver.ValveTiming * (1 - ucDriverDerate.ReturnValue / 100)
+                InputPower = SharedData.Project.CurrentDriver.RatedPower * (1 - ucDriverDerate.ReturnValue / 100)
                 If InputPower < 0 Then InputPower = 0    ' added to handle a -100% Driver derate.
 
                 InputPower = ucPerfFlow.Convert(InputPower, UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.InputPowerUnit)
 
-                Me.txtDriver.Text += Format(InputPower, "####0") & " " & SharedData.InputPowerUnit & " @ " & Format(SharedData.Project.CurrentDriver.PortArea, "") & " rpm"
+                Me.txtDriver.Text += Format(InputPower, "####0") & " " & SharedData.InputPowerUnit & " @ " & Format(SharedData.Project.CurrentDriver.RatedSpeed, "") & " rpm"
 
 
             End If

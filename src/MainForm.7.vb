@@ -145,17 +145,17 @@ Partial Public Class MainForm
         Dim EngFullload As Single
         ' 1500 hp with a 10% derate gives 1350. A derate above 100% would go negative, so the
         ' underated power is used instead.
-        EngFullload = SharedData.Project.CurrentDriver.ValveTiming * (1 - (ucDriverDerate.ReturnValue / 100))
+        EngFullload = SharedData.Project.CurrentDriver.RatedPower * (1 - (ucDriverDerate.ReturnValue / 100))
         If EngFullload < 0 Then
-            EngFullload = SharedData.Project.CurrentDriver.ValveTiming
+            EngFullload = SharedData.Project.CurrentDriver.RatedPower
         End If
         ' The driver overrides the frame rating only when its power is positive and not above
         ' RatedBHP, and its desired speed is not above RatedSpeed. Otherwise the frame values stay
         ' and no driver BHP is sent to the kernel.
-        If EngFullload > 0 And EngFullload <= FrameVars.RatedBHP And SharedData.Project.CurrentDriver.PortArea <= FrameVars.RatedSpeed Then
+        If EngFullload > 0 And EngFullload <= FrameVars.RatedBHP And SharedData.Project.CurrentDriver.RatedSpeed <= FrameVars.RatedSpeed Then
             FrameVars.RatedBHP = EngFullload
-            If SharedData.Project.CurrentDriver.PortArea > 0 Then
-                FrameVars.RatedSpeed = SharedData.Project.CurrentDriver.PortArea
+            If SharedData.Project.CurrentDriver.RatedSpeed > 0 Then
+                FrameVars.RatedSpeed = SharedData.Project.CurrentDriver.RatedSpeed
             End If
             FrameVars.MaxAllowedBHP = FrameVars.RatedBHP
             SharedData.KernelControl.ACI_SetEngineDataDriverBHP(FrameVars.MaxAllowedBHP)
@@ -165,10 +165,10 @@ Partial Public Class MainForm
             FrameVars.RatedSpeed = 1
         End If
 
-        If SharedData.Project.CurrentDriver.PortArea > 0 Then
+        If SharedData.Project.CurrentDriver.RatedSpeed > 0 Then
             ' The variable aux load scales with speed: 30 at 1200 rpm becomes 22.5 at 900 rpm.
             ' When the desired speed has already become RatedSpeed, the ratio is 1.
-            FrameVars.VarAuxLoad = (FrameVars.VarAuxLoad / FrameVars.RatedSpeed) * SharedData.Project.CurrentDriver.PortArea
+            FrameVars.VarAuxLoad = (FrameVars.VarAuxLoad / FrameVars.RatedSpeed) * SharedData.Project.CurrentDriver.RatedSpeed
         End If
         FrameVars = Nothing
         EngVarsDA.NumStages = SharedData.Project.FrameSpec.Bounds.UpperLimit

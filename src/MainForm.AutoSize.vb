@@ -313,11 +313,11 @@ Partial Public Class MainForm
           .ColumnIndices(t) = ids(t)
           .Labels(t) = labels(t)
         Next t
-        .SectionConfig.TableColumns = 0
-        .SectionConfig.ShortName = ""
-        .SectionConfig.LongName = ""
-        .SectionConfig.ValveTiming = 0.0
-        .SectionConfig.PortArea = 0.0
+        .SectionConfig.DriverId = 0
+        .SectionConfig.Oem = ""
+        .SectionConfig.Model = ""
+        .SectionConfig.RatedPower = 0.0
+        .SectionConfig.RatedSpeed = 0.0
       End With
       If AutoSizeEvaluate(idx, True) Or SharedData.Options.AutoFit Then
         _resultCount = idx
@@ -530,11 +530,11 @@ Partial Public Class MainForm
         If driver Is Nothing Then
           ok = False
         Else
-          .SectionConfig.TableColumns = driver("Driver_ID")
-          .SectionConfig.ShortName = driver("OEM")
-          .SectionConfig.LongName = driver("Model")
-          .SectionConfig.PortArea = driver("RateRPM")
-          .SectionConfig.ValveTiming = driver("RatedHP")
+          .SectionConfig.DriverId = driver("Driver_ID")
+          .SectionConfig.Oem = driver("OEM")
+          .SectionConfig.Model = driver("Model")
+          .SectionConfig.RatedSpeed = driver("RateRPM")
+          .SectionConfig.RatedPower = driver("RatedHP")
           SharedData.Project.CurrentDriver = .SectionConfig
         End If
       Else
@@ -594,8 +594,8 @@ Partial Public Class MainForm
               End If
             Next t
             gridAutoSizeResults.Item(2, r).Value = cyl
-            If .SectionConfig.ValveTiming > 0 Then
-              gridAutoSizeResults.Item(3, r).Value = UCase(Microsoft.VisualBasic.Left(.SectionConfig.ShortName, 3)) & "_" & Microsoft.VisualBasic.Left(.SectionConfig.LongName, 10)
+            If .SectionConfig.RatedPower > 0 Then
+              gridAutoSizeResults.Item(3, r).Value = UCase(Microsoft.VisualBasic.Left(.SectionConfig.Oem, 3)) & "_" & Microsoft.VisualBasic.Left(.SectionConfig.Model, 10)
             End If
             If .Scale > 0 Then
               gridAutoSizeResults.Item(4, r).Value = Format(.Scale, "0")

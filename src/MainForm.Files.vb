@@ -503,12 +503,12 @@ Partial Public Class MainForm
             writer.Write(.TableRows)
             writer.Write(.InletDiameter)
             writer.Write(.ValveLift)
-            writer.Write("" & .ShortName)
-            writer.Write("" & .LongName)
+            writer.Write("" & .Oem)
+            writer.Write("" & .Model)
             writer.Write(.ValveSeat)
-            writer.Write(.ValveTiming)
-            writer.Write(.PortArea)
-            writer.Write(.TableColumns)
+            writer.Write(.RatedPower)
+            writer.Write(.RatedSpeed)
+            writer.Write(.DriverId)
         End With
     End Sub
 

@@ -50,8 +50,8 @@ Partial Public Class MainForm
 
         If MaxSpeed <= 0 Then Exit Sub
         ' Under 10 rpm counts as no driver, as in UpdateDriverAndFrameInformation.
-        If SharedData.Project.CurrentDriver.PortArea >= 10 And SharedData.Project.CurrentDriver.PortArea < MaxSpeed Then
-            MaxSpeed = SharedData.Project.CurrentDriver.PortArea
+        If SharedData.Project.CurrentDriver.RatedSpeed >= 10 And SharedData.Project.CurrentDriver.RatedSpeed < MaxSpeed Then
+            MaxSpeed = SharedData.Project.CurrentDriver.RatedSpeed
         End If
         ucSpeedMin.Max = MaxSpeed
         ucSpeedMax.Max = MaxSpeed

@@ -50,24 +50,24 @@ Partial Public Class SelectDriverForm
         'now, pre-select the currently used driver in the grid 
         'first grid showing available drivers
         For i = 0 To Grid1.RowCount - 1
-            ' Filters have not run yet, so every row is still visible here. ShortName, LongName,
-            ' PortArea and ValveTiming are matched against the OEM, Model, RPM and Power (HP)
+            ' Filters have not run yet, so every row is still visible here. Oem, Model,
+            ' RatedSpeed and RatedPower are matched against the OEM, Model, RPM and Power (HP)
             ' columns.
             If Grid1.Rows(i).Visible = True Then
-                If Grid1.Item(0, i).Value = SharedData.Project.CurrentDriver.ShortName AndAlso Grid1.Item(1, i).Value = SharedData.Project.CurrentDriver.LongName AndAlso Grid1.Item(2, i).Value = SharedData.Project.CurrentDriver.PortArea AndAlso Grid1.Item(3, i).Value = SharedData.Project.CurrentDriver.ValveTiming Then
+                If Grid1.Item(0, i).Value = SharedData.Project.CurrentDriver.Oem AndAlso Grid1.Item(1, i).Value = SharedData.Project.CurrentDriver.Model AndAlso Grid1.Item(2, i).Value = SharedData.Project.CurrentDriver.RatedSpeed AndAlso Grid1.Item(3, i).Value = SharedData.Project.CurrentDriver.RatedPower Then
                     Grid1.CurrentCell = Grid1.Item(0, i)
                     Exit For
                 End If
             End If
         Next
         'second grid are currently used driver
-        Grid2.Item(0, 0).Value = SharedData.Project.CurrentDriver.ShortName
-        Grid2.Item(1, 0).Value = SharedData.Project.CurrentDriver.LongName
-        Grid2.Item(2, 0).Value = SharedData.Project.CurrentDriver.PortArea
-        Grid2.Item(3, 0).Value = SharedData.Project.CurrentDriver.ValveTiming
-        Grid2.Item(4, 0).Value = Format(ucEstReqLoad.Convert(SharedData.Project.CurrentDriver.ValveTiming, UnitConversion.UnitTypeEnum.TypePower, "HP", "KW"), "########0")
-        ' TableColumns fills the hidden Ndx cell.
-        Grid2.Item(5, 0).Value = SharedData.Project.CurrentDriver.TableColumns
+        Grid2.Item(0, 0).Value = SharedData.Project.CurrentDriver.Oem
+        Grid2.Item(1, 0).Value = SharedData.Project.CurrentDriver.Model
+        Grid2.Item(2, 0).Value = SharedData.Project.CurrentDriver.RatedSpeed
+        Grid2.Item(3, 0).Value = SharedData.Project.CurrentDriver.RatedPower
+        Grid2.Item(4, 0).Value = Format(ucEstReqLoad.Convert(SharedData.Project.CurrentDriver.RatedPower, UnitConversion.UnitTypeEnum.TypePower, "HP", "KW"), "########0")
+        ' DriverId fills the hidden Ndx cell.
+        Grid2.Item(5, 0).Value = SharedData.Project.CurrentDriver.DriverId
 
         ucEstReqLoad.ReturnValue = AppInfo.Analysis.PerformanceData.ucEstLoad.ReturnValue
 
@@ -96,17 +96,17 @@ Partial Public Class SelectDriverForm
 
         Dim answer As MsgBoxResult
         With SharedData.Project.CurrentDriver
-            .ShortName = Grid2.Item(0, 0).Value
-            .LongName = Grid2.Item(1, 0).Value
-            .PortArea = SharedData.ParseFloatOrZero(Grid2.Item(2, 0).Value)
-            .ValveTiming = SharedData.ParseFloatOrZero(Grid2.Item(3, 0).Value)
-            .TableColumns = SharedData.ParseFloatOrZero(Grid2.Item(5, 0).Value)
+            .Oem = Grid2.Item(0, 0).Value
+            .Model = Grid2.Item(1, 0).Value
+            .RatedSpeed = SharedData.ParseFloatOrZero(Grid2.Item(2, 0).Value)
+            .RatedPower = SharedData.ParseFloatOrZero(Grid2.Item(3, 0).Value)
+            .DriverId = SharedData.ParseFloatOrZero(Grid2.Item(5, 0).Value)
         End With
 
         ' No warning when either the load or the driver HP is zero, so an empty or blank driver
         ' never prompts. CurrentDriver is already written above, so answering No keeps the form
         ' open with the new values stored.
-        If ucEstReqLoad.ReturnValue > SharedData.Project.CurrentDriver.ValveTiming And ucEstReqLoad.ReturnValue > 0 AndAlso SharedData.Project.CurrentDriver.ValveTiming > 0 Then
+        If ucEstReqLoad.ReturnValue > SharedData.Project.CurrentDriver.RatedPower And ucEstReqLoad.ReturnValue > 0 AndAlso SharedData.Project.CurrentDriver.RatedPower > 0 Then
             Dim warnBox As New ACI_Message_Box.ACIMsgBox
             answer = warnBox.Display(SharedData.Translations.GetString("sUnderratedDriverWarn"), vbYesNo, "TorreBex", SharedData.Translations.GetString("sYes"), SharedData.Translations.GetString("sNo"), "", Nothing, Nothing)
             If answer = MsgBoxResult.No Then Exit Sub
@@ -187,11 +187,11 @@ Partial Public Class SelectDriverForm
 
     Private Sub cmdNoDriver_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNoDriver.Click
         With SharedData.Project.CurrentDriver
-            .ShortName = ""
-            .LongName = ""
-            .PortArea = 0
-            .ValveTiming = 0
-            .TableColumns = 0
+            .Oem = ""
+            .Model = ""
+            .RatedSpeed = 0
+            .RatedPower = 0
+            .DriverId = 0
         End With
 
         Me.Close()

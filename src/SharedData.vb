@@ -126,17 +126,17 @@ Module SharedData
 
     Structure Configuration2
         Public IsEnabled As Boolean
-        Public ShortName As String
-        Public LongName As String
+        Public Oem As String
+        Public Model As String
         Public InletDiameter As Single
         Public OutletDiameter As Single
         Public ValveLift As Single
         Public ValveSeat As Single
-        Public ValveTiming As Single
-        Public PortArea As Single
+        Public RatedPower As Single
+        Public RatedSpeed As Single
         Public Table(,) As Single
         Public TableRows As Integer
-        Public TableColumns As Integer
+        Public DriverId As Integer
     End Structure
 
     '==== Frame info

@@ -221,8 +221,8 @@ Public Class PerformanceTests
         w.mnuClearDriver.PerformClick()
         Application.DoEvents()
         Assert.Contains("No Driver!", w.txtDriver.Text)
-        Assert.Equal("", SharedData.Project.CurrentDriver.LongName)
-        Assert.Equal(0.0!, SharedData.Project.CurrentDriver.ValveTiming)
+        Assert.Equal("", SharedData.Project.CurrentDriver.Model)
+        Assert.Equal(0.0!, SharedData.Project.CurrentDriver.RatedPower)
     End Sub
 
     <Fact>

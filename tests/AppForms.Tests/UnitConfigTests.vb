@@ -82,11 +82,11 @@ Public Class UnitConfigTests
         DoubleClick(w.txtDriver)
 
         With SharedData.Project.CurrentDriver
-            Assert.Equal("TorreBex", .ShortName)
-            Assert.Equal("VR380NA", .LongName)
-            Assert.Equal(1800.0!, .PortArea)
-            Assert.Equal(80.0!, .ValveTiming)
-            Assert.Equal(2, .TableColumns)
+            Assert.Equal("TorreBex", .Oem)
+            Assert.Equal("VR380NA", .Model)
+            Assert.Equal(1800.0!, .RatedSpeed)
+            Assert.Equal(80.0!, .RatedPower)
+            Assert.Equal(2, .DriverId)
         End With
         Assert.StartsWith("TOR_VR380NA", w.txtDriver.Text)
         Assert.Contains("Driver Rating:", w.txtDriver.Text)
@@ -100,7 +100,7 @@ Public Class UnitConfigTests
                 ClickRow(grid, RowWith(grid, 1, "VR330CF"))
             End Sub)
         FromMenu(w.txtDriver, w.mnuSelectDriver)
-        Assert.Equal("VR380NA", SharedData.Project.CurrentDriver.LongName)
+        Assert.Equal("VR380NA", SharedData.Project.CurrentDriver.Model)
         Assert.StartsWith("TOR_VR380NA", w.txtDriver.Text)
     End Sub
 
@@ -129,7 +129,7 @@ Public Class UnitConfigTests
         Assert.All(makers, Sub(s) Assert.Equal("TorreBex", s))
         Assert.Contains("H-306NA", allModels)
         Assert.DoesNotContain("VR300NA", allModels)  ' Use = No
-        Assert.Equal(0.0!, SharedData.Project.CurrentDriver.ValveTiming)
+        Assert.Equal(0.0!, SharedData.Project.CurrentDriver.RatedPower)
     End Sub
 
     <Fact>
