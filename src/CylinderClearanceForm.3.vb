@@ -21,23 +21,23 @@ Partial Public Class CylinderClearanceForm
 
         With _currentCylinder
 
-            .ValveCount = SharedData.Project.Cylinders(RecordIndex).ValveCount
-            .RowCount = SharedData.Project.Cylinders(RecordIndex).RowCount
-            .HeScale = SharedData.Project.Cylinders(RecordIndex).HeScale
-            .CeScale = SharedData.Project.Cylinders(RecordIndex).CeScale
+            .HeStage = SharedData.Project.Cylinders(RecordIndex).HeStage
+            .CeStage = SharedData.Project.Cylinders(RecordIndex).CeStage
+            .HeClearanceAdjust = SharedData.Project.Cylinders(RecordIndex).HeClearanceAdjust
+            .CeClearanceAdjust = SharedData.Project.Cylinders(RecordIndex).CeClearanceAdjust
             .CeSpacerCount = SharedData.Project.Cylinders(RecordIndex).CeSpacerCount
-            .TimingCount = SharedData.Project.Cylinders(RecordIndex).TimingCount
-            .LiftCount = SharedData.Project.Cylinders(RecordIndex).LiftCount
-            .SpeedCount = SharedData.Project.Cylinders(RecordIndex).SpeedCount
-            .StrokeCount = SharedData.Project.Cylinders(RecordIndex).StrokeCount
+            .HePdValveId = SharedData.Project.Cylinders(RecordIndex).HePdValveId
+            .HePsValveId = SharedData.Project.Cylinders(RecordIndex).HePsValveId
+            .CePdValveId = SharedData.Project.Cylinders(RecordIndex).CePdValveId
+            .CePsValveId = SharedData.Project.Cylinders(RecordIndex).CePsValveId
             .HeSpacerSize = SharedData.Project.Cylinders(RecordIndex).HeSpacerSize
             .HeSpacerCount = SharedData.Project.Cylinders(RecordIndex).HeSpacerCount
-            .IntakeCount = SharedData.Project.Cylinders(RecordIndex).IntakeCount
+            .DistancePieceType = SharedData.Project.Cylinders(RecordIndex).DistancePieceType
 
             lblThrow.Text = "Throw " & RecordIndex
 
             Dim ceStage As Integer
-            Dim heStage As Integer = SharedData.Project.Cylinders(RecordIndex).ValveCount
+            Dim heStage As Integer = SharedData.Project.Cylinders(RecordIndex).HeStage
             ' Stages outside 1 to MaxNumberOfStages fall back to stage 1. The combo is zero-based,
             ' so stage 3 selects index 2.
             If heStage < 1 Or heStage > SharedData.KernelControl.MaxNumberOfStages Then
@@ -45,7 +45,7 @@ Partial Public Class CylinderClearanceForm
             End If
             cmbCylHEStage.SelectedIndex = heStage - 1
 
-            ceStage = SharedData.Project.Cylinders(RecordIndex).RowCount
+            ceStage = SharedData.Project.Cylinders(RecordIndex).CeStage
             If ceStage < 1 Or ceStage > SharedData.KernelControl.MaxNumberOfStages Then
                 ceStage = 1
             End If
@@ -143,8 +143,8 @@ Partial Public Class CylinderClearanceForm
             End If
 
             ' Scales are stored as fractions and shown as percent. 0.25 shows as 25.
-            HeClearanceInput.ReturnValue = SharedData.Project.Cylinders(RecordIndex).HeScale * 100.0!
-            CeClearanceInput.ReturnValue = SharedData.Project.Cylinders(RecordIndex).CeScale * 100.0!
+            HeClearanceInput.ReturnValue = SharedData.Project.Cylinders(RecordIndex).HeClearanceAdjust * 100.0!
+            CeClearanceInput.ReturnValue = SharedData.Project.Cylinders(RecordIndex).CeClearanceAdjust * 100.0!
 
             ' Cleared only after the clearance inputs are set, and the slider handlers are
             ' attached after that. The initial values therefore never reach
@@ -158,9 +158,9 @@ Partial Public Class CylinderClearanceForm
                 cmdCustomCyl.Visible = True
             End If
 
-            ' Only IntakeCount 0 and 3 map to a choice, 0 to index 0 and 3 to index 1. Any other
+            ' Only DistancePieceType 0 and 3 map to a choice, 0 to index 0 and 3 to index 1. Any other
             ' value leaves the combo as it was.
-            Select Case SharedData.Project.Cylinders(RecordIndex).IntakeCount
+            Select Case SharedData.Project.Cylinders(RecordIndex).DistancePieceType
                 Case 0
                     DpCombo.SelectedIndex = 0
                 Case 3

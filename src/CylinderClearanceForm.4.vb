@@ -61,9 +61,9 @@ Partial Public Class CylinderClearanceForm
                     Me.cmbHEPdValve.Items.Add(DataTemp.Tables("Results").Rows(0)(0) & ", " &
                                               DataTemp.Tables("Results").Rows(0)(1) & ", " &
                                               DataTemp.Tables("Results").Rows(0)(2) & " " & "in")
-                    ' The stored head-end Pd choice is kept in TimingCount as a valve ID. If no
+                    ' The stored head-end Pd choice is kept in HePdValveId as a valve ID. If no
                     ' listed valve matches it, the combo keeps its current selection.
-                    If SharedData.Project.Cylinders(RecordIndex).TimingCount = ValveData.Tables("Results").Rows(i)(0) Then
+                    If SharedData.Project.Cylinders(RecordIndex).HePdValveId = ValveData.Tables("Results").Rows(i)(0) Then
                         Me.cmbHEPdValve.SelectedIndex = Me.cmbHEPdValve.Items.Count - 1
                     End If
                 Else
@@ -72,7 +72,7 @@ Partial Public Class CylinderClearanceForm
                     Me.cmbHEPsValve.Items.Add(DataTemp.Tables("Results").Rows(0)(0) & ", " &
                                               DataTemp.Tables("Results").Rows(0)(1) & ", " &
                                               DataTemp.Tables("Results").Rows(0)(2) & " " & "in")
-                    If SharedData.Project.Cylinders(RecordIndex).LiftCount = ValveData.Tables("Results").Rows(i)(0) Then
+                    If SharedData.Project.Cylinders(RecordIndex).HePsValveId = ValveData.Tables("Results").Rows(i)(0) Then
                         Me.cmbHEPsValve.SelectedIndex = Me.cmbHEPsValve.Items.Count - 1
                     End If
                 End If
@@ -175,7 +175,7 @@ Partial Public Class CylinderClearanceForm
                     Me.cmbCEPdValve.Items.Add(DataTemp.Tables("Results").Rows(0)(0) & ", " &
                                               DataTemp.Tables("Results").Rows(0)(1) & ", " &
                                               DataTemp.Tables("Results").Rows(0)(2) & " " & "in")
-                    If SharedData.Project.Cylinders(RecordIndex).SpeedCount = ValveData.Tables("Results").Rows(i)(0) Then
+                    If SharedData.Project.Cylinders(RecordIndex).CePdValveId = ValveData.Tables("Results").Rows(i)(0) Then
                         Me.cmbCEPdValve.SelectedIndex = Me.cmbCEPdValve.Items.Count - 1
                     End If
                 Else
@@ -184,7 +184,7 @@ Partial Public Class CylinderClearanceForm
                     Me.cmbCEPsValve.Items.Add(DataTemp.Tables("Results").Rows(0)(0) & ", " &
                                               DataTemp.Tables("Results").Rows(0)(1) & ", " &
                                               DataTemp.Tables("Results").Rows(0)(2) & " " & "in")
-                    If SharedData.Project.Cylinders(RecordIndex).StrokeCount = ValveData.Tables("Results").Rows(i)(0) Then
+                    If SharedData.Project.Cylinders(RecordIndex).CePsValveId = ValveData.Tables("Results").Rows(i)(0) Then
                         Me.cmbCEPsValve.SelectedIndex = Me.cmbCEPsValve.Items.Count - 1
                     End If
                 End If
@@ -269,18 +269,18 @@ Partial Public Class CylinderClearanceForm
     ''' </summary>
     Private Sub OkButton_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
         With SharedData.Project.Cylinders(RecordIndex)
-            .ValveCount = _currentCylinder.ValveCount
-            .RowCount = _currentCylinder.RowCount
-            .HeScale = _currentCylinder.HeScale
-            .CeScale = _currentCylinder.CeScale
+            .HeStage = _currentCylinder.HeStage
+            .CeStage = _currentCylinder.CeStage
+            .HeClearanceAdjust = _currentCylinder.HeClearanceAdjust
+            .CeClearanceAdjust = _currentCylinder.CeClearanceAdjust
             .CeSpacerCount = _currentCylinder.CeSpacerCount
-            .TimingCount = _currentCylinder.TimingCount
-            .LiftCount = _currentCylinder.LiftCount
-            .SpeedCount = _currentCylinder.SpeedCount
-            .StrokeCount = _currentCylinder.StrokeCount
+            .HePdValveId = _currentCylinder.HePdValveId
+            .HePsValveId = _currentCylinder.HePsValveId
+            .CePdValveId = _currentCylinder.CePdValveId
+            .CePsValveId = _currentCylinder.CePsValveId
             .HeSpacerSize = _currentCylinder.HeSpacerSize
             .HeSpacerCount = _currentCylinder.HeSpacerCount
-            .IntakeCount = _currentCylinder.IntakeCount
+            .DistancePieceType = _currentCylinder.DistancePieceType
         End With
         Me.Close()
         Exit Sub
@@ -311,15 +311,15 @@ Partial Public Class CylinderClearanceForm
     Private Sub OnClearanceInputChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles HeClearanceInput.Leave, CeClearanceInput.Leave
         ' The input gives a percentage and the cylinder stores a fraction, so 15 becomes 0.15.
         ' Both ends are written whenever either box loses focus, which keeps them in step.
-        SharedData.Project.Cylinders(RecordIndex).HeScale = Me.HeClearanceInput.ReturnValue / 100
-        SharedData.Project.Cylinders(RecordIndex).CeScale = Me.CeClearanceInput.ReturnValue / 100
+        SharedData.Project.Cylinders(RecordIndex).HeClearanceAdjust = Me.HeClearanceInput.ReturnValue / 100
+        SharedData.Project.Cylinders(RecordIndex).CeClearanceAdjust = Me.CeClearanceInput.ReturnValue / 100
         UpdateClearanceLabels()
         Exit Sub
     End Sub
 
     Private Sub OnClearanceUnitsChangedA(ByVal sender As Object)
-        SharedData.Project.Cylinders(RecordIndex).HeScale = Me.HeClearanceInput.ReturnValue / 100
-        SharedData.Project.Cylinders(RecordIndex).CeScale = Me.CeClearanceInput.ReturnValue / 100
+        SharedData.Project.Cylinders(RecordIndex).HeClearanceAdjust = Me.HeClearanceInput.ReturnValue / 100
+        SharedData.Project.Cylinders(RecordIndex).CeClearanceAdjust = Me.CeClearanceInput.ReturnValue / 100
         UpdateClearanceLabels()
         Exit Sub
     End Sub
@@ -328,8 +328,8 @@ Partial Public Class CylinderClearanceForm
     ''' Pressing Enter in either clearance box commits the same way as leaving it.
     ''' </summary>
     Private Sub OnClearanceUnitsChangedB(ByVal sender As Object) Handles HeClearanceInput.EnterKeyPressed, CeClearanceInput.EnterKeyPressed
-        SharedData.Project.Cylinders(RecordIndex).HeScale = Me.HeClearanceInput.ReturnValue / 100
-        SharedData.Project.Cylinders(RecordIndex).CeScale = Me.CeClearanceInput.ReturnValue / 100
+        SharedData.Project.Cylinders(RecordIndex).HeClearanceAdjust = Me.HeClearanceInput.ReturnValue / 100
+        SharedData.Project.Cylinders(RecordIndex).CeClearanceAdjust = Me.CeClearanceInput.ReturnValue / 100
         UpdateClearanceLabels()
         Exit Sub
     End Sub
@@ -340,28 +340,28 @@ Partial Public Class CylinderClearanceForm
         If _isLoading = True Then Exit Sub
         ' The selected index points into the ID array because items and IDs were added in the same
         ' order.
-        SharedData.Project.Cylinders(RecordIndex).TimingCount = _hePdValveIds(Me.cmbHEPdValve.SelectedIndex)
+        SharedData.Project.Cylinders(RecordIndex).HePdValveId = _hePdValveIds(Me.cmbHEPdValve.SelectedIndex)
         UpdateClearanceLabels()
         Exit Sub
     End Sub
 
     Private Sub OnHePsValveSelected(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbHEPsValve.SelectedIndexChanged
         If _isLoading = True Then Exit Sub
-        SharedData.Project.Cylinders(RecordIndex).LiftCount = _hePsValveIds(Me.cmbHEPsValve.SelectedIndex)
+        SharedData.Project.Cylinders(RecordIndex).HePsValveId = _hePsValveIds(Me.cmbHEPsValve.SelectedIndex)
         UpdateClearanceLabels()
         Exit Sub
     End Sub
 
     Private Sub OnCePdValveSelected(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbCEPdValve.SelectedIndexChanged
         If _isLoading = True Then Exit Sub
-        SharedData.Project.Cylinders(RecordIndex).SpeedCount = _cePdValveIds(Me.cmbCEPdValve.SelectedIndex)
+        SharedData.Project.Cylinders(RecordIndex).CePdValveId = _cePdValveIds(Me.cmbCEPdValve.SelectedIndex)
         UpdateClearanceLabels()
         Exit Sub
     End Sub
 
     Private Sub OnCePsValveSelected(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbCEPsValve.SelectedIndexChanged
         If _isLoading = True Then Exit Sub
-        SharedData.Project.Cylinders(RecordIndex).StrokeCount = _cePsValveIds(Me.cmbCEPsValve.SelectedIndex)
+        SharedData.Project.Cylinders(RecordIndex).CePsValveId = _cePsValveIds(Me.cmbCEPsValve.SelectedIndex)
         UpdateClearanceLabels()
         Exit Sub
     End Sub

@@ -4,19 +4,19 @@ Partial Public Class CylinderClearanceForm
     Private Sub SaveAndClose(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAccept.Click
         With Project.Cylinders(RecordIndex)
             ' Stages are stored 1-based, so the first combo item saves as 1.
-            .ValveCount = cmbCylHEStage.SelectedIndex + 1
-            .RowCount = cmbCylCEStage.SelectedIndex + 1
+            .HeStage = cmbCylHEStage.SelectedIndex + 1
+            .CeStage = cmbCylCEStage.SelectedIndex + 1
             ' The input is a percentage and is stored as a fraction, for example 12.5 becomes
             ' 0.125.
-            .HeScale = (HeClearanceInput.ReturnValue / 100)
-            .CeScale = (CeClearanceInput.ReturnValue / 100)
+            .HeClearanceAdjust = (HeClearanceInput.ReturnValue / 100)
+            .CeClearanceAdjust = (CeClearanceInput.ReturnValue / 100)
             .CeSpacerCount = CePsvVcpSelector.SelectedIndex
             ' Each valve combo's SelectedIndex picks from its parallel id array, so the array must
             ' match the combo's item order, and no selection (-1) throws here.
-            .TimingCount = _hePdValveIds(cmbHEPdValve.SelectedIndex)
-            .LiftCount = _hePsValveIds(cmbHEPsValve.SelectedIndex)
-            .SpeedCount = _cePdValveIds(cmbCEPdValve.SelectedIndex)
-            .StrokeCount = _cePsValveIds(cmbCEPsValve.SelectedIndex)
+            .HePdValveId = _hePdValveIds(cmbHEPdValve.SelectedIndex)
+            .HePsValveId = _hePsValveIds(cmbHEPsValve.SelectedIndex)
+            .CePdValveId = _cePdValveIds(cmbCEPdValve.SelectedIndex)
+            .CePsValveId = _cePsValveIds(cmbCEPsValve.SelectedIndex)
             .HeSpacerSize = cmbNumHeadSpacers.SelectedIndex
             .HeSpacerCount = CePsValveSpacerCombo.SelectedIndex
         End With
@@ -56,11 +56,11 @@ Partial Public Class CylinderClearanceForm
                 ' This only touches records 1 to 6, and any other selection leaves every record
                 ' unchanged.
                 For intCPStage = 1 To 6
-                    Project.Cylinders(intCPStage).IntakeCount = 0
+                    Project.Cylinders(intCPStage).DistancePieceType = 0
                 Next
             Case 1
                 For intCPStage = 1 To 6
-                    Project.Cylinders(intCPStage).IntakeCount = 3
+                    Project.Cylinders(intCPStage).DistancePieceType = 3
                 Next
         End Select
     End Sub

@@ -238,7 +238,7 @@ Partial Public Class MainForm
             startpos = 0
         End If
 
-        Select Case SharedData.Project.Throws(1).IntakeCount
+        Select Case SharedData.Project.Throws(1).DistancePieceType
             Case 0
                 temp_string = "Type 1/A"
             Case 3

@@ -397,23 +397,23 @@ Partial Public Class MainForm
             For i = 1 To 6
                 With .Cylinders(i)
                     .FlowCount = -1
-                    .SpeedCount = -1
+                    .CePdValveId = -1
                     .ClearanceCount = -1
-                    .StrokeCount = -1
-                    .RowCount = 0
+                    .CePsValveId = -1
+                    .CeStage = 0
                     .Rank = 0
                     .CeCylinderId = -1
                     .HeCylinderId = -1
                     .ExhaustCount = -1
                     .SetCount = -1
-                    .TimingCount = -1
+                    .HePdValveId = -1
                     .OffsetCount = -1
-                    .LiftCount = -1
-                    .ValveCount = 0
+                    .HePsValveId = -1
+                    .HeStage = 0
                     .PortCount = -1
                     .SelectedStage = -1
                     .ActiveValve = -1
-                    .IntakeCount = 0
+                    .DistancePieceType = 0
                     .SpacerCount = -1
                     .Phase = -1
                     ' The valve state arrays use only indices 0 and 1, and the spacing arrays use
@@ -433,10 +433,10 @@ Partial Public Class MainForm
                     .ClearanceLevel = 0
                     .CornerCount = 0
                     .IsHeEnabled = False
-                    .CeScale = 0
-                    .HeScale = 0
+                    .CeClearanceAdjust = 0
+                    .HeClearanceAdjust = 0
                     .IsCeEnabled = False
-                    .LastStage = 0
+                    .CrossheadWeightId = 0
                     .HeBoreInch = 0
                     .CeBoreInch = 0
                     .HeMawpPsig = 0

@@ -297,44 +297,44 @@ Partial Public Class MainForm
                                 .DriverId = reader.ReadInt32
                             End With
 
-                            ' Seven cylinder records (0 to 6) are stored. The later LastStage
+                            ' Seven cylinder records (0 to 6) are stored. The later CrossheadWeightId
                             ' block and the cap loop only touch 1 to 6.
                             For i = 0 To 6
                                 With .Cylinders(i)
                                     .FlowCount = reader.ReadInt32
                                     .PdValveStates(0) = reader.ReadInt32
                                     .PdValveStates(1) = reader.ReadInt32
-                                    .SpeedCount = reader.ReadInt32
+                                    .CePdValveId = reader.ReadInt32
                                     .BottomSpacings(0) = reader.ReadInt32
                                     .BottomSpacings(1) = reader.ReadInt32
                                     .BottomSpacings(2) = reader.ReadInt32
                                     .ClearanceCount = reader.ReadInt32
-                                    .StrokeCount = reader.ReadInt32
+                                    .CePsValveId = reader.ReadInt32
                                     .TopSpacings(0) = reader.ReadInt32
                                     .TopSpacings(1) = reader.ReadInt32
                                     .TopSpacings(2) = reader.ReadInt32
-                                    .RowCount = reader.ReadInt32
+                                    .CeStage = reader.ReadInt32
                                     .Rank = reader.ReadInt32
                                     .CeCylinderId = reader.ReadInt32
                                     .HeCylinderId = reader.ReadInt32
                                     .ExhaustCount = reader.ReadInt32
                                     .PsValveStates(0) = reader.ReadInt32
                                     .PsValveStates(1) = reader.ReadInt32
-                                    .TimingCount = reader.ReadInt32
+                                    .HePdValveId = reader.ReadInt32
                                     .RightSpacings(0) = reader.ReadInt32
                                     .RightSpacings(1) = reader.ReadInt32
                                     .RightSpacings(2) = reader.ReadInt32
                                     .OffsetCount = reader.ReadInt32
-                                    .LiftCount = reader.ReadInt32
+                                    .HePsValveId = reader.ReadInt32
                                     .LeftSpacings(0) = reader.ReadInt32
                                     .LeftSpacings(1) = reader.ReadInt32
                                     .LeftSpacings(2) = reader.ReadInt32
                                     .SetCount = reader.ReadInt32
-                                    .ValveCount = reader.ReadInt32
+                                    .HeStage = reader.ReadInt32
                                     .PortCount = reader.ReadInt32
                                     .SelectedStage = reader.ReadInt32
                                     .ActiveValve = reader.ReadInt32
-                                    .IntakeCount = reader.ReadInt32
+                                    .DistancePieceType = reader.ReadInt32
                                     .SpacerCount = reader.ReadInt32
                                     .Phase = reader.ReadInt32
                                     .PsValveRank = reader.ReadInt32
@@ -342,8 +342,8 @@ Partial Public Class MainForm
                                     .ClearanceLevel = reader.ReadInt32
                                     .CornerCount = reader.ReadInt32
                                     .IsHeEnabled = reader.ReadBoolean
-                                    .HeScale = reader.ReadSingle
-                                    .CeScale = reader.ReadSingle
+                                    .HeClearanceAdjust = reader.ReadSingle
+                                    .CeClearanceAdjust = reader.ReadSingle
                                     .HeSpacerCount = reader.ReadInt32
                                     .HeSpacerSize = reader.ReadInt32
                                     .CeSpacerCount = reader.ReadInt32
@@ -475,7 +475,7 @@ Partial Public Class MainForm
                         ' the end of the stream.
                         If reader.BaseStream.Position < reader.BaseStream.Length Then
                             For i = 1 To 6
-                                SharedData.Project.Cylinders(i).LastStage = reader.ReadInt32
+                                SharedData.Project.Cylinders(i).CrossheadWeightId = reader.ReadInt32
                             Next i
                         End If
 
@@ -498,20 +498,20 @@ Partial Public Class MainForm
                     End Using 'reader
 
 
-                    ' After the file is closed, ValveCount and RowCount of cylinders 1 to 6 are
+                    ' After the file is closed, HeStage and CeStage of cylinders 1 to 6 are
                     ' capped at the frame's UpperLimit. This only happens when a frame is set
                     ' (FrameId > 0), and a value equal to the checked blow-through stage is
-                    ' exempt. For example, with UpperLimit 4 and ValveCount 5, the value becomes 4
+                    ' exempt. For example, with UpperLimit 4 and HeStage 5, the value becomes 4
                     ' when blowStg is 0 but stays 5 when blowStg is 5.
                     With SharedData.Project
                         For i = 1 To 6
                             With .Cylinders(i)
                                 If SharedData.Project.FrameSpec.FrameId > 0 Then
-                                    If .ValveCount > SharedData.Project.FrameSpec.Bounds.UpperLimit And .ValveCount <> blowStg Then
-                                        .ValveCount = SharedData.Project.FrameSpec.Bounds.UpperLimit
+                                    If .HeStage > SharedData.Project.FrameSpec.Bounds.UpperLimit And .HeStage <> blowStg Then
+                                        .HeStage = SharedData.Project.FrameSpec.Bounds.UpperLimit
                                     End If
-                                    If .RowCount > SharedData.Project.FrameSpec.Bounds.UpperLimit And .RowCount <> blowStg Then
-                                        .RowCount = SharedData.Project.FrameSpec.Bounds.UpperLimit
+                                    If .CeStage > SharedData.Project.FrameSpec.Bounds.UpperLimit And .CeStage <> blowStg Then
+                                        .CeStage = SharedData.Project.FrameSpec.Bounds.UpperLimit
                                     End If
 
                                 End If

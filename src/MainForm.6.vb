@@ -46,8 +46,8 @@ Partial Public Class MainForm
                 Me.txtFrame.Text = "No Frame Selected" & vbCrLf & "Double click to Set"
                 UpdateThrow(0)
                 For ThrowNum = 1 To SharedData.KernelControl.MaxNumberOfThrows
-                    SharedData.Project.Throws(ThrowNum).RowCount = 0
-                    SharedData.Project.Throws(ThrowNum).ValveCount = 0
+                    SharedData.Project.Throws(ThrowNum).CeStage = 0
+                    SharedData.Project.Throws(ThrowNum).HeStage = 0
                     SharedData.Project.Throws(ThrowNum).CeCylinderId = 0
                     SharedData.Project.Throws(ThrowNum).HeCylinderId = 0
                 Next
@@ -150,12 +150,12 @@ Partial Public Class MainForm
             If _isSaving Then
                 RefreshBlowThruSelections()
             End If
-            ' LastStage holds an XHeadWeights ID. A throw without one gets an empty tooltip and an
+            ' CrossheadWeightId holds an XHeadWeights ID. A throw without one gets an empty tooltip and an
             ' orange label.
             For ThrowNum = 1 To 6
                 DataLbl = SharedData.FindControlByName(Me.pnlUnitConfig, "lblThrow" & CStr(ThrowNum))
-                If SharedData.Project.Throws(ThrowNum).LastStage > 0 Then
-                    cn = "SELECT XHeadWeights.Total_Weight, XHeadWeights.XHeadName FROM XHeadWeights WHERE XHeadWeights.XHeadWeight_ID = " & CStr(SharedData.Project.Throws(ThrowNum).LastStage)
+                If SharedData.Project.Throws(ThrowNum).CrossheadWeightId > 0 Then
+                    cn = "SELECT XHeadWeights.Total_Weight, XHeadWeights.XHeadName FROM XHeadWeights WHERE XHeadWeights.XHeadWeight_ID = " & CStr(SharedData.Project.Throws(ThrowNum).CrossheadWeightId)
                     Dim adp2 As New OleDb.OleDbDataAdapter(cn, SharedData.Database)
                     ' Filling an existing table adds rows to it, so clearing first keeps Rows(0)
                     ' as this query's row.
@@ -169,7 +169,7 @@ Partial Public Class MainForm
                 End If
                 ' This appends to the tooltip set above, so it must come after it. Intake counts
                 ' other than 0 and 3 add no text.
-                Select Case SharedData.Project.Throws(ThrowNum).IntakeCount
+                Select Case SharedData.Project.Throws(ThrowNum).DistancePieceType
                     Case 0
                         Me.ToolTip1.SetToolTip(DataLbl, Me.ToolTip1.GetToolTip(DataLbl) & " Type 1/A Distance Piece")
                     Case 3
@@ -225,8 +225,8 @@ Partial Public Class MainForm
 
                 CFLoad = ucPerfFlow.Convert(SharedData.GetMawp(ThrowNum, ThrowCID), UnitConversion.UnitTypeEnum.TypePressure, "psig", SharedData.InputPressureUnit)
                 DispStr += Format(CFLoad, "###0") & "-" & SharedData.InputPressureUnit & vbCrLf
-                ' The upper box shows ValveCount as its stage and the lower box shows RowCount.
-                DispStr += "Stg-" & Format(SharedData.Project.Throws(ThrowNum).ValveCount, "")
+                ' The upper box shows HeStage as its stage and the lower box shows CeStage.
+                DispStr += "Stg-" & Format(SharedData.Project.Throws(ThrowNum).HeStage, "")
 
                 'SET THE References to the UI
                 Stage.Text = DispStr
@@ -252,7 +252,7 @@ Partial Public Class MainForm
 
                     CFLoad = ucPerfFlow.Convert(SharedData.GetMawp(ThrowNum, ThrottleController), UnitConversion.UnitTypeEnum.TypePressure, "psig", SharedData.InputPressureUnit)
                     DispStr += Format(CFLoad, "###0") & "-" & SharedData.InputPressureUnit & vbCrLf
-                    DispStr += "Stg-" & Format(SharedData.Project.Throws(ThrowNum).RowCount, "")
+                    DispStr += "Stg-" & Format(SharedData.Project.Throws(ThrowNum).CeStage, "")
                 Else
                     ' When CE and HE are the same cylinder, no second query runs. Column 3 still
                     ' comes from the HE query above.
@@ -275,15 +275,15 @@ Partial Public Class MainForm
                 Dim txtTemp As TextBox = SharedData.FindControlByName(Me.pnlUnitConfig, "txtVVCP" & CStr(SharedData.Project.Throws(ThrowNum).Phase))
                 txtTemp.BackColor = pnlUnitConfig.BackColor
                 txtTemp.Text = ""
-                ' ThrottleController briefly holds LastStage so it can be restored after
+                ' ThrottleController briefly holds CrossheadWeightId so it can be restored after
                 ' ResetCylinder. This keeps the crosshead choice on a blanked throw except while
                 ' saving.
                 If Not _isSaving Then
-                    ThrottleController = SharedData.Project.Throws(ThrowNum).LastStage
+                    ThrottleController = SharedData.Project.Throws(ThrowNum).CrossheadWeightId
                 End If
                 Call SharedData.ResetCylinder(ThrowNum)
                 If Not _isSaving Then
-                    SharedData.Project.Throws(ThrowNum).LastStage = ThrottleController
+                    SharedData.Project.Throws(ThrowNum).CrossheadWeightId = ThrottleController
                 End If
             End If
         Next

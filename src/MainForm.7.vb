@@ -521,7 +521,7 @@ Partial Public Class MainForm
 
             'Add the Disk Cyl Drop-In weight to The Reciprocating Weights
             If DocaeSys.Tables("Results").Rows(0).Item("DP_3_AddedWeight_lb") > 0 And _
-                        SharedData.Project.Throws(ThrowCnt).IntakeCount = 3 Then
+                        SharedData.Project.Throws(ThrowCnt).DistancePieceType = 3 Then
                 ThrVars.ReciprocatingWeights += DocaeSys.Tables("Results").Rows(0).Item("DP_3_AddedWeight_lb")
             End If
 

@@ -118,7 +118,7 @@ Partial Public Class MainForm
                         ' Types 0, 3 and 4 rate the head end from the head-end valves. Types 1
                         ' and 2 use the crank-end valves instead.
                         Dim daAdapterVlv As New OleDbDataAdapter(SQLstring, SharedData.Database)
-                        daAdapterVlv.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).LiftCount)
+                        daAdapterVlv.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).HePsValveId)
                         dsGeneric.Tables.Clear()
                         daAdapterVlv.Fill(dsGeneric, "Results")
                         ' Column order matters: ValveClrArea gets the ValveNoseDiameter column and
@@ -141,7 +141,7 @@ Partial Public Class MainForm
                         "FROM Valves " & _
                         "WHERE Valves.Valve_ID = ?"
                         Dim daPrimeVlv As New OleDbDataAdapter(SQLstring, SharedData.Database)
-                        daPrimeVlv.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).TimingCount)
+                        daPrimeVlv.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).HePdValveId)
                         dsGeneric.Tables.Clear()
                         daPrimeVlv.Fill(dsGeneric, "Results")
 
@@ -150,7 +150,7 @@ Partial Public Class MainForm
                         "FROM Valves " & _
                         "WHERE Valves.Valve_ID = ?"
                         Dim daSec1Vlv As New OleDbDataAdapter(SQLstring, SharedData.Database)
-                        daSec1Vlv.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).StrokeCount)
+                        daSec1Vlv.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).CePsValveId)
                         dsGeneric.Tables.Clear()
                         daSec1Vlv.Fill(dsGeneric, "Results")
                         ValveClrArea = (dsGeneric.Tables("Results").Rows(0)(1))
@@ -167,7 +167,7 @@ Partial Public Class MainForm
                         "FROM Valves " & _
                         "WHERE Valves.Valve_ID = ?"
                         Dim daUnldVlv As New OleDbDataAdapter(SQLstring, SharedData.Database)
-                        daUnldVlv.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).SpeedCount)
+                        daUnldVlv.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).CePdValveId)
                         dsGeneric.Tables.Clear()
                         daUnldVlv.Fill(dsGeneric, "Results")
 
@@ -224,7 +224,7 @@ Partial Public Class MainForm
                     "FROM Valves " & _
                     "WHERE Valves.Valve_ID = ?"
                     Dim daPrimeVlv1 As New OleDbDataAdapter(SQLstring, SharedData.Database)
-                    daPrimeVlv1.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).LiftCount)
+                    daPrimeVlv1.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).HePsValveId)
                     dsGeneric.Tables.Clear()
                     daPrimeVlv1.Fill(dsGeneric, "Results")
                     ' Lift is spread over the valves per corner: lift 1.2 with 4 valves gives 0.3.
@@ -237,7 +237,7 @@ Partial Public Class MainForm
                     "FROM Valves " & _
                     "WHERE Valves.Valve_ID = ?"
                     Dim daUnldVlv1 As New OleDbDataAdapter(SQLstring, SharedData.Database)
-                    daUnldVlv1.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).TimingCount)
+                    daUnldVlv1.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).HePdValveId)
                     dsGeneric.Tables.Clear()
                     daUnldVlv1.Fill(dsGeneric, "Results")
                     ' SuctValvesPerCorner equals DischValvesPerCorner at this point.
@@ -331,7 +331,7 @@ Partial Public Class MainForm
                         ' Types 0, 1 and 2 rate the crank end from the crank-end valves. Types 3
                         ' and 4 use the head-end valves instead.
                         Dim daPrimeVlv1 As New OleDbDataAdapter(SQLstring, SharedData.Database)
-                        daPrimeVlv1.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).StrokeCount)
+                        daPrimeVlv1.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).CePsValveId)
                         dsGeneric.Tables.Clear()
                         daPrimeVlv1.Fill(dsGeneric, "Results")
                         ValveClrArea = (dsGeneric.Tables("Results").Rows(0)(1))
@@ -347,7 +347,7 @@ Partial Public Class MainForm
                         "FROM Valves " & _
                         "WHERE Valves.Valve_ID = ?"
                         Dim daUnldVlv1 As New OleDbDataAdapter(SQLstring, SharedData.Database)
-                        daUnldVlv1.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).SpeedCount)
+                        daUnldVlv1.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).CePdValveId)
                         dsGeneric.Tables.Clear()
                         daUnldVlv1.Fill(dsGeneric, "Results")
                         '************************************************************************
@@ -356,7 +356,7 @@ Partial Public Class MainForm
                         "FROM Valves " & _
                         "WHERE Valves.Valve_ID = ?"
                         Dim daSec2Vlv As New OleDbDataAdapter(SQLstring, SharedData.Database)
-                        daSec2Vlv.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).LiftCount)
+                        daSec2Vlv.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).HePsValveId)
                         dsGeneric.Tables.Clear()
                         daSec2Vlv.Fill(dsGeneric, "Results")
                         ValveClrArea = (dsGeneric.Tables("Results").Rows(0)(1))
@@ -373,7 +373,7 @@ Partial Public Class MainForm
                         "FROM Valves " & _
                         "WHERE Valves.Valve_ID = ?"
                         Dim daUnldVlv2 As New OleDbDataAdapter(SQLstring, SharedData.Database)
-                        daUnldVlv2.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).TimingCount)
+                        daUnldVlv2.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).HePdValveId)
                         dsGeneric.Tables.Clear()
                         daUnldVlv2.Fill(dsGeneric, "Results")
 
@@ -462,7 +462,7 @@ Partial Public Class MainForm
                     "FROM Valves " & _
                     "WHERE Valves.Valve_ID = ?"
                     Dim daUnldVlv3 As New OleDbDataAdapter(SQLstring, SharedData.Database)
-                    daUnldVlv3.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).StrokeCount)
+                    daUnldVlv3.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).CePsValveId)
                     dsGeneric.Tables.Clear()
                     daUnldVlv3.Fill(dsGeneric, "Results")
                     .PsLiftAreaPerValve = (dsGeneric.Tables("Results").Rows(0)(0)) / .SuctValvesPerCorner
@@ -474,7 +474,7 @@ Partial Public Class MainForm
                     "FROM Valves " & _
                     "WHERE Valves.Valve_ID = ?"
                     Dim daUnldVlv4 As New OleDbDataAdapter(SQLstring, SharedData.Database)
-                    daUnldVlv4.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).SpeedCount)
+                    daUnldVlv4.SelectCommand.Parameters.AddWithValue("@ValveID", SharedData.Project.Throws(x).CePdValveId)
                     dsGeneric.Tables.Clear()
                     daUnldVlv4.Fill(dsGeneric, "Results")
                     ' Divides by DischValvesPerCorner, which was just set equal to the suction
@@ -525,9 +525,9 @@ Partial Public Class MainForm
                 .NonCooled = 1
                 ' Types 1 and 2 take the throw's tandem stage; the rest take its main stage.
                 If type = 1 Or type = 2 Then
-                    .Stage = SharedData.Project.Throws(x).RowCount
+                    .Stage = SharedData.Project.Throws(x).CeStage
                 Else
-                    .Stage = SharedData.Project.Throws(x).ValveCount
+                    .Stage = SharedData.Project.Throws(x).HeStage
                 End If
                 .RefStage = .Stage
                 ' Stage 0 omits the cylinder like a missing ID: both ends are zeroed and

@@ -432,11 +432,11 @@ Partial Public Class MainForm
               .CeCylinderId = steepleRow(0)
               .HeCylinderId = steepleRow(1)
             End If
-            .RowCount = CInt(parts(0))
-            .ValveCount = CInt(parts(parts.Length - 1))
-            stages = Math.Max(stages, .ValveCount)
-            SharedData.LoadCylinderValves(.CeCylinderId, .StrokeCount, .SpeedCount)
-            SharedData.LoadCylinderValves(.HeCylinderId, .LiftCount, .TimingCount)
+            .CeStage = CInt(parts(0))
+            .HeStage = CInt(parts(parts.Length - 1))
+            stages = Math.Max(stages, .HeStage)
+            SharedData.LoadCylinderValves(.CeCylinderId, .CePsValveId, .CePdValveId)
+            SharedData.LoadCylinderValves(.HeCylinderId, .HePsValveId, .HePdValveId)
             .SelectedStage = 0
           End With
         End If

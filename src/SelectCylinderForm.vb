@@ -547,7 +547,7 @@ Public Class SelectCylinderForm
 
             If gridDACylinders.Item(10, gridDACylinders.CurrentCell.RowIndex).Value = False Then
                 For i = 1 To SharedData.Project.Cylinders.Count() - 1
-                    If SharedData.Project.Cylinders(i).IntakeCount Then
+                    If SharedData.Project.Cylinders(i).DistancePieceType Then
                         'Do nothing
                     End If
                 Next i
@@ -559,7 +559,7 @@ Public Class SelectCylinderForm
             ' A double-acting cylinder gets the same ID at both ends. Load relies on this equality
             ' to tell the two kinds apart.
             SharedData.Project.Cylinders(CylinderIndex).HeCylinderId = SharedData.Project.Cylinders(CylinderIndex).CeCylinderId
-            SharedData.Project.Cylinders(CylinderIndex).RowCount = SharedData.Project.Cylinders(CylinderIndex).ValveCount
+            SharedData.Project.Cylinders(CylinderIndex).CeStage = SharedData.Project.Cylinders(CylinderIndex).HeStage
             ' -1 marks a double-acting pick. A steeple pick stores its steeple ID in this field
             ' instead.
             SharedData.Project.Cylinders(CylinderIndex).ActiveValve = -1
@@ -591,21 +591,21 @@ Public Class SelectCylinderForm
         Dim i As Integer
 
         ' Zero counts are raised to 1 before valves are loaded, and nonzero values are kept. For a
-        ' double-acting pick RowCount was just copied from ValveCount, so a 0 there ends as 1 in
+        ' double-acting pick CeStage was just copied from HeStage, so a 0 there ends as 1 in
         ' both.
-        If SharedData.Project.Cylinders(CylinderIndex).ValveCount = 0 Then
-            SharedData.Project.Cylinders(CylinderIndex).ValveCount = 1
+        If SharedData.Project.Cylinders(CylinderIndex).HeStage = 0 Then
+            SharedData.Project.Cylinders(CylinderIndex).HeStage = 1
         End If
         'Sets the number of valves per corner to 1 if the number of valves per corner was previously undefined
-        If SharedData.Project.Cylinders(CylinderIndex).RowCount = 0 Then
-            SharedData.Project.Cylinders(CylinderIndex).RowCount = 1
+        If SharedData.Project.Cylinders(CylinderIndex).CeStage = 0 Then
+            SharedData.Project.Cylinders(CylinderIndex).CeStage = 1
         End If
         'assign all data for CE cylinder
         With SharedData.Project.Cylinders(CylinderIndex)
             ' A zero ID skips this block, so a blank cylinder gets only the shared resets below.
             ' For a double-acting cylinder both blocks run with the same ID, crank end first.
             If .CeCylinderId <> 0 Then 'CE cylinder
-                Call SharedData.LoadCylinderValves(.CeCylinderId, .StrokeCount, .SpeedCount)
+                Call SharedData.LoadCylinderValves(.CeCylinderId, .CePsValveId, .CePdValveId)
                 .PdValveStates(1) = .PdValveStates(0)
                 .ClearanceCount = 0
                 .TopSpacings(0) = 0
@@ -617,7 +617,7 @@ Public Class SelectCylinderForm
             End If
             'assign all data for HE cylinder
             If .HeCylinderId <> 0 Then 'HE Cyl
-                Call SharedData.LoadCylinderValves(.HeCylinderId, .LiftCount, .TimingCount)
+                Call SharedData.LoadCylinderValves(.HeCylinderId, .HePsValveId, .HePdValveId)
                 .PsValveStates(1) = .PsValveStates(0)
                 .SetCount = 0
                 .OffsetCount = 0
@@ -637,20 +637,20 @@ Public Class SelectCylinderForm
             End If
 
             'assign data for ALL cylinders ***empty cylinder as well***
-            .HeScale = 0
+            .HeClearanceAdjust = 0
             ' These resets run on every path, including a blank cylinder.
-            .CeScale = 0
+            .CeClearanceAdjust = 0
             .HeSpacerCount = 0
             .CeSpacerCount = 0
             .HeSpacerSize = 0
-            .HeScale = 0
+            .HeClearanceAdjust = 0
             'copy the value from the first other cylinder that has an HE cylinder selected
             For i = 1 To 6
                 ' Slots 1 to 6 are scanned, and the first other slot with a head-end cylinder
-                ' supplies IntakeCount. For example, editing slot 3 while slots 1 and 2 are set
-                ' copies from slot 1. With none set, IntakeCount is left as it was.
+                ' supplies DistancePieceType. For example, editing slot 3 while slots 1 and 2 are set
+                ' copies from slot 1. With none set, DistancePieceType is left as it was.
                 If SharedData.Project.Cylinders(i).HeCylinderId > 0 And i <> CylinderIndex Then
-                    SharedData.Project.Cylinders(CylinderIndex).IntakeCount = SharedData.Project.Cylinders(i).IntakeCount
+                    SharedData.Project.Cylinders(CylinderIndex).DistancePieceType = SharedData.Project.Cylinders(i).DistancePieceType
                     Exit For
                 End If
             Next i

@@ -206,8 +206,8 @@ Module SharedData
 
     '==== Stage properties
     Structure Cylinder
-        Public ValveCount As Integer 'Stage Info
-        Public RowCount As Integer
+        Public HeStage As Integer 'Stage Info
+        Public CeStage As Integer
         Public PsValveRank As Integer
         Public PdValveRank As Integer
         Public ClearanceLevel As Integer
@@ -220,11 +220,11 @@ Module SharedData
         Public HeCylinderId As Integer
         Public ActiveValve As Integer
         Public ExhaustCount As Integer
-        Public IntakeCount As Integer
-        Public LiftCount As Integer
-        Public TimingCount As Integer
-        Public StrokeCount As Integer
-        Public SpeedCount As Integer 'OEM
+        Public DistancePieceType As Integer
+        Public HePsValveId As Integer
+        Public HePdValveId As Integer
+        Public CePsValveId As Integer
+        Public CePdValveId As Integer 'OEM
         Public SetCount As Integer
         Public OffsetCount As Integer
         Public ClearanceCount As Integer
@@ -237,13 +237,13 @@ Module SharedData
         Public TopSpacings() As Integer 'Valve Arrays
         Public BottomSpacings() As Integer 'Valve Arrays
         Public IsHeEnabled As Boolean
-        Public HeScale As Single
-        Public CeScale As Single
+        Public HeClearanceAdjust As Single
+        Public CeClearanceAdjust As Single
         Public IsCeEnabled As Boolean
         Public HeSpacerCount As Integer 'Changed
         Public HeSpacerSize As Integer  'Changed
         Public CeSpacerCount As Integer 'Changed
-        Public LastStage As Integer
+        Public CrossheadWeightId As Integer
         Public HeBoreInch As Single 'Head D
         Public CeBoreInch As Single 'CE D
         Public HeMawpPsig As Single 'Head MAWP
@@ -568,17 +568,17 @@ UnitTypeEnum.TypeSpecificHeatConst}
     Public Sub ResetCylinder(ByVal index As Integer)
         Dim i As Long
         With Project.Cylinders(index)
-            .RowCount = 0
-            .ValveCount = 0
+            .CeStage = 0
+            .HeStage = 0
             .CeCylinderId = 0
             .HeCylinderId = 0
             .ActiveValve = -1
-            .SpeedCount = 0
-            .StrokeCount = 0
+            .CePdValveId = 0
+            .CePsValveId = 0
             .ExhaustCount = 0
-            .TimingCount = 0
-            .LiftCount = 0
-            .IntakeCount = 0
+            .HePdValveId = 0
+            .HePsValveId = 0
+            .DistancePieceType = 0
             .PdValveStates(0) = 0
             .PdValveStates(1) = 0
             .PsValveStates(0) = 0
@@ -587,8 +587,8 @@ UnitTypeEnum.TypeSpecificHeatConst}
             .ClearanceCount = 0
             .OffsetCount = 0
             .SelectedStage = -1
-            .HeScale = 0
-            .CeScale = 0
+            .HeClearanceAdjust = 0
+            .CeClearanceAdjust = 0
             For i = 0 To 2
                 .LeftSpacings(i) = 0
                 .RightSpacings(i) = 0
@@ -598,8 +598,8 @@ UnitTypeEnum.TypeSpecificHeatConst}
             .HeSpacerCount = 0
             .CeSpacerCount = 0
             .HeSpacerSize = 0
-            .HeScale = 0
-            .LastStage = 0
+            .HeClearanceAdjust = 0
+            .CrossheadWeightId = 0
         End With
     End Sub
 
@@ -823,7 +823,7 @@ UnitTypeEnum.TypeSpecificHeatConst}
 
     ''' <summary>
     ''' Results are fractions, not percent. Example: HE min 10, spacer 2 each, 3 head spacers and
-    ''' HeScale 0.05 give (10 + 6) / 100 + 0.05 = 0.21.
+    ''' HeClearanceAdjust 0.05 give (10 + 6) / 100 + 0.05 = 0.21.
     ''' </summary>
     Public Sub CalculateHeadClearance(ByRef heClearance As Single, ByRef ceClearance As Single, ByVal cylinderIndex As Integer, Optional ByVal valveSpacers As Integer = 0, Optional ByVal headSpacers As Integer = 0, Optional ByVal addedClearance As Integer = 0)
         Dim sql As String
@@ -838,11 +838,11 @@ UnitTypeEnum.TypeSpecificHeatConst}
         Dim ceAdapter As New OleDbDataAdapter(sql, Database)
         ceAdapter.Fill(ceResults, "Results")
         With Project.Cylinders(cylinderIndex)
-            heClearance = CSng((heResults.Tables("Results").Rows(0)(0) + headSpacers * heResults.Tables("Results").Rows(0)(1)) / 100 + .HeScale)
+            heClearance = CSng((heResults.Tables("Results").Rows(0)(0) + headSpacers * heResults.Tables("Results").Rows(0)(1)) / 100 + .HeClearanceAdjust)
             ' Each valve spacer adds its percent for every valve per corner, and each
             ' added-clearance unit adds 0.52 percent. Example: 8 + 2*1.5*2 + 5*0.52 = 16.6, giving
-            ' 0.166 + CeScale.
-            ceClearance = CSng((ceResults.Tables("Results").Rows(0)(0) + valveSpacers * ceResults.Tables("Results").Rows(0)(1) * ceResults.Tables("Results").Rows(0)(2) + addedClearance * 0.52) / 100 + .CeScale)
+            ' 0.166 + CeClearanceAdjust.
+            ceClearance = CSng((ceResults.Tables("Results").Rows(0)(0) + valveSpacers * ceResults.Tables("Results").Rows(0)(1) * ceResults.Tables("Results").Rows(0)(2) + addedClearance * 0.52) / 100 + .CeClearanceAdjust)
         End With
         ' A negative scale can pull either result below zero, so both are clamped to 0.
         If heClearance < 0 Then

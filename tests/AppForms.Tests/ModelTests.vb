@@ -47,8 +47,8 @@ Public Class ModelTests
         PickCylinder(w, 1, "23")
         PickCylinder(w, 2, "24")
         ' Throw 2 on stage 2, as the cylinder's stage setting leaves it.
-        SharedData.Project.Throws(2).ValveCount = 2
-        SharedData.Project.Throws(2).RowCount = 2
+        SharedData.Project.Throws(2).HeStage = 2
+        SharedData.Project.Throws(2).CeStage = 2
         Revalidate(w)
         Return w
     End Function
@@ -156,13 +156,13 @@ Public Class ModelTests
         ' Throw 1: a 5 in head end (stage 1) stepped onto a 9 in crank end (stage 2), valves as the
         ' cylinder list sets them; throw 2 moves to stage 1.
         With SharedData.Project.Throws(1)
-            .HeCylinderId = 34 : .LiftCount = 107 : .TimingCount = 108
-            .CeCylinderId = 31 : .StrokeCount = 101 : .SpeedCount = 102
+            .HeCylinderId = 34 : .HePsValveId = 107 : .HePdValveId = 108
+            .CeCylinderId = 31 : .CePsValveId = 101 : .CePdValveId = 102
             .ActiveValve = -1
-            .ValveCount = 1 : .RowCount = 2
+            .HeStage = 1 : .CeStage = 2
         End With
-        SharedData.Project.Throws(2).ValveCount = 1
-        SharedData.Project.Throws(2).RowCount = 1
+        SharedData.Project.Throws(2).HeStage = 1
+        SharedData.Project.Throws(2).CeStage = 1
         Invoke(w, "UpdateDriverAndFrameInformation")
         Revalidate(w)
         Assert.Equal("Model Valid.", w.txtModelIssues.Text)

@@ -67,8 +67,8 @@ Public Class PerformanceTests
         PickCylinder(w, 1, "23")
         PickCylinder(w, 2, "24")
         ' Throw 2 on stage 2, as the cylinder's stage menu sets it.
-        SharedData.Project.Throws(2).ValveCount = 2
-        SharedData.Project.Throws(2).RowCount = 2
+        SharedData.Project.Throws(2).HeStage = 2
+        SharedData.Project.Throws(2).CeStage = 2
         w.cmbNumStages.SelectedIndex = 2
         w.cmbCasesSet.SelectedIndex = 0               ' the current point, not a case set
         w.tabMaster.SelectedIndex = 3

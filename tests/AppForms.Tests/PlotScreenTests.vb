@@ -54,8 +54,8 @@ Public Class PlotScreenTests
         Invoke(w, "UpdateDriverAndFrameInformation")
         TestStart.PickCylinder(w, 1, "23")
         TestStart.PickCylinder(w, 2, "24")
-        SharedData.Project.Throws(2).ValveCount = 2
-        SharedData.Project.Throws(2).RowCount = 2
+        SharedData.Project.Throws(2).HeStage = 2
+        SharedData.Project.Throws(2).CeStage = 2
         w.cmbNumStages.SelectedIndex = 2
         w.tabMaster.SelectedIndex = 3
         Application.DoEvents()

@@ -154,9 +154,9 @@ Public Class UnitConfigTests
             Assert.Equal(23, .HeCylinderId)
             Assert.Equal(23, .CeCylinderId)
             Assert.Equal(-1, .ActiveValve)
-            Assert.Equal(101, .LiftCount)           ' the cylinder's default valves
-            Assert.Equal(102, .TimingCount)
-            Assert.Equal(1, .ValveCount)
+            Assert.Equal(101, .HePsValveId)           ' the cylinder's default valves
+            Assert.Equal(102, .HePdValveId)
+            Assert.Equal(1, .HeStage)
         End With
         Assert.StartsWith("DA", w.txtCylinder1.Text)
         Assert.Contains("10.000-", w.txtCylinder1.Text)
@@ -247,9 +247,9 @@ Public Class UnitConfigTests
         Assert.True(psValves >= 2)
         With SharedData.Project.Throws(1)
             Assert.Equal(2, .HeSpacerSize)
-            Assert.NotEqual(101, .LiftCount)
-            Assert.Equal(2, .ValveCount)
-            Assert.Equal(2, .RowCount)              ' a DA cylinder's crank end follows its head end
+            Assert.NotEqual(101, .HePsValveId)
+            Assert.Equal(2, .HeStage)
+            Assert.Equal(2, .CeStage)              ' a DA cylinder's crank end follows its head end
         End With
         Assert.Contains("Stg-2", w.txtCylinder1.Text)
 
@@ -261,7 +261,7 @@ Public Class UnitConfigTests
             End Sub)
         FromMenu(w.txtCylinder1, w.mnuConfigureCylinder)
         Assert.Equal(2, SharedData.Project.Throws(1).HeSpacerSize)
-        Assert.NotEqual(101, SharedData.Project.Throws(1).LiftCount)
+        Assert.NotEqual(101, SharedData.Project.Throws(1).HePsValveId)
     End Sub
 
     <Fact>
