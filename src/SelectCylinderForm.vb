@@ -590,7 +590,7 @@ Public Class SelectCylinderForm
         'Called by SelectCylinder and by ClearCylinder
         Dim i As Integer
 
-        ' Zero counts are raised to 1 before valves are loaded, and nonzero values are kept. For a
+        ' Zero stages are raised to 1 before valves are loaded, and nonzero values are kept. For a
         ' double-acting pick CeStage was just copied from HeStage, so a 0 there ends as 1 in
         ' both.
         If SharedData.Project.Cylinders(CylinderIndex).HeStage = 0 Then
