@@ -24,9 +24,7 @@ Public Class AutoSizeOptionsForm
         daFrames.Fill(dsFrames, "Results")
 
 
-        ' Spacing holds the maximum compression ratio, RowHeight the MAWP margin as a fraction,
-        ' FontName the frame to review, and ShowBorder, ShowLabels and AutoFit the three check
-        ' boxes; Accept writes them back to the same fields.
+        ' MawpMargin is a fraction; Accept writes every option back to the same field.
         With SharedData.Options
             '=================================================================================
             '   Set max compression ratio combo box. Note a '*' in the string value indicates
@@ -34,7 +32,7 @@ Public Class AutoSizeOptionsForm
             '   purposes, entires with '*' are the values that are ACTUALLY used, not just
             '   default values.
             '=================================================================================
-            Select Case .Spacing
+            Select Case .MaxRatioPerStage
                 Case 1.25 : cmbMaxCRPerStg.SelectedIndex = 0
                 Case 1.5 : cmbMaxCRPerStg.SelectedIndex = 1
                 Case 2.0 : cmbMaxCRPerStg.SelectedIndex = 2
@@ -65,7 +63,7 @@ Public Class AutoSizeOptionsForm
             '   Frames option.
             '=================================================================================
             For i = 0 To cmbReviewFrames.Items.Count - 1
-                If .FontName = cmbReviewFrames.Items(i).ToString Then
+                If .ReviewFrame = cmbReviewFrames.Items(i).ToString Then
                     cmbReviewFrames.SelectedIndex = i
                     Exit For
                 End If
@@ -81,7 +79,7 @@ Public Class AutoSizeOptionsForm
             '   purposes, entires with '*' are the values that are ACTUALLY used, not just
             '   default values.
             '=================================================================================
-            Select Case CInt(Math.Round(.RowHeight * 100))
+            Select Case CInt(Math.Round(.MawpMargin * 100))
                 Case 100 : cmbMAWPs.SelectedIndex = 0
                 Case 105 : cmbMAWPs.SelectedIndex = 1
                 Case 110 : cmbMAWPs.SelectedIndex = 2
@@ -91,7 +89,7 @@ Public Class AutoSizeOptionsForm
                 Case 150 : cmbMAWPs.SelectedIndex = 6
                 Case 175 : cmbMAWPs.SelectedIndex = 7
                 Case 200 : cmbMAWPs.SelectedIndex = 8
-                ' RowHeight is stored as a fraction, so 1.10 maps to 110 here; unmatched values
+                ' MawpMargin is stored as a fraction, so 1.10 maps to 110 here; unmatched values
                 ' fall back to the "110%*" default.
                 Case Else : cmbMAWPs.SelectedIndex = 2
             End Select
@@ -99,12 +97,12 @@ Public Class AutoSizeOptionsForm
             '=================================================================================
             '   Set remaining form check boxes
             '=================================================================================
-            chkConsiderTandems.Checked = .ShowBorder
-            chkShowIntermediates.Checked = .ShowLabels
-            chkShowAllSolutions.Checked = .AutoFit
+            chkConsiderTandems.Checked = .ConsiderTandems
+            chkShowIntermediates.Checked = .ShowIntermediates
+            chkShowAllSolutions.Checked = .ShowAllSolutions
 
-            ' ShowTotals is cleared on every load; only the standard-packages button sets it True.
-            .ShowTotals = False
+            ' StandardPackages is cleared on every load; only the standard-packages button sets it True.
+            .StandardPackages = False
         End With
     End Sub
 
@@ -133,7 +131,7 @@ Public Class AutoSizeOptionsForm
                 strValue = cmbMaxCRPerStg.Text
             End If
 
-            .Spacing = SharedData.ParseFloatOrZero(strValue)
+            .MaxRatioPerStage = SharedData.ParseFloatOrZero(strValue)
 
             '   Discharge Temp Rise - set to zero to indicate we are not considering
             '   min temp rise in the automated sizing.
@@ -148,16 +146,16 @@ Public Class AutoSizeOptionsForm
             strValue = strValue.Replace("%", "")
             ' For example, "110%*" becomes "110%", then "110", then 1.10, matching the scale the
             ' load routine multiplies back by 100.
-            .RowHeight = SharedData.ParseFloatOrZero(strValue) / 100.0F
+            .MawpMargin = SharedData.ParseFloatOrZero(strValue) / 100.0F
 
-            .ShowBorder = chkConsiderTandems.Checked
-            .ShowLabels = If(chkShowIntermediates.Checked = True, True, False)
-            .AutoFit = If(chkShowAllSolutions.Checked = True, True, False)
+            .ConsiderTandems = chkConsiderTandems.Checked
+            .ShowIntermediates = If(chkShowIntermediates.Checked = True, True, False)
+            .ShowAllSolutions = If(chkShowAllSolutions.Checked = True, True, False)
 
             ' The display text is stored as is, so "All Frames" is saved literally and matched
             ' back to index 0 on the next load.
-            .FontName = cmbReviewFrames.Text
-            .ShowTotals = False
+            .ReviewFrame = cmbReviewFrames.Text
+            .StandardPackages = False
 
             ' Accept and the standard-packages button leave IsDirty False, while Cancel sets it
             ' True.
@@ -192,11 +190,11 @@ Public Class AutoSizeOptionsForm
     Private Sub cmdStdConfigSize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdStdConfigSize.Click
 
         With SharedData.Options
-            .ShowTotals = True
+            .StandardPackages = True
             ' Only the show-all-solutions choice is stored on this path; the other options keep
             ' their previously saved values, which matches the tooltips saying they are not
             ' considered for standard packages.
-            .AutoFit = If(chkShowAllSolutions.Checked = True, True, False)
+            .ShowAllSolutions = If(chkShowAllSolutions.Checked = True, True, False)
             SharedData.IsDirty = False
         End With
 

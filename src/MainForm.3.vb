@@ -67,7 +67,7 @@ Partial Public Class MainForm
             .Offsets(4) = 100
             .Offsets(5) = 100
         End With
-        SharedData.Options.ShowBorder = True
+        SharedData.Options.ConsiderTandems = True
         _isLoading = True
 
         SharedData.KernelControl.ACI_SetNRL_Resolution(1)
@@ -446,13 +446,13 @@ Partial Public Class MainForm
         End With
 
         With SharedData.Options
-            .Spacing = 3.5
-            .RowHeight = 1.1
-            .ShowBorder = True
-            .ShowLabels = False
-            .AutoFit = False
-            .FontName = "All Frames"
-            .ShowTotals = False
+            .MaxRatioPerStage = 3.5
+            .MawpMargin = 1.1
+            .ConsiderTandems = True
+            .ShowIntermediates = False
+            .ShowAllSolutions = False
+            .ReviewFrame = "All Frames"
+            .StandardPackages = False
         End With
 
         ' Setting SelectedIndex to 0 on an empty combo throws, hence the item count check.

@@ -90,7 +90,7 @@ Partial Public Class MainForm
     frmAutoSizeExclusions.ShowDialog(Me)
 
     If Not SharedData.IsDirty Then
-      If (SharedData.Options.ShowLabels And (Not SharedData.Options.ShowTotals)) Then
+      If (SharedData.Options.ShowIntermediates And (Not SharedData.Options.StandardPackages)) Then
         ' A hidden intermediates form is replaced by a new one before its grid is blanked.
         If Not _chartTheme.Visible Then
           _chartTheme = New IntermediatesForm
@@ -140,7 +140,7 @@ Partial Public Class MainForm
       SharedData.IsDirty = False
       ' Yes keeps the selected frame and copies its CylinderCalc into the options. No clears the
       ' selection. Cancel aborts before any results are cleared.
-      If ((SharedData.Project.FrameSpec.SelectedMode > 0) And (Not SharedData.Options.ShowTotals)) Then
+      If ((SharedData.Project.FrameSpec.SelectedMode > 0) And (Not SharedData.Options.StandardPackages)) Then
         mbox = New ACIMsgBox
         TempString = SharedData.Translations.GetString("sUseFrameAlreadySelected")
         msgResult = mbox.Display(TempString, MsgBoxStyle.YesNoCancel, "TorreBex Performance Software", SharedData.Translations.GetString("sYes"), SharedData.Translations.GetString("sNo"), SharedData.Translations.GetString("sCancel"), Nothing, Nothing)
@@ -150,7 +150,7 @@ Partial Public Class MainForm
           SharedData.Project.FrameSpec.SelectedMode = -1
           UpdateInputSetsComboBox()
         Else
-          SharedData.Options.FontName = SharedData.Project.FrameSpec.CylinderCalc
+          SharedData.Options.ReviewFrame = SharedData.Project.FrameSpec.CylinderCalc
         End If
       Else
         SharedData.Project.FrameSpec.SelectedMode = -1

@@ -112,7 +112,7 @@ Partial Public Class MainForm
     If cmbNumStages.SelectedIndex > 0 Then
       _asStages = cmbNumStages.SelectedIndex
     Else
-      maxCR = SharedData.Options.Spacing
+      maxCR = SharedData.Options.MaxRatioPerStage
       If maxCR <= 1 Then maxCR = 4
       _asStages = 1
       Do While maxRatio ^ (1 / _asStages) > maxCR And _asStages < 6
@@ -166,7 +166,7 @@ Partial Public Class MainForm
     Dim fits As Boolean
     Dim labels() As String
 
-    If SharedData.Options.ShowTotals Then
+    If SharedData.Options.StandardPackages Then
       LoadDesignPoints()
       Exit Sub
     End If
@@ -177,8 +177,8 @@ Partial Public Class MainForm
 
     ' "All Frames" (or no choice) reviews every frame that is not a legacy frame.
     sql = "SELECT Frames.FrameID, Frames.FrameName, Frames.NumThrows, Frames.MinSpeed, Frames.MaxSpeed FROM Frames WHERE Frames.Legacy = No"
-    If Trim(SharedData.Options.FontName) <> "" And SharedData.Options.FontName <> "All Frames" Then
-      frameRows = AutoSizeTable(sql & " AND Frames.FrameName = ?", SharedData.Options.FontName)
+    If Trim(SharedData.Options.ReviewFrame) <> "" And SharedData.Options.ReviewFrame <> "All Frames" Then
+      frameRows = AutoSizeTable(sql & " AND Frames.FrameName = ?", SharedData.Options.ReviewFrame)
     Else
       frameRows = AutoSizeTable(sql, Nothing)
     End If
@@ -201,7 +201,7 @@ Partial Public Class MainForm
           Next t
           AutoSizeArrangement(frameRow, labels, k)
         Next k
-        If SharedData.Options.ShowBorder And n >= 2 And n - 1 <= numThrows Then
+        If SharedData.Options.ConsiderTandems And n >= 2 And n - 1 <= numThrows Then
           ReDim labels(n - 1)
           For t = 1 To n - 2
             labels(t) = CStr(t)
@@ -244,7 +244,7 @@ Partial Public Class MainForm
     Dim frameData As DataRow = AutoSizeTable("SELECT Frames.Stroke, Frames.RodDiam, Frames.MaxLoad FROM Frames WHERE Frames.FrameID = ?", frameRow("FrameID")).Rows(0)
     stroke = frameData("Stroke")
     rod = frameData("RodDiam")
-    margin = SharedData.Options.RowHeight
+    margin = SharedData.Options.MawpMargin
     If margin <= 0 Then margin = 1.1
 
     sql = "SELECT Cylinders.Cylinder_ID, Cylinders.[Bore Inch], Cylinders.[MAWP PSIG] FROM Cylinders INNER JOIN Frame_to_Cylinder " &
@@ -283,7 +283,7 @@ Partial Public Class MainForm
         lastIds(t) = ids(t)
       Next t
 
-      If stepUp = 0 And SharedData.Options.ShowLabels Then
+      If stepUp = 0 And SharedData.Options.ShowIntermediates Then
         layout = String.Join("-", labels, 1, labels.Length - 1)
         With _chartTheme.gridIntermediates
           r = _chartTheme.PendingValue
@@ -319,7 +319,7 @@ Partial Public Class MainForm
         .SectionConfig.RatedPower = 0.0
         .SectionConfig.RatedSpeed = 0.0
       End With
-      If AutoSizeEvaluate(idx, True) Or SharedData.Options.AutoFit Then
+      If AutoSizeEvaluate(idx, True) Or SharedData.Options.ShowAllSolutions Then
         _resultCount = idx
       Else
         With SharedData.Sections(idx)

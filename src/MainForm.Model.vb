@@ -127,7 +127,7 @@ Partial Public Class MainForm
 
     ''' <summary>
     ''' Suggests the fewest stages (1 to 6) that keep the ratio of every stage at or below the
-    ''' auto-size maximum (Options.Spacing) over the operating ranges, from the lowest suction to
+    ''' auto-size maximum (Options.MaxRatioPerStage) over the operating ranges, from the lowest suction to
     ''' the highest discharge pressure. Example: 50 to 1000 psig at 14.7 psia is a ratio of 15.7,
     ''' which takes 3 stages at 3.5 per stage. With cmbNumStages on its suggested item the model
     ''' takes the new count.
@@ -139,8 +139,8 @@ Partial Public Class MainForm
         If ucPsMin.ReturnValue + ucAtmPress.ReturnValue > 0 Then
             Ratio = (ucPdMax.ReturnValue + ucAtmPress.ReturnValue) / (ucPsMin.ReturnValue + ucAtmPress.ReturnValue)
         End If
-        If SharedData.Options.Spacing > 1 Then
-            Do While Stages < 6 And Ratio > SharedData.Options.Spacing ^ Stages
+        If SharedData.Options.MaxRatioPerStage > 1 Then
+            Do While Stages < 6 And Ratio > SharedData.Options.MaxRatioPerStage ^ Stages
                 Stages += 1
             Loop
         End If

@@ -274,15 +274,15 @@ Module SharedData
     End Structure
 
     Structure DisplayOptions
-        Public Spacing As Single
+        Public MaxRatioPerStage As Single
         Public Columns As Integer
-        Public RowHeight As Single
-        Public ShowBorder As Boolean
+        Public MawpMargin As Single
+        Public ConsiderTandems As Boolean
         Public CellPadding As Single
-        Public ShowLabels As Boolean
-        Public AutoFit As Boolean
-        Public FontName As String
-        Public ShowTotals As Boolean
+        Public ShowIntermediates As Boolean
+        Public ShowAllSolutions As Boolean
+        Public ReviewFrame As String
+        Public StandardPackages As Boolean
     End Structure
 
 #End Region
