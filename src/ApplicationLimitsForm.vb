@@ -41,7 +41,7 @@ Public Class ApplicationLimitsForm
 
         With SharedData.Project.FrameSpec
 
-            x = .Offsets(0) 'grab the current setting
+            x = .WarningMargins(0) 'grab the current setting
             ' The stored margin is converted the same way and rounded the same way, so it can
             ' equal one of the rewritten items.
             If (SharedData.InputTemperatureUnit.Contains("C")) Then
@@ -59,7 +59,7 @@ Public Class ApplicationLimitsForm
                 End If
             Next
 
-            x = .Offsets(1)
+            x = .WarningMargins(1)
             For i = 0 To cmbPdWarning.Items.Count - 1
 
                 If x = SharedData.ParseFloatOrZero(cmbPdWarning.Items(i)) Then
@@ -67,7 +67,7 @@ Public Class ApplicationLimitsForm
                     Exit For
                 End If
             Next
-            x = .Offsets(2)
+            x = .WarningMargins(2)
             For i = 0 To cmbRLWarning.Items.Count - 1
 
                 If x = SharedData.ParseFloatOrZero(cmbRLWarning.Items(i)) Then
@@ -75,7 +75,7 @@ Public Class ApplicationLimitsForm
                     Exit For
                 End If
             Next
-            x = .Offsets(3)
+            x = .WarningMargins(3)
             For i = 0 To cmbPinRevWarning.Items.Count - 1
 
                 If x = SharedData.ParseFloatOrZero(cmbPinRevWarning.Items(i)) Then
@@ -83,7 +83,7 @@ Public Class ApplicationLimitsForm
                     Exit For
                 End If
             Next
-            x = .Offsets(4)
+            x = .WarningMargins(4)
             For i = 0 To cmbOverloadWarning.Items.Count - 1
 
                 If x = SharedData.ParseFloatOrZero(cmbOverloadWarning.Items(i)) Then
@@ -112,15 +112,15 @@ Public Class ApplicationLimitsForm
             Dim x As Single
             x = SharedData.ParseFloatOrZero(cmbTdWarning.Text)
             If (SharedData.InputTemperatureUnit.Contains("C")) Then
-                ' Converts the Celsius margin back to a Fahrenheit difference, so Offsets(0) is
-                ' always stored in °F. For example, 13.89 becomes 25.00.
+                ' Converts the Celsius margin back to a Fahrenheit difference, so WarningMargins(0)
+                ' is always stored in °F. For example, 13.89 becomes 25.00.
                 x = Format(1.8 * x, "######0.00")
             End If
-            .Offsets(0) = x
-            .Offsets(1) = SharedData.ParseFloatOrZero(cmbPdWarning.Text)
-            .Offsets(2) = SharedData.ParseFloatOrZero(cmbRLWarning.Text)
-            .Offsets(3) = SharedData.ParseFloatOrZero(cmbPinRevWarning.Text)
-            .Offsets(4) = SharedData.ParseFloatOrZero(cmbOverloadWarning.Text)
+            .WarningMargins(0) = x
+            .WarningMargins(1) = SharedData.ParseFloatOrZero(cmbPdWarning.Text)
+            .WarningMargins(2) = SharedData.ParseFloatOrZero(cmbRLWarning.Text)
+            .WarningMargins(3) = SharedData.ParseFloatOrZero(cmbPinRevWarning.Text)
+            .WarningMargins(4) = SharedData.ParseFloatOrZero(cmbOverloadWarning.Text)
         End With
 
         ' Values are written only here. Closing the form any other way keeps the stored settings.

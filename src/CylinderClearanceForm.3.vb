@@ -56,7 +56,7 @@ Partial Public Class CylinderClearanceForm
 
             strSQL = "SELECT Frames.RodDiam FROM Frames WHERE Frames.FrameID = ?"
             Dim da1 As New System.Data.OleDb.OleDbDataAdapter(strSQL, SharedData.Database)
-            da1.SelectCommand.Parameters.AddWithValue("@FrameID", SharedData.Project.FrameSpec.SelectedMode)
+            da1.SelectCommand.Parameters.AddWithValue("@FrameID", SharedData.Project.FrameSpec.SelectedFrameId)
             da1.Fill(dsCylData, "Results")
             ' If no frame row matches, Rows(0) raises an exception. A DBNull rod diameter also
             ' fails in CSng.
@@ -169,7 +169,7 @@ Partial Public Class CylinderClearanceForm
 
             strSQL = "SELECT Frames.DP_3_AddedWeight_lb FROM Frames WHERE Frames.FrameID = ?"
             Dim da7 As New System.Data.OleDb.OleDbDataAdapter(strSQL, SharedData.Database)
-            da7.SelectCommand.Parameters.AddWithValue("@FrameID", SharedData.Project.FrameSpec.SelectedMode)
+            da7.SelectCommand.Parameters.AddWithValue("@FrameID", SharedData.Project.FrameSpec.SelectedFrameId)
             dsCylData.Tables.Clear()
             da7.Fill(dsCylData, "Results")
 

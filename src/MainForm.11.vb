@@ -147,7 +147,7 @@ Partial Public Class MainForm
         ' RLCompression, 6 RLTension, 7 RLCombined. Reordering the SELECT list changes what they
         ' read. Rows(0) requires the frame ID to exist in Frames, and CSng requires those columns
         ' to be non-null numbers.
-        databaseReader.SelectCommand.Parameters.AddWithValue("@FrameID", SharedData.Project.FrameSpec.SelectedMode)
+        databaseReader.SelectCommand.Parameters.AddWithValue("@FrameID", SharedData.Project.FrameSpec.SelectedFrameId)
 
         'Attempt to retrieve the data into the DataTable.
         databaseReader.Fill(ds, "Results")

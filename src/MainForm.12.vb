@@ -509,7 +509,7 @@ Partial Public Class MainForm
                 If endIndex = 0 Then
                     Dim sql As String = "SELECT Frames.RodDiam FROM Frames WHERE Frames.FrameID = ?"
                     Dim adapter As New OleDbDataAdapter(sql, SharedData.Database)
-                    adapter.SelectCommand.Parameters.AddWithValue("@FrameID", SharedData.Project.FrameSpec.SelectedMode)
+                    adapter.SelectCommand.Parameters.AddWithValue("@FrameID", SharedData.Project.FrameSpec.SelectedFrameId)
                     mDataSet.Tables.Clear()
                     adapter.Fill(mDataSet, "Results")
                     ' Unlike the other fields, the rod diameter is converted but not formatted.
@@ -592,11 +592,11 @@ Partial Public Class MainForm
 
         Else
 
-            ' When dirty, the limit is FrameSpec.Offsets(2) and the grid text is shown as is.
+            ' When dirty, the limit is FrameSpec.WarningMargins(2) and the grid text is shown as is.
             ' Otherwise the limit comes from the kernel in lbf and the grid text has its unit
             ' stripped and is converted.
             If _isDirty Then
-                value = SharedData.Project.FrameSpec.Offsets(2)
+                value = SharedData.Project.FrameSpec.WarningMargins(2)
             Else
                 ' The limit is rounded to one decimal through Format and CSng, so it is compared
                 ' at the precision that is displayed.
@@ -629,7 +629,7 @@ Partial Public Class MainForm
             End If
 
             If _isDirty Then
-                value = SharedData.Project.FrameSpec.Offsets(2)
+                value = SharedData.Project.FrameSpec.WarningMargins(2)
             Else
                 value = CSng(Format(ucPerfFlow.Convert(CSng(SharedData.KernelControl.ThrowInfo(throwNum, 16)),
                                                         UnitConversion.UnitTypeEnum.TypeForce, "lbf", SharedData.ReportForceUnit), "########0.0"))

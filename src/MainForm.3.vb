@@ -60,12 +60,12 @@ Partial Public Class MainForm
         _flowArray(0) = 1.3
         _flowArray(1) = 1.3
         With SharedData.Project.FrameSpec
-            .Offsets(0) = 25
-            .Offsets(1) = 100
-            .Offsets(2) = 95
-            .Offsets(3) = 0
-            .Offsets(4) = 100
-            .Offsets(5) = 100
+            .WarningMargins(0) = 25
+            .WarningMargins(1) = 100
+            .WarningMargins(2) = 95
+            .WarningMargins(3) = 0
+            .WarningMargins(4) = 100
+            .WarningMargins(5) = 100
         End With
         SharedData.Options.ConsiderTandems = True
         _isLoading = True
@@ -366,8 +366,8 @@ Partial Public Class MainForm
             With .FrameSpec
                 .PistonArea = 0
                 .FrameId = -1
-                .Bounds.UpperLimit = 1
-                .Bounds.LowerLimit = 0
+                .StageRange.UpperLimit = 1
+                .StageRange.LowerLimit = 0
                 .NumThrows = 0
                 .MaxSpeedOverride = 0
                 .MinSpeedOverride = 0

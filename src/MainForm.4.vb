@@ -273,8 +273,8 @@ Partial Public Class MainForm
                             With .FrameSpec
                                 .PistonArea = reader.ReadSingle
                                 .FrameId = reader.ReadInt32
-                                .Bounds.UpperLimit = reader.ReadInt32
-                                .Bounds.LowerLimit = reader.ReadInt32
+                                .StageRange.UpperLimit = reader.ReadInt32
+                                .StageRange.LowerLimit = reader.ReadInt32
                                 .NumThrows = reader.ReadInt32
                             End With
 
@@ -415,7 +415,7 @@ Partial Public Class MainForm
                         With SharedData.Project.FrameSpec
                             ' Exactly 11 offsets are stored.
                             For i = 0 To 10
-                                .Offsets(i) = reader.ReadSingle
+                                .WarningMargins(i) = reader.ReadSingle
                             Next i
                         End With
 
@@ -507,11 +507,11 @@ Partial Public Class MainForm
                         For i = 1 To 6
                             With .Cylinders(i)
                                 If SharedData.Project.FrameSpec.FrameId > 0 Then
-                                    If .HeStage > SharedData.Project.FrameSpec.Bounds.UpperLimit And .HeStage <> blowStg Then
-                                        .HeStage = SharedData.Project.FrameSpec.Bounds.UpperLimit
+                                    If .HeStage > SharedData.Project.FrameSpec.StageRange.UpperLimit And .HeStage <> blowStg Then
+                                        .HeStage = SharedData.Project.FrameSpec.StageRange.UpperLimit
                                     End If
-                                    If .CeStage > SharedData.Project.FrameSpec.Bounds.UpperLimit And .CeStage <> blowStg Then
-                                        .CeStage = SharedData.Project.FrameSpec.Bounds.UpperLimit
+                                    If .CeStage > SharedData.Project.FrameSpec.StageRange.UpperLimit And .CeStage <> blowStg Then
+                                        .CeStage = SharedData.Project.FrameSpec.StageRange.UpperLimit
                                     End If
 
                                 End If

@@ -138,26 +138,26 @@ Partial Public Class MainForm
       End If
 
       SharedData.IsDirty = False
-      ' Yes keeps the selected frame and copies its CylinderCalc into the options. No clears the
+      ' Yes keeps the selected frame and copies its FrameName into the options. No clears the
       ' selection. Cancel aborts before any results are cleared.
-      If ((SharedData.Project.FrameSpec.SelectedMode > 0) And (Not SharedData.Options.StandardPackages)) Then
+      If ((SharedData.Project.FrameSpec.SelectedFrameId > 0) And (Not SharedData.Options.StandardPackages)) Then
         mbox = New ACIMsgBox
         TempString = SharedData.Translations.GetString("sUseFrameAlreadySelected")
         msgResult = mbox.Display(TempString, MsgBoxStyle.YesNoCancel, "TorreBex Performance Software", SharedData.Translations.GetString("sYes"), SharedData.Translations.GetString("sNo"), SharedData.Translations.GetString("sCancel"), Nothing, Nothing)
         If (msgResult = vbCancel) Then
           Return
         ElseIf (msgResult = vbNo) Then
-          SharedData.Project.FrameSpec.SelectedMode = -1
+          SharedData.Project.FrameSpec.SelectedFrameId = -1
           UpdateInputSetsComboBox()
         Else
-          SharedData.Options.ReviewFrame = SharedData.Project.FrameSpec.CylinderCalc
+          SharedData.Options.ReviewFrame = SharedData.Project.FrameSpec.FrameName
         End If
       Else
-        SharedData.Project.FrameSpec.SelectedMode = -1
+        SharedData.Project.FrameSpec.SelectedFrameId = -1
       End If
 
       ' The frame mode and caption are saved so they can be restored if sizing finds nothing.
-      tempLng = SharedData.Project.FrameSpec.SelectedMode
+      tempLng = SharedData.Project.FrameSpec.SelectedFrameId
       tempStr = Text
       ' Lets pending window messages run before the long sizing pass.
       Application.DoEvents()
@@ -245,13 +245,13 @@ Partial Public Class MainForm
         tabMaster.TabPages(5).Enabled = False
         ' Cleared while cylinders are reset, then restored from the saved value before the combo
         ' is refreshed.
-        SharedData.Project.FrameSpec.SelectedMode = -1
+        SharedData.Project.FrameSpec.SelectedFrameId = -1
         For tempInt = 1 To 6
           SharedData.ResetCylinder(tempInt)
         Next tempInt
         mbox = New ACIMsgBox
         mbox.Display(SharedData.Translations.GetString("sNoAutoSizeResults"), MsgBoxStyle.OkOnly, "TorreBex Performance Software", "", SharedData.Translations.GetString("sOk"), "", Nothing, Nothing)
-        SharedData.Project.FrameSpec.SelectedMode = tempLng
+        SharedData.Project.FrameSpec.SelectedFrameId = tempLng
         UpdateInputSetsComboBox()
       End If
       SharedData.KernelControl.ACI_SetPinRevUserDegree(1)

@@ -42,7 +42,7 @@ Partial Public Class MainForm
 
             ' A frame ID below 1 means no frame: every throw's counts and cylinder IDs are zeroed
             ' and the frame query is skipped. This check runs only when UseMetricUnits is False.
-            If SharedData.Project.FrameSpec.SelectedMode < 1 Then
+            If SharedData.Project.FrameSpec.SelectedFrameId < 1 Then
                 Me.txtFrame.Text = "No Frame Selected" & vbCrLf & "Double click to Set"
                 UpdateThrow(0)
                 For ThrowNum = 1 To SharedData.KernelControl.MaxNumberOfThrows
@@ -60,7 +60,7 @@ Partial Public Class MainForm
         ' changes what is shown. Rows(0) needs the frame ID to match a row.
         cn = "SELECT Frames.NumThrows, Frames.FrameName, Frames.Stroke, Frames.RodDiam, Frames.MaxLoad, Frames.MaxSpeed, " _
                & "Frames.RLCompression, Frames.RLTension, Frames.RLCombined, Frames.FrameFriction, Frames.[Est Cooler Load] FROM Frames WHERE Frames.FrameID = " _
-               & CStr(SharedData.Project.FrameSpec.SelectedMode)
+               & CStr(SharedData.Project.FrameSpec.SelectedFrameId)
         Dim adp As New OleDb.OleDbDataAdapter(cn, SharedData.Database)
 
         ds.Tables.Clear()
@@ -128,7 +128,7 @@ Partial Public Class MainForm
             ' The stage count is the larger of the stored count and the combo index. A single
             ' stage is treated as zero, so no blow-through stage menu shows. With 3 stages, menus
             ' 1-3 show and flags 0-2 are set.
-            NumStages = SharedData.Project.FrameSpec.Bounds.UpperLimit
+            NumStages = SharedData.Project.FrameSpec.StageRange.UpperLimit
             If NumStages < Me.cmbNumStages.SelectedIndex Then
                 NumStages = Me.cmbNumStages.SelectedIndex
             End If

@@ -79,14 +79,14 @@ Partial Public Class MainForm
         ' OleDb binds "?" markers by position, so the name "@FrameID" does not matter. The order
         ' of the AddWithValue calls does.
         Dim DACmd As New OleDbDataAdapter(Sql, SharedData.Database)
-        DACmd.SelectCommand.Parameters.AddWithValue("@FrameID", SharedData.Project.FrameSpec.SelectedMode)
+        DACmd.SelectCommand.Parameters.AddWithValue("@FrameID", SharedData.Project.FrameSpec.SelectedFrameId)
 
         DACmd.Fill(DocaeSys, "Results")
 
         ' With no frame selected, Fill returns nothing, so one row is added with an empty name and
         ' zeros in columns 1 to 11. This lets the Rows(0) reads below work. A positive ID must
         ' match a Frames row.
-        If SharedData.Project.FrameSpec.SelectedMode <= 0 Then
+        If SharedData.Project.FrameSpec.SelectedFrameId <= 0 Then
             DocaeSys.Tables("Results").Rows.Add(New Object() {1})
             DocaeSys.Tables("Results").Rows(0).Item(0) = ""
             DocaeSys.Tables("Results").Rows(0).Item(1) = 0
@@ -138,7 +138,7 @@ Partial Public Class MainForm
 
         FrameVars.NumCylinders = SharedData.Project.FrameSpec.NumThrows
         ' Column 2 (MaxLoad) is scaled by EngineSpeeds(4) as a percent: 2000 at 90 gives 1800.
-        FrameVars.RatedBHP = DocaeSys.Tables("Results").Rows(0).Item(2) * SharedData.Project.FrameSpec.Offsets(4) / 100
+        FrameVars.RatedBHP = DocaeSys.Tables("Results").Rows(0).Item(2) * SharedData.Project.FrameSpec.WarningMargins(4) / 100
         FrameVars.RatedBHP_Base = FrameVars.RatedBHP
         FrameVars.RatedSpeed = SharedData.GetMaxSpeed()
         FrameVars.MaxAllowedBHP = FrameVars.RatedBHP
@@ -171,7 +171,7 @@ Partial Public Class MainForm
             FrameVars.VarAuxLoad = (FrameVars.VarAuxLoad / FrameVars.RatedSpeed) * SharedData.Project.CurrentDriver.RatedSpeed
         End If
         FrameVars = Nothing
-        EngVarsDA.NumStages = SharedData.Project.FrameSpec.Bounds.UpperLimit
+        EngVarsDA.NumStages = SharedData.Project.FrameSpec.StageRange.UpperLimit
         EngVarsDA.NumGas = 1
 
         Dim TmpStg As Integer
@@ -295,7 +295,7 @@ Partial Public Class MainForm
         SharedData.MarginLeft = ucPerfFlow.BasePressurePSIA
         SharedData.MarginTop = ucPerfFlow.BaseTemperatureR
 
-        EngVarsDA.NumStages = SharedData.Project.FrameSpec.Bounds.UpperLimit
+        EngVarsDA.NumStages = SharedData.Project.FrameSpec.StageRange.UpperLimit
 
         '--- Setup Stage Variables
         For StgCnt = 1 To EngVarsDA.NumStages
@@ -474,8 +474,8 @@ Partial Public Class MainForm
             ThrVars = EngVarsDA.Throws(ThrowCnt)
             ' NRL limits are scaled by EngineSpeeds(2) as a percent: 50000 at 80 gives 40000. RL
             ' limits are set out of reach.
-            ThrVars.MaxNRLCompression = (DocaeSys.Tables("Results").Rows(0).Item(7) * SharedData.Project.FrameSpec.Offsets(2)) / 100
-            ThrVars.MaxNRLTension = (DocaeSys.Tables("Results").Rows(0).Item(8) * SharedData.Project.FrameSpec.Offsets(2)) / 100
+            ThrVars.MaxNRLCompression = (DocaeSys.Tables("Results").Rows(0).Item(7) * SharedData.Project.FrameSpec.WarningMargins(2)) / 100
+            ThrVars.MaxNRLTension = (DocaeSys.Tables("Results").Rows(0).Item(8) * SharedData.Project.FrameSpec.WarningMargins(2)) / 100
             ThrVars.MaxRLCompression = 99999999.0
             ThrVars.MaxRLTension = ThrVars.MaxRLCompression
             ThrVars.RedoInertiaArrays = True

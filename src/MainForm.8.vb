@@ -34,7 +34,7 @@ Partial Public Class MainForm
                 .CompressorModel.Cylinders(count).RefStage = 1
                 .CompressorModel.Cylinders(count).Omitted = True
                 .CompressorModel.Cylinders(count).ThrowNumber = x
-                .CompressorModel.Cylinders(count).HE.MaxDischargeTempF = SharedData.MaxDischargeTemp - SharedData.Project.FrameSpec.Offsets(0)
+                .CompressorModel.Cylinders(count).HE.MaxDischargeTempF = SharedData.MaxDischargeTemp - SharedData.Project.FrameSpec.WarningMargins(0)
                 .CompressorModel.Cylinders(count).CE.MaxDischargeTempF = .CompressorModel.Cylinders(count).HE.MaxDischargeTempF
                 Return True
             End If
@@ -44,7 +44,7 @@ Partial Public Class MainForm
             "WHERE Frames.FrameID = ?"
 
             Dim daTemp As New OleDbDataAdapter(SQLstring, SharedData.Database)
-            daTemp.SelectCommand.Parameters.AddWithValue("@FrameID", SharedData.Project.FrameSpec.SelectedMode)
+            daTemp.SelectCommand.Parameters.AddWithValue("@FrameID", SharedData.Project.FrameSpec.SelectedFrameId)
             daTemp.Fill(dsResults, "Results")
 
             With .CompressorModel.Cylinders(count)
@@ -102,7 +102,7 @@ Partial Public Class MainForm
 
 
                     ' RunData(1) is a percentage: a MAWP of 1000 with RunData(1) = 90 gives 900.
-                    .MWAP = SharedData.GetMawp(x, cylID) * SharedData.Project.FrameSpec.Offsets(1) / 100
+                    .MWAP = SharedData.GetMawp(x, cylID) * SharedData.Project.FrameSpec.WarningMargins(1) / 100
                     If .MWAP <= 0 Then
                         Return False
                     End If
@@ -215,7 +215,7 @@ Partial Public Class MainForm
                     .PulsationAdjustmentCAP = 1
                     .PulsationAdjustmentHP = 1
                     .ValveLossAdjustment = 1
-                    .MaxDischargeTempF = SharedData.MaxDischargeTemp - SharedData.Project.FrameSpec.Offsets(0)
+                    .MaxDischargeTempF = SharedData.MaxDischargeTemp - SharedData.Project.FrameSpec.WarningMargins(0)
 
                     .SuctValvesPerCorner = nomSuctions
                     .DeactSuctValvesPerCorner = .SuctValvesPerCorner
@@ -317,7 +317,7 @@ Partial Public Class MainForm
                         Return False
                     End If
 
-                    .MWAP = SharedData.GetMawp(x, cylID) * SharedData.Project.FrameSpec.Offsets(1) / 100
+                    .MWAP = SharedData.GetMawp(x, cylID) * SharedData.Project.FrameSpec.WarningMargins(1) / 100
                     If .MWAP <= 0 Then
                         Return False
                     End If
@@ -452,7 +452,7 @@ Partial Public Class MainForm
                     .PulsationAdjustmentCAP = 1
                     .PulsationAdjustmentHP = 1
                     .ValveLossAdjustment = 1
-                    .MaxDischargeTempF = SharedData.MaxDischargeTemp - SharedData.Project.FrameSpec.Offsets(0)
+                    .MaxDischargeTempF = SharedData.MaxDischargeTemp - SharedData.Project.FrameSpec.WarningMargins(0)
 
 
                     .SuctValvesPerCorner = nomSuctions

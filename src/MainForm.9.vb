@@ -190,7 +190,7 @@ Partial Public Class MainForm
             If Me.cmbNumStages.SelectedIndex = 0 Then
                 rTemp = SharedData.ParseFloatOrZero(lblSuggestedStages.Text)
             Else
-                rTemp = SharedData.Project.FrameSpec.Bounds.UpperLimit
+                rTemp = SharedData.Project.FrameSpec.StageRange.UpperLimit
             End If
             ' Interstage temperature controls for stages 2 to 6 are shown only if the stage exists
             ' and its cooler box is checked. Stage 1 is not hidden here.
@@ -209,7 +209,7 @@ Partial Public Class MainForm
             If Me.cmbNumStages.SelectedIndex = 0 Then
                 rTemp = SharedData.ParseFloatOrZero(lblSuggestedStages.Text)
             Else
-                rTemp = SharedData.Project.FrameSpec.Bounds.UpperLimit
+                rTemp = SharedData.Project.FrameSpec.StageRange.UpperLimit
             End If
             For r = 2 To 6
                 cond = (r <= rTemp)
@@ -241,9 +241,9 @@ Partial Public Class MainForm
             'get/reload minimum speed from database
             sTemp = "SELECT Frames.MinSpeed FROM Frames WHERE Frames.FrameID = ?"
             adp = New OleDb.OleDbDataAdapter(sTemp, SharedData.Database)
-            adp.SelectCommand.Parameters.AddWithValue("@FrameID", SharedData.Project.FrameSpec.SelectedMode)
+            adp.SelectCommand.Parameters.AddWithValue("@FrameID", SharedData.Project.FrameSpec.SelectedFrameId)
             adp.Fill(ds, "Results")
-            If SharedData.Project.FrameSpec.SelectedMode <= 0 Then
+            If SharedData.Project.FrameSpec.SelectedFrameId <= 0 Then
                 ds.Tables("Results").Rows.Add(New Object() {1})
                 ds.Tables("Results").Rows(0).Item(0) = 0
             End If

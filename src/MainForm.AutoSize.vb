@@ -70,7 +70,7 @@ Partial Public Class MainForm
   End Sub
 
   ''' <summary>
-  ''' Shows the frame (and its throws) after FrameSpec.SelectedMode was changed.
+  ''' Shows the frame (and its throws) after FrameSpec.SelectedFrameId was changed.
   ''' </summary>
   Private Sub UpdateInputSetsComboBox()
     UpdateDriverAndFrameInformation()
@@ -413,8 +413,8 @@ Partial Public Class MainForm
 
     With SharedData.Sections(i)
       frameRow = AutoSizeTable("SELECT Frames.NumThrows, Frames.FrameName FROM Frames WHERE Frames.FrameID = ?", .LineNumber).Rows(0)
-      SharedData.Project.FrameSpec.SelectedMode = .LineNumber
-      SharedData.Project.FrameSpec.CylinderCalc = frameRow("FrameName")
+      SharedData.Project.FrameSpec.SelectedFrameId = .LineNumber
+      SharedData.Project.FrameSpec.FrameName = frameRow("FrameName")
       SharedData.KernelControl.NORLETEC_SetNumThrows(frameRow("NumThrows"))
       SharedData.Project.FrameSpec.NumThrows = SharedData.KernelControl.NumberOfThrows
       SharedData.Project.CurrentDriver = .SectionConfig
@@ -441,7 +441,7 @@ Partial Public Class MainForm
           End With
         End If
       Next t
-      SharedData.Project.FrameSpec.Bounds.UpperLimit = stages
+      SharedData.Project.FrameSpec.StageRange.UpperLimit = stages
     End With
   End Sub
 
@@ -665,7 +665,7 @@ Partial Public Class MainForm
   ''' </summary>
   Private Sub cPerformAutoSize_Frame_Selection()
     AutoSizeApply(0)
-    cmbNumStages.SelectedIndex = Math.Min(6, SharedData.Project.FrameSpec.Bounds.UpperLimit)
+    cmbNumStages.SelectedIndex = Math.Min(6, SharedData.Project.FrameSpec.StageRange.UpperLimit)
     SharedData.Project.IsModified = True
     UpdateDriverAndFrameInformation()
   End Sub
@@ -679,7 +679,7 @@ Partial Public Class MainForm
 
     If SharedData.Project.SelectedGasModel <> 0 Then Exit Sub
     With gridUserEnterGasProp
-      For s = 2 To Math.Min(6, SharedData.Project.FrameSpec.Bounds.UpperLimit)
+      For s = 2 To Math.Min(6, SharedData.Project.FrameSpec.StageRange.UpperLimit)
         If SharedData.ParseFloatOrZero(.Item(s + 1, 0).Value) <= 0 Then
           .Item(s + 1, 0).Value = .Item(s, 0).Value
           .Item(s + 1, 1).Value = .Item(s, 1).Value

@@ -174,8 +174,8 @@ Partial Public Class MainForm
                 With .FrameSpec
                     writer.Write(.PistonArea)
                     writer.Write(.FrameId)
-                    writer.Write(.Bounds.UpperLimit)
-                    writer.Write(.Bounds.LowerLimit)
+                    writer.Write(.StageRange.UpperLimit)
+                    writer.Write(.StageRange.LowerLimit)
                     writer.Write(.NumThrows)
                 End With
 
@@ -257,7 +257,7 @@ Partial Public Class MainForm
 
             With SharedData.Project.FrameSpec
                 For i = 0 To 10
-                    writer.Write(.Offsets(i))
+                    writer.Write(.WarningMargins(i))
                 Next i
             End With
 
@@ -317,7 +317,7 @@ Partial Public Class MainForm
         For k = 1 To 21
             gases(SharedData.ColumnOrder(k - 1)) = SharedData.ParseFloatOrZero(gridGasComp.Item(3, k - 1).Value) / 100
         Next
-        For stage = 1 To SharedData.Project.FrameSpec.Bounds.UpperLimit
+        For stage = 1 To SharedData.Project.FrameSpec.StageRange.UpperLimit
             SharedData.KernelControl.ACI_SetupAGA8(gases, stage)
         Next
     End Sub
@@ -328,7 +328,7 @@ Partial Public Class MainForm
     ''' </summary>
     Private Sub LoadS2Cooler()
         Dim k, stage As Integer
-        For stage = 1 To SharedData.Project.FrameSpec.Bounds.UpperLimit
+        For stage = 1 To SharedData.Project.FrameSpec.StageRange.UpperLimit
             For k = 1 To 21
                 SharedData.KernelControl.ACI_SetAGA8GasesGasesUsed(stage - 1, SharedData.ColumnOrder(k - 1), SharedData.ParseFloatOrZero(gridGasComp.Item(3, k - 1).Value) / 100)
             Next
@@ -343,7 +343,7 @@ Partial Public Class MainForm
         Dim stage As Integer
         For stage = 1 To 6
             SharedData.StageFlags(stage) = False
-            If stage < SharedData.Project.FrameSpec.Bounds.UpperLimit Then
+            If stage < SharedData.Project.FrameSpec.StageRange.UpperLimit Then
                 SharedData.StageFlags(stage) = CType(SharedData.FindControlByName(gbOpRanges, "chkIsCoolerStg" & stage + 1), CheckBox).Checked
             End If
         Next

@@ -96,14 +96,14 @@ Partial Public Class MainForm
 
     ''' <summary>
     ''' Item k of cmbNumStages is k stages; item 0 takes the suggested count. The count is the one
-    ''' the build reads (FrameSpec.Bounds.UpperLimit), and the stage columns and rows of the gas and
+    ''' the build reads (FrameSpec.StageRange.UpperLimit), and the stage columns and rows of the gas and
     ''' pressure-drop grids follow it.
     ''' </summary>
     Private Sub cmbNumStages_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbNumStages.SelectedIndexChanged
         If cmbNumStages.SelectedIndex > 0 Then
-            SharedData.Project.FrameSpec.Bounds.UpperLimit = cmbNumStages.SelectedIndex
+            SharedData.Project.FrameSpec.StageRange.UpperLimit = cmbNumStages.SelectedIndex
         ElseIf cmbNumStages.SelectedIndex = 0 Then
-            SharedData.Project.FrameSpec.Bounds.UpperLimit = Math.Max(1, CInt(SharedData.ParseFloatOrZero(lblSuggestedStages.Text)))
+            SharedData.Project.FrameSpec.StageRange.UpperLimit = Math.Max(1, CInt(SharedData.ParseFloatOrZero(lblSuggestedStages.Text)))
         End If
         RefreshStgArrays()
     End Sub
@@ -118,7 +118,7 @@ Partial Public Class MainForm
         Dim IsShown As Boolean
 
         For StgCnt = 1 To 6
-            IsShown = (StgCnt <= SharedData.Project.FrameSpec.Bounds.UpperLimit)
+            IsShown = (StgCnt <= SharedData.Project.FrameSpec.StageRange.UpperLimit)
             gridUserEnterGasProp.Columns(StgCnt + 1).Visible = IsShown
             gridGasCompInfo.Columns(StgCnt).Visible = IsShown
             gridPressureDrops.Rows(StgCnt - 1).Visible = IsShown
@@ -146,7 +146,7 @@ Partial Public Class MainForm
         End If
         lblSuggestedStages.Text = CStr(Stages)
         If cmbNumStages.SelectedIndex = 0 Then
-            SharedData.Project.FrameSpec.Bounds.UpperLimit = Stages
+            SharedData.Project.FrameSpec.StageRange.UpperLimit = Stages
             RefreshStgArrays()
         End If
     End Sub

@@ -100,7 +100,7 @@ Partial Public Class MainForm
         Dim ThrowNum As Integer = ThrowOfCylinderBox(sender)
 
         ' The cylinder lists are those of the project's frame.
-        If ThrowNum < 1 Or SharedData.Project.FrameSpec.SelectedMode < 1 Then Exit Sub
+        If ThrowNum < 1 Or SharedData.Project.FrameSpec.SelectedFrameId < 1 Then Exit Sub
         Dim CylinderForm As New SelectCylinderForm
         CylinderForm.CylinderIndex = ThrowNum
         CylinderForm.ShowDialog(Me)

@@ -50,7 +50,7 @@ Public Class SelectCylinderForm
         SharedData.IsPrinting = False
 
         'Display the selected Frame in the lblFrame label
-        SQL = "SELECT Frames.FrameName FROM Frames WHERE Frames.FrameID = " & SharedData.Project.FrameSpec.SelectedMode
+        SQL = "SELECT Frames.FrameName FROM Frames WHERE Frames.FrameID = " & SharedData.Project.FrameSpec.SelectedFrameId
         cmd = New OleDb.OleDbDataAdapter(SQL, SharedData.Database)
         DataSet.Tables.Clear()
         cmd.Fill(DataSet, "Results")
@@ -105,7 +105,7 @@ Public Class SelectCylinderForm
 
 
         'searches through DB for double-acting cylinders in the selected frame 
-        SQL = "SELECT Cylinders.[Bore Inch], Cylinders.[Flange Size Inch], Cylinders.[MAWP PSIG], Cylinders.[RDP PSIG], Cylinders.[CE Clear Min Prct], Cylinders.[HE Clear Min Prct], Cylinders.[Valves Per Corner], Cylinders.Material, Cylinders.Legacy, Cylinders.Cylinder_ID, Cylinders.DP_3_Availability FROM Cylinders INNER JOIN Frame_to_Cylinder ON Frame_to_Cylinder.Cylinder_ID = Cylinders.Cylinder_ID WHERE Frame_to_Cylinder.Frame_ID = " & SharedData.Project.FrameSpec.SelectedMode & " AND Cylinders.Design = 'DA' AND Cylinders.Use = Yes"
+        SQL = "SELECT Cylinders.[Bore Inch], Cylinders.[Flange Size Inch], Cylinders.[MAWP PSIG], Cylinders.[RDP PSIG], Cylinders.[CE Clear Min Prct], Cylinders.[HE Clear Min Prct], Cylinders.[Valves Per Corner], Cylinders.Material, Cylinders.Legacy, Cylinders.Cylinder_ID, Cylinders.DP_3_Availability FROM Cylinders INNER JOIN Frame_to_Cylinder ON Frame_to_Cylinder.Cylinder_ID = Cylinders.Cylinder_ID WHERE Frame_to_Cylinder.Frame_ID = " & SharedData.Project.FrameSpec.SelectedFrameId & " AND Cylinders.Design = 'DA' AND Cylinders.Use = Yes"
         ' The SELECT column order matches grid columns 0 to 10, since k indexes both the result
         ' row and the grid. Column 9 is Cylinder_ID (hidden) and 10 is DP_3_Availability.
         cmd = New OleDb.OleDbDataAdapter(SQL, SharedData.Database)
@@ -193,7 +193,7 @@ Public Class SelectCylinderForm
 
         ' Ordered by the inboard reference so all steeples sharing a crank-end cylinder arrive
         ' next to each other for the duplicate check below.
-        SQL = "SELECT Steeple_Cylinders.[Cylinder_Ref OutBoard], Steeple_Cylinders.Cylinder_Ref_InBoard, Steeple_Cylinders.Steeple_ID FROM Steeple_Cylinders INNER JOIN Frame_to_Steeple ON Steeple_Cylinders.Steeple_ID = Frame_to_Steeple.Steeple_ID WHERE Frame_to_Steeple.Frame_ID = " & SharedData.Project.FrameSpec.SelectedMode & " ORDER BY Steeple_Cylinders.Cylinder_Ref_InBoard"
+        SQL = "SELECT Steeple_Cylinders.[Cylinder_Ref OutBoard], Steeple_Cylinders.Cylinder_Ref_InBoard, Steeple_Cylinders.Steeple_ID FROM Steeple_Cylinders INNER JOIN Frame_to_Steeple ON Steeple_Cylinders.Steeple_ID = Frame_to_Steeple.Steeple_ID WHERE Frame_to_Steeple.Frame_ID = " & SharedData.Project.FrameSpec.SelectedFrameId & " ORDER BY Steeple_Cylinders.Cylinder_Ref_InBoard"
         cmd = New OleDb.OleDbDataAdapter(SQL, SharedData.Database)
         DataSet.Tables.Clear()
         cmd.Fill(DataSet, "Results")

@@ -76,7 +76,7 @@ Partial Public Class SelectDriverForm
         ' during Load. Setting the OEM filter above runs none.
         isLoading = False
         ' Index 5 is "1200" and index 1 is "1800" in the designer item list.
-        If SharedData.Project.FrameSpec.SelectedMode = 4 Or SharedData.Project.FrameSpec.SelectedMode = 5 Then
+        If SharedData.Project.FrameSpec.SelectedFrameId = 4 Or SharedData.Project.FrameSpec.SelectedFrameId = 5 Then
             cmbSpeedFilter.SelectedIndex = 5
         Else
             cmbSpeedFilter.SelectedIndex = 1

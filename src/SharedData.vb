@@ -184,16 +184,16 @@ Module SharedData
         ''' <summary>
         ''' The frame's name, offered to auto-size as the frame to review.
         ''' </summary>
-        Public CylinderCalc As String
-        Public Offsets() As Single
-        Public Bounds As IndexPair
+        Public FrameName As String
+        Public WarningMargins() As Single
+        Public StageRange As IndexPair
         Public StrokeOverride As Single
         'From Frame Options Tables
         Public RodDiameterOverride As Single
         Public MinSpeedOverride As Single
         Public MaxSpeedOverride As Single
 
-        Public Property SelectedMode() As Integer
+        Public Property SelectedFrameId() As Integer
             Get
                 Return FrameId
             End Get
@@ -697,10 +697,10 @@ UnitTypeEnum.TypeSpecificHeatConst}
 
     Public Sub UpdateWarnings()
         With Project.FrameSpec
-            ' Offsets needs at least 4 entries. The temperature warning subtracts entry 0, while the
-            ' pin-reversal warning adds entry 3.
-            DischargeTempWarning = MaxDischargeTemp - .Offsets(0)
-            PinReversalWarning = MinPinReversal + .Offsets(3)
+            ' WarningMargins needs at least 4 entries. The temperature warning subtracts entry 0,
+            ' while the pin-reversal warning adds entry 3.
+            DischargeTempWarning = MaxDischargeTemp - .WarningMargins(0)
+            PinReversalWarning = MinPinReversal + .WarningMargins(3)
         End With
     End Sub
 

@@ -49,7 +49,7 @@ Namespace My
                     ReDim .Cylinders(i).TopSpacings(2)
                     ReDim .Cylinders(i).BottomSpacings(2)
                 Next
-                ReDim .FrameSpec.Offsets(10)
+                ReDim .FrameSpec.WarningMargins(10)
                 ReDim .CurrentDriver.Table(5, 2)
             End With
             For i As Integer = 0 To SharedData.Sections.Length - 1

@@ -97,7 +97,7 @@ Public Class AutoSizeTests
 
         Assert.Contains(SharedData.Translations.GetString("sNoDesignPoints"), messages)
         Assert.Equal("", CStr(w.gridAutoSizeResults.Item(2, 0).Value))
-        Assert.True(SharedData.Project.FrameSpec.SelectedMode < 1)
+        Assert.True(SharedData.Project.FrameSpec.SelectedFrameId < 1)
     End Sub
 
 End Class

@@ -3,14 +3,14 @@ Public Class DatabaseTests
     <Fact>
     Public Sub FrameGettersReadTheCatalogueUnlessOverridden()
         TestStart.MainWindow()
-        SharedData.Project.FrameSpec.SelectedMode = 1
+        SharedData.Project.FrameSpec.SelectedFrameId = 1
         Assert.Equal(3.5F, SharedData.GetStroke())
         Assert.Equal(1.5F, SharedData.GetRodDiameter())
         Assert.Equal(900.0F, SharedData.GetMinSpeed())
         Assert.Equal(1800.0F, SharedData.GetMaxSpeed())
         SharedData.Project.FrameSpec.StrokeOverride = 4
         Assert.Equal(4.0F, SharedData.GetStroke())
-        SharedData.Project.FrameSpec.SelectedMode = 99
+        SharedData.Project.FrameSpec.SelectedFrameId = 99
         Assert.Throws(Of IndexOutOfRangeException)(Function() SharedData.GetMaxSpeed())
     End Sub
 

@@ -57,7 +57,7 @@ Public Class DialogTests
         Dim w As MainForm = TestStart.MainWindow()
         w.tabMaster.SelectedIndex = 2
         Application.DoEvents()
-        SharedData.Project.FrameSpec.SelectedMode = 2
+        SharedData.Project.FrameSpec.SelectedFrameId = 2
         GetType(MainForm).GetMethod("UpdateDriverAndFrameInformation", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(w, Nothing)
         For throwNum As Integer = 1 To 2
             TestStart.Answer("SelectCylinderForm", "cmdAccept",
@@ -172,8 +172,8 @@ Public Class DialogTests
                 Find(Of ComboBox)(f, "cmbTdWarning").SelectedItem = Format(10, "#####0.00")
             End Sub)
         w.mnuAppLimits.PerformClick()
-        Assert.Equal(90.0F, SharedData.Project.FrameSpec.Offsets(1))
-        Assert.Equal(10.0F, SharedData.Project.FrameSpec.Offsets(0))
+        Assert.Equal(90.0F, SharedData.Project.FrameSpec.WarningMargins(1))
+        Assert.Equal(10.0F, SharedData.Project.FrameSpec.WarningMargins(0))
 
         Dim kept, tdWarning, tdLimit As String, conservative(), defaults() As String
         TestStart.Answer("ApplicationLimitsForm", "cmdClose",
@@ -191,7 +191,7 @@ Public Class DialogTests
         Assert.Equal(CSng(tdLimit) - 10, CSng(tdWarning))
         Assert.Equal({"90", "90", "10", "95"}, conservative)
         Assert.Equal({"25.00", "100", "100", "0", "100"}, defaults)
-        Assert.Equal({25.0F, 100.0F, 100.0F, 0.0F, 100.0F}, {SharedData.Project.FrameSpec.Offsets(0), SharedData.Project.FrameSpec.Offsets(1), SharedData.Project.FrameSpec.Offsets(2), SharedData.Project.FrameSpec.Offsets(3), SharedData.Project.FrameSpec.Offsets(4)})
+        Assert.Equal({25.0F, 100.0F, 100.0F, 0.0F, 100.0F}, {SharedData.Project.FrameSpec.WarningMargins(0), SharedData.Project.FrameSpec.WarningMargins(1), SharedData.Project.FrameSpec.WarningMargins(2), SharedData.Project.FrameSpec.WarningMargins(3), SharedData.Project.FrameSpec.WarningMargins(4)})
 
         ' Shown in Celsius, leaving the limit box keeps the limit in Fahrenheit and the warning 25 °F below it.
         Dim limit As Single = SharedData.MaxDischargeTemp

@@ -40,7 +40,7 @@ Public Class ModelTests
         w.gridUserEnterGasProp.Item(3, 1).Value = "1.25"
         w.tabMaster.SelectedIndex = 2
         Application.DoEvents()
-        SharedData.Project.FrameSpec.SelectedMode = 1
+        SharedData.Project.FrameSpec.SelectedFrameId = 1
         Invoke(w, "UpdateDriverAndFrameInformation")
         TestStart.Answer("SelectDriverForm", "cmdAccept", Sub(f) ClickRow(Find(Of DataGridView)(f, "Grid1"), 1, "VR330CF"))
         Invoke(w.txtDriver, "OnDoubleClick", EventArgs.Empty)

@@ -62,7 +62,7 @@ Public Class PerformanceTests
         w.ucSpeedMin.ReturnValue = 900 : w.ucSpeedMax.ReturnValue = 1800
         w.tabMaster.SelectedIndex = 2
         Application.DoEvents()
-        SharedData.Project.FrameSpec.SelectedMode = 1
+        SharedData.Project.FrameSpec.SelectedFrameId = 1
         Invoke(w, "UpdateDriverAndFrameInformation")
         PickCylinder(w, 1, "23")
         PickCylinder(w, 2, "24")
@@ -206,7 +206,7 @@ Public Class PerformanceTests
         Dim w = TestStart.MainWindow()
         w.tabMaster.SelectedIndex = 2
         Application.DoEvents()
-        SharedData.Project.FrameSpec.SelectedMode = 1
+        SharedData.Project.FrameSpec.SelectedFrameId = 1
         TestStart.Answer("SelectDriverForm", "cmdAccept",
             Sub(f)
                 Dim grid = Find(Of DataGridView)(f, "Grid1")

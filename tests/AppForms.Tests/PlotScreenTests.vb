@@ -50,7 +50,7 @@ Public Class PlotScreenTests
         w.ucSpeedMin.ReturnValue = 900 : w.ucSpeedMax.ReturnValue = 1800
         w.tabMaster.SelectedIndex = 2
         Application.DoEvents()
-        SharedData.Project.FrameSpec.SelectedMode = 1
+        SharedData.Project.FrameSpec.SelectedFrameId = 1
         Invoke(w, "UpdateDriverAndFrameInformation")
         TestStart.PickCylinder(w, 1, "23")
         TestStart.PickCylinder(w, 2, "24")

@@ -7,7 +7,7 @@ Public Class StartTests
         Assert.Equal("1", CStr(Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\MiveRo\").GetValue("LicenseAccept")))
         Assert.Equal(14.696F, window.ucPressBase.ReturnValue, 3)
         Assert.Equal(60.0F, window.ucTempBase.ReturnValue, 3)
-        Assert.Equal(-1, SharedData.Project.FrameSpec.SelectedMode)
+        Assert.Equal(-1, SharedData.Project.FrameSpec.SelectedFrameId)
         Assert.Equal(0, window.tabMaster.SelectedIndex)
         Assert.False(window.tabMaster.TabPages(3).Enabled)
     End Sub

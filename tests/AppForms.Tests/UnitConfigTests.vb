@@ -13,7 +13,7 @@ Public Class UnitConfigTests
         Dim w As MainForm = TestStart.MainWindow()
         w.tabMaster.SelectedIndex = 2
         Application.DoEvents()
-        SharedData.Project.FrameSpec.SelectedMode = frameId
+        SharedData.Project.FrameSpec.SelectedFrameId = frameId
         GetType(MainForm).GetMethod("UpdateDriverAndFrameInformation", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(w, Nothing)
         Return w
     End Function
