@@ -5,7 +5,7 @@ Partial Public Class MainForm
         InitializeComponent()
     End Sub
 
-    Dim _caseStore As New ControlScaler
+    Dim _scaler As New ControlScaler
 
     Dim _axisSettings As New AxisSettings
 
@@ -23,21 +23,21 @@ Partial Public Class MainForm
     Dim _pressureMatrix(SharedData.KernelControl.MaxNumberOfThrows, 1) As Single
 
     Dim _leftMargins(6) As Single
-    Dim _flowArray(6) As Single
+    Dim _gasKValues(6) As Single
 
-    Dim _chartTheme As New IntermediatesForm
-    Dim _curveData As New CurvePlotForm
-    Dim _gasSettings As New RodLoadsForm
-    Dim _designData As New TorqueEffortForm
-    Dim _reportData As New VolumesForm
+    Dim _intermediatesForm As New IntermediatesForm
+    Dim _curvePlotForm As New CurvePlotForm
+    Dim _rodLoadsForm As New RodLoadsForm
+    Dim _torqueEffortForm As New TorqueEffortForm
+    Dim _volumesForm As New VolumesForm
 
-    Dim _plotSettings As New GasPropertiesForm
+    Dim _gasPropertiesForm As New GasPropertiesForm
 
     Dim _backColor As Color = Color.FromArgb(220, 236, 219)
-    Dim _exportOptions As New Aga8LimitsForm
+    Dim _aga8LimitsForm As New Aga8LimitsForm
 
     Dim _gasCompositionMatrix(20, 3) As Single
-    Dim _checkedFlags(6) As Boolean
+    Dim _blowThruOffered(6) As Boolean
 
     Dim _cachedItems(11) As Object
 

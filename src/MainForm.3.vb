@@ -53,12 +53,12 @@ Partial Public Class MainForm
         SharedData.PinReversalWarning = 30
         ' Same defaults as the "670" and "350" written to rows 5 and 6 of gridUserEnterGasProp
         ' below.
-        _pressureRatioValue = 350
-        _speedValue = 670
-        _flowArray(0) = 1.3
-        _flowArray(1) = 1.3
-        _flowArray(0) = 1.3
-        _flowArray(1) = 1.3
+        _criticalTemperature = 350
+        _criticalPressure = 670
+        _gasKValues(0) = 1.3
+        _gasKValues(1) = 1.3
+        _gasKValues(0) = 1.3
+        _gasKValues(1) = 1.3
         With SharedData.Project.FrameSpec
             .WarningMargins(0) = 25
             .WarningMargins(1) = 100
@@ -72,8 +72,8 @@ Partial Public Class MainForm
 
         SharedData.KernelControl.ACI_SetNRL_Resolution(1)
 
-        If _designData.Visible = True Then
-            _designData.Close()
+        If _torqueEffortForm.Visible = True Then
+            _torqueEffortForm.Close()
         End If
 
         ' ShowGrid stays True while the resets below run and is set False at the end.
@@ -255,7 +255,7 @@ Partial Public Class MainForm
         txtDriver.Text = "No Driver Selected. Double-click to Set"
 
         Dim mnu As ToolStripMenuItem
-        ' Only items 0 to 3 stay visible. _checkedFlags stores each item's visibility, so it needs
+        ' Only items 0 to 3 stay visible. _blowThruOffered stores each item's visibility, so it needs
         ' at least as many entries as the menu has items.
         For i = 0 To Me.mnuBlowThru.Items.Count - 1
             mnu = CType(Me.mnuBlowThru.Items(i), ToolStripMenuItem)
@@ -265,7 +265,7 @@ Partial Public Class MainForm
             Else
                 mnu.Visible = True
             End If
-            _checkedFlags(i) = mnu.Visible
+            _blowThruOffered(i) = mnu.Visible
         Next
         Me.lblBlowStg.Text = "None"
 
@@ -494,14 +494,14 @@ Partial Public Class MainForm
         Next
 
         ' The graph selection is reset only when the matching window was open.
-        If _gasSettings.Visible = True Then
-            _gasSettings.Close()
+        If _rodLoadsForm.Visible = True Then
+            _rodLoadsForm.Close()
 
             SharedData.KernelControl.ACI_SetThrowToGraph(-1)
         End If
 
-        If _curveData.Visible = True Then
-            _curveData.Close()
+        If _curvePlotForm.Visible = True Then
+            _curvePlotForm.Close()
 
             SharedData.KernelControl.ACI_SetCylinderToGraph(-1)
         End If

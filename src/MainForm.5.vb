@@ -92,15 +92,15 @@ Partial Public Class MainForm
     If Not SharedData.IsDirty Then
       If (SharedData.Options.ShowIntermediates And (Not SharedData.Options.StandardPackages)) Then
         ' A hidden intermediates form is replaced by a new one before its grid is blanked.
-        If Not _chartTheme.Visible Then
-          _chartTheme = New IntermediatesForm
-          _chartTheme.Show(Me)
+        If Not _intermediatesForm.Visible Then
+          _intermediatesForm = New IntermediatesForm
+          _intermediatesForm.Show(Me)
         End If
-        _chartTheme.PendingValue = 0
+        _intermediatesForm.PendingValue = 0
         Dim W, Z As Integer
-        For Z = 0 To _chartTheme.gridIntermediates.RowCount - 1
-          For W = 0 To _chartTheme.gridIntermediates.ColumnCount - 1
-            _chartTheme.gridIntermediates.Item(W, Z).Value = ""
+        For Z = 0 To _intermediatesForm.gridIntermediates.RowCount - 1
+          For W = 0 To _intermediatesForm.gridIntermediates.ColumnCount - 1
+            _intermediatesForm.gridIntermediates.Item(W, Z).Value = ""
           Next W
         Next Z
       End If

@@ -114,17 +114,17 @@ Partial Public Class MainForm
             ' height for each missing pair. Counts outside 1-6 leave its height unchanged.
             Select Case SharedData.KernelControl.NumberOfThrows
                 Case 1, 2
-                    Me.txtFrame.Height = _tableIndex - Me.txtCylinder0.Height * 3
+                    Me.txtFrame.Height = _frameBoxHeight - Me.txtCylinder0.Height * 3
                 Case 3, 4
-                    Me.txtFrame.Height = _tableIndex - Me.txtCylinder0.Height * 2
+                    Me.txtFrame.Height = _frameBoxHeight - Me.txtCylinder0.Height * 2
                 Case 5, 6
-                    Me.txtFrame.Height = _tableIndex - Me.txtCylinder0.Height
+                    Me.txtFrame.Height = _frameBoxHeight - Me.txtCylinder0.Height
             End Select
             Me.txtFrame.Text = RetStr
             UpdateCylinders()
             Me.pnlBlowThru.Visible = True
             Me.mnuBlowThruStage1.Visible = True
-            _checkedFlags(0) = True
+            _blowThruOffered(0) = True
             ' The stage count is the larger of the stored count and the combo index. A single
             ' stage is treated as zero, so no blow-through stage menu shows. With 3 stages, menus
             ' 1-3 show and flags 0-2 are set.
@@ -136,17 +136,17 @@ Partial Public Class MainForm
                 NumStages = 0
             End If
             Me.mnuBlowThruStage1.Visible = (NumStages >= 1)
-            _checkedFlags(0) = (NumStages >= 1)
+            _blowThruOffered(0) = (NumStages >= 1)
             Me.mnuBlowThruStage2.Visible = (NumStages >= 2)
-            _checkedFlags(1) = (NumStages >= 2)
+            _blowThruOffered(1) = (NumStages >= 2)
             Me.mnuBlowThruStage3.Visible = (NumStages >= 3)
-            _checkedFlags(2) = (NumStages >= 3)
+            _blowThruOffered(2) = (NumStages >= 3)
             Me.mnuBlowThruStage4.Visible = (NumStages >= 4)
-            _checkedFlags(3) = (NumStages >= 4)
+            _blowThruOffered(3) = (NumStages >= 4)
             Me.mnuBlowThruStage5.Visible = (NumStages >= 5)
-            _checkedFlags(4) = (NumStages >= 5)
+            _blowThruOffered(4) = (NumStages >= 5)
             Me.mnuBlowThruStage6.Visible = (NumStages >= 6)
-            _checkedFlags(5) = (NumStages >= 6)
+            _blowThruOffered(5) = (NumStages >= 6)
             If _isSaving Then
                 RefreshBlowThruSelections()
             End If

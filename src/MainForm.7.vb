@@ -17,7 +17,7 @@ Partial Public Class MainForm
     ''' Builds the kernel compressor model from the form inputs and the database rows. Returns True
     ''' only when every step completes, and False on the first setup problem. MessStr is appended
     ''' to, never cleared, and each added message ends with vbCrLf. Some exits (stage SG &lt;= 0,
-    ''' _flowArray(1) &lt;= 0) return False without adding any text.
+    ''' _gasKValues(1) &lt;= 0) return False without adding any text.
     ''' </summary>
     Private Function BuildCompressorModel(ByRef MessStr As String) As Boolean
 #Region "Dimension Variables"
@@ -255,9 +255,9 @@ Partial Public Class MainForm
                     End If
 
                 Else
-                    SharedData.KernelControl.CompressorModel.StageData(StgCnt).KValue = _flowArray(StgCnt)
+                    SharedData.KernelControl.CompressorModel.StageData(StgCnt).KValue = _gasKValues(StgCnt)
 
-                    If _flowArray(1) <= 0 Then
+                    If _gasKValues(1) <= 0 Then
                         Errors = False
                         GoTo ExitSection
                     End If

@@ -7,8 +7,8 @@ Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Runs on every tab switch. On entry _pendingCount still holds the tab being left and is set
-    ''' to the new tab only at the end, so tests on _pendingCount mean "coming from that tab".
+    ''' Runs on every tab switch. On entry _previousTab still holds the tab being left and is set
+    ''' to the new tab only at the end, so tests on _previousTab mean "coming from that tab".
     ''' </summary>
     Private Sub UpdateTabPage()
 
@@ -39,19 +39,19 @@ Partial Public Class MainForm
                 Application.DoEvents()
                 tabMaster.SelectedIndex = 5
                 Application.DoEvents()
-                _pendingCount = tabMaster.SelectedIndex
+                _previousTab = tabMaster.SelectedIndex
                 Exit Sub
             End If
         End If
 
-        If tabMaster.SelectedIndex <> 3 And _reportData.Visible = True Then
-            _reportData.Close()
+        If tabMaster.SelectedIndex <> 3 And _volumesForm.Visible = True Then
+            _volumesForm.Close()
         End If
 
         ' Leaving tab 3. Setting SelectedIndex to its current value raises no change event, so a
         ' nonzero case set is first moved to 0 and then back to force a reload. Index 0 is left
         ' alone.
-        If _pendingCount = 3 Then
+        If _previousTab = 3 Then
             num = cmbCasesSet.SelectedIndex
             If num > 0 Then
                 cmbCasesSet.SelectedIndex = 0
@@ -71,7 +71,7 @@ Partial Public Class MainForm
         End If
 
         If tabMaster.SelectedIndex < 1 Then
-            _pendingCount = tabMaster.SelectedIndex : Exit Sub
+            _previousTab = tabMaster.SelectedIndex : Exit Sub
         ElseIf tabMaster.SelectedIndex = 2 Then
 
             cmdCustomFrame.Visible = (SharedData.DefaultMode = 1)
@@ -289,8 +289,8 @@ Partial Public Class MainForm
             End If
 
             'load VVCP thickness and unloading HW into form elements
-            If Not _pendingCount = 4 Then
-                If Not _pendingCount = 5 Then
+            If Not _previousTab = 4 Then
+                If Not _previousTab = 5 Then
                     If num = 0 Then
 
                         For r = 1 To 6
@@ -496,7 +496,7 @@ Partial Public Class MainForm
         End If
 
         ' Leaving tab 4 copies grid row visibility back into SeriesList.
-        If _pendingCount = 4 Then
+        If _previousTab = 4 Then
             With gridCases
                 For r = 0 To .RowCount - 1
                     SharedData.SeriesList(r).IsVisible = gridCases.Rows(r).Visible
@@ -520,7 +520,7 @@ Partial Public Class MainForm
         End If
 
         ' Records the current tab for the next call.
-        _pendingCount = tabMaster.SelectedIndex
+        _previousTab = tabMaster.SelectedIndex
 
     End Sub
 End Class

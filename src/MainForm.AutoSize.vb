@@ -285,8 +285,8 @@ Partial Public Class MainForm
 
       If stepUp = 0 And SharedData.Options.ShowIntermediates Then
         layout = String.Join("-", labels, 1, labels.Length - 1)
-        With _chartTheme.gridIntermediates
-          r = _chartTheme.PendingValue
+        With _intermediatesForm.gridIntermediates
+          r = _intermediatesForm.PendingValue
           If r < .RowCount Then
             .Item(0, r).Value = CStr(r + 1)
             .Item(1, r).Value = frameRow("FrameName")
@@ -297,7 +297,7 @@ Partial Public Class MainForm
             For s = 1 To _asStages
               .Item(5 + s, r).Value = Format(ucPerfFlow.Convert(estimate(s), UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.InputLengthUnit), "0.00")
             Next s
-            _chartTheme.PendingValue = r + 1
+            _intermediatesForm.PendingValue = r + 1
           End If
         End With
       End If

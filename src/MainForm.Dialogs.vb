@@ -50,15 +50,15 @@ Partial Public Class MainForm
     ''' title-bar button is disposed, so a new one takes its place.
     ''' </summary>
     Private Sub cmdGeneralGases_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGeneralGases.Click
-        If _plotSettings.IsDisposed Then _plotSettings = New GasPropertiesForm
-        If Not _plotSettings.Visible Then _plotSettings.Show(Me)
-        _plotSettings.Activate()
+        If _gasPropertiesForm.IsDisposed Then _gasPropertiesForm = New GasPropertiesForm
+        If Not _gasPropertiesForm.Visible Then _gasPropertiesForm.Show(Me)
+        _gasPropertiesForm.Activate()
     End Sub
 
     Private Sub cmdShowAGA8Limits_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdShowAGA8Limits.Click
-        If _exportOptions.IsDisposed Then _exportOptions = New Aga8LimitsForm
-        If Not _exportOptions.Visible Then _exportOptions.Show(Me)
-        _exportOptions.Activate()
+        If _aga8LimitsForm.IsDisposed Then _aga8LimitsForm = New Aga8LimitsForm
+        If Not _aga8LimitsForm.Visible Then _aga8LimitsForm.Show(Me)
+        _aga8LimitsForm.Activate()
     End Sub
 
     ''' <summary>
@@ -66,8 +66,8 @@ Partial Public Class MainForm
     ''' size the window had when the first size was chosen.
     ''' </summary>
     Private Sub mnuWindowSize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuWindowSize0.Click, mnuWindowSize1.Click, mnuWindowSize2.Click, mnuWindowSize3.Click, mnuWindowSize4.Click
-        If _caseStore.OriginalWidth = 0 Then _caseStore.CaptureFormSize(Me)
-        _caseStore.ScaleForm(Me, CSng(Val(CType(sender, ToolStripMenuItem).Text) / 100))
+        If _scaler.OriginalWidth = 0 Then _scaler.CaptureFormSize(Me)
+        _scaler.ScaleForm(Me, CSng(Val(CType(sender, ToolStripMenuItem).Text) / 100))
     End Sub
 
     ''' <summary>

@@ -9,16 +9,16 @@ Partial Public Class MainForm
     Private Sub mnuRodLoads_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuRodLoads.Click, mnuPinReversals.Click
         If SharedData.KernelControl.NumberOfThrows < 1 Then Exit Sub
 
-        If _gasSettings.IsDisposed Then _gasSettings = New RodLoadsForm
-        If Not _gasSettings.Visible Then
-            _gasSettings._loadStep = _cylinderCount
-            _gasSettings.Show(Me)
+        If _rodLoadsForm.IsDisposed Then _rodLoadsForm = New RodLoadsForm
+        If Not _rodLoadsForm.Visible Then
+            _rodLoadsForm._loadStep = _cylinderCount
+            _rodLoadsForm.Show(Me)
         End If
         ' Load closes the screen itself when no throw has the weights it needs.
-        If _gasSettings.IsDisposed Then Exit Sub
+        If _rodLoadsForm.IsDisposed Then Exit Sub
 
-        If sender Is mnuPinReversals Then _gasSettings.ShowPinReversals()
-        _gasSettings.BringToFront()
+        If sender Is mnuPinReversals Then _rodLoadsForm.ShowPinReversals()
+        _rodLoadsForm.BringToFront()
     End Sub
 
     ''' <summary>
@@ -38,12 +38,12 @@ Partial Public Class MainForm
         End If
         If cylinderNum < 1 Then Exit Sub
 
-        If _curveData.IsDisposed Then _curveData = New CurvePlotForm
-        _curveData._cylinderCount = _cylinderCount
-        If Not _curveData.Visible Then _curveData.Show(Me)
+        If _curvePlotForm.IsDisposed Then _curvePlotForm = New CurvePlotForm
+        _curvePlotForm._cylinderCount = _cylinderCount
+        If Not _curvePlotForm.Visible Then _curvePlotForm.Show(Me)
         ' Load draws the cylinder on the scroll bar; moving the bar redraws for the chosen one.
-        _curveData.scrollCylNum.Value = Math.Min(cylinderNum, _curveData.scrollCylNum.Maximum)
-        _curveData.BringToFront()
+        _curvePlotForm.scrollCylNum.Value = Math.Min(cylinderNum, _curvePlotForm.scrollCylNum.Maximum)
+        _curvePlotForm.BringToFront()
     End Sub
 
     ''' <summary>

@@ -6,7 +6,7 @@ Partial Public Class MainForm
     ''' the current work there), restores it.
     ''' </summary>
     Private Sub MainForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        _tableIndex = txtFrame.Height
+        _frameBoxHeight = txtFrame.Height
         AddHandler tabMaster.SelectedIndexChanged, AddressOf OnTabChanged
         SharedData.ShowWarnings = False
         TryStartNewModel()

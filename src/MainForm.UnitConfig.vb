@@ -20,7 +20,7 @@ Partial Public Class MainForm
     End Sub
 
     ''' <summary>
-    ''' _checkedFlags(i) tells whether blow-through item i is still offered. A checked stage that
+    ''' _blowThruOffered(i) tells whether blow-through item i is still offered. A checked stage that
     ''' is no longer offered is cleared, and lblBlowStg shows the checked stage (the last one wins,
     ''' as when a file loads) or "None".
     ''' </summary>
@@ -31,7 +31,7 @@ Partial Public Class MainForm
         Me.lblBlowStg.Text = "None"
         For i = 0 To Me.mnuBlowThru.Items.Count - 1
             mnu = CType(Me.mnuBlowThru.Items(i), ToolStripMenuItem)
-            If Not _checkedFlags(i) Then
+            If Not _blowThruOffered(i) Then
                 mnu.Checked = False
             End If
             If mnu.Checked Then

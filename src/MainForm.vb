@@ -50,8 +50,8 @@ Partial Public Class MainForm
     Private _torqueValue As Single
     Private _flowValue As Single
     Private _loadValue As Single
-    Private _speedValue As Single
-    Private _pressureRatioValue As Single
+    Private _criticalPressure As Single
+    Private _criticalTemperature As Single
     Private _dischargePressureValue As Single
     ''' <summary>
     ''' Single division by zero does not throw. With a suction pressure of 0, 500 / 0 gives Infinity
@@ -59,7 +59,7 @@ Partial Public Class MainForm
     ''' comparisons.
     ''' </summary>
     Private _suctionPressureValue As Single
-    Private _pendingCount As Integer
+    Private _previousTab As Integer
     Private _isLoading As Boolean
     Private _isAdjusting As Boolean
     Private _isDirty As Boolean
@@ -68,8 +68,7 @@ Partial Public Class MainForm
     Private _isEmailEnabled As Boolean
     ''' <summary>
     ''' This starts at 0, which is also the first valid position in a zero-based list, so 0 alone
-    ''' cannot mean that nothing is selected. The same holds for _frameIndex, _driverIndex and
-    ''' _tableIndex.
+    ''' cannot mean that nothing is selected. The same holds for _frameIndex and _driverIndex.
     ''' </summary>
     Private _caseIndex As Integer
     Private _isCaseLocked As Boolean
@@ -88,7 +87,7 @@ Partial Public Class MainForm
     ''' </summary>
     Private _isFirstRun As Boolean
     Private _isSaving As Boolean
-    Private _tableIndex As Integer
+    Private _frameBoxHeight As Integer
     ''' <summary>
     ''' The filter is made of description|pattern pairs, and assigning a string with an odd number
     ''' of pipe-separated parts to a dialog's Filter throws ArgumentException. The pattern here and
