@@ -352,7 +352,7 @@ Partial Public Class MainForm
 
                         End With
 
-                        ' Starting at -1 makes _resultCount the number of sections with LineNumber
+                        ' Starting at -1 makes _resultCount the number of sections with FrameId
                         ' > 0, minus one. For example, 3 such sections give 2, and none gives -1.
                         ' The count does not depend on where those sections sit among the 101.
                         x = -1
@@ -362,28 +362,28 @@ Partial Public Class MainForm
                         For i = 0 To 100
                             With SharedData.Sections(i)
 
-                                .Threshold = reader.ReadSingle
-                                .LineNumber = reader.ReadInt32
-                                If .LineNumber > 0 Then
+                                .Flow = reader.ReadSingle
+                                .FrameId = reader.ReadInt32
+                                If .FrameId > 0 Then
                                     x = x + 1
                                 End If
-                                .SectionStageCount = reader.ReadInt32
-                                .Minimum = reader.ReadSingle
-                                .Priority = reader.ReadInt32
+                                .ThrowCount = reader.ReadInt32
+                                .MaxLoad = reader.ReadSingle
+                                .PointsRun = reader.ReadInt32
 
-                                .Scale = reader.ReadSingle
-                                If .Scale > 0 Then
-                                    .Scale = .Scale
+                                .Speed = reader.ReadSingle
+                                If .Speed > 0 Then
+                                    .Speed = .Speed
                                 End If
 
-                                .Maximum = reader.ReadSingle
+                                .MaxPower = reader.ReadSingle
 
                                 For z = 0 To 6
-                                    .ColumnIndices(z) = reader.ReadInt32
-                                    .Labels(z) = reader.ReadString
+                                    .CylinderIds(z) = reader.ReadInt32
+                                    .ThrowStages(z) = reader.ReadString
                                 Next z
 
-                                With .SectionConfig
+                                With .Driver
                                     .OutletDiameter = reader.ReadSingle
 
                                     For n = 0 To 4

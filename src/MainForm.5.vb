@@ -190,18 +190,18 @@ Partial Public Class MainForm
       For tempInt = 0 To 500
 
         With SharedData.Sections(tempInt)
-          .LineNumber = -1
+          .FrameId = -1
           For tempInt2 = 0 To 6
-            .ColumnIndices(tempInt2) = -1
-            .Labels(tempInt2) = "   "
+            .CylinderIds(tempInt2) = -1
+            .ThrowStages(tempInt2) = "   "
           Next tempInt2
-          .Threshold = 0.0
-          .Minimum = 0.0
-          .SectionStageCount = 0
-          .Priority = 0
-          .Scale = 0.0
-          .Maximum = 0.0
-          With .SectionConfig
+          .Flow = 0.0
+          .MaxLoad = 0.0
+          .ThrowCount = 0
+          .PointsRun = 0
+          .Speed = 0.0
+          .MaxPower = 0.0
+          With .Driver
             .DriverId = 0
             .Oem = ""
             .Model = ""
@@ -263,7 +263,7 @@ Partial Public Class MainForm
   ''' Only a three-stage setting adds entries, six of them appended after _resultCount. Any other
   ''' stage count adds none and leaves _resultCount unchanged.
   ''' </summary>
-  Private Sub LoadDesignPoints()
+  Private Sub LoadStandardPackages()
 
     Dim mbox As New ACIMsgBox
     ' Holds indices 0 to 6, of which only 0 to 5 are filled.
@@ -275,8 +275,8 @@ Partial Public Class MainForm
 
     Dim CritFrameID_Array() As Integer = {1, 1, 1, 3, 3, 3}
     ' These arrays run parallel to paAutoSize_Info by index n, with six entries each.
-    Dim AutoSizeFeedWaterFlowFactor() As Integer = {26, 23, 26, 46, 46, 48}
-    Dim AutoSizeCoolerPA() As Integer = {-9, -8, -9, -26, -26, -14}
+    Dim StandardThrow1CylinderIds() As Integer = {26, 23, 26, 46, 46, 48}
+    Dim StandardThrow2CylinderIds() As Integer = {-9, -8, -9, -26, -26, -14}
     Dim n As Integer 'looping variable
 
     paAutoSize_Info(0).Oem = "TorreBex"
@@ -340,16 +340,16 @@ Partial Public Class MainForm
 
           'Populate the DataSet by running the Fill method of the adapter.
           adoTempAdapt.Fill(adoTempData, "Results")
-          SharedData.Sections(_resultCount).LineNumber = CritFrameID_Array(n)
-          ' Minimum receives the frame's MaxLoad from the first returned row. At least one Frames
+          SharedData.Sections(_resultCount).FrameId = CritFrameID_Array(n)
+          ' MaxLoad receives the frame's MaxLoad from the first returned row. At least one Frames
           ' row must exist for each ID.
-          SharedData.Sections(_resultCount).Minimum = adoTempData.Tables("Results").Rows(0).Item(0)
-          SharedData.Sections(_resultCount).SectionStageCount = 2
-          SharedData.Sections(_resultCount).ColumnIndices(1) = AutoSizeFeedWaterFlowFactor(n)
-          SharedData.Sections(_resultCount).ColumnIndices(2) = AutoSizeCoolerPA(n)
-          SharedData.Sections(_resultCount).Labels(1) = "1"
-          SharedData.Sections(_resultCount).Labels(2) = "2/3"
-          SharedData.Sections(_resultCount).SectionConfig = paAutoSize_Info(n)
+          SharedData.Sections(_resultCount).MaxLoad = adoTempData.Tables("Results").Rows(0).Item(0)
+          SharedData.Sections(_resultCount).ThrowCount = 2
+          SharedData.Sections(_resultCount).CylinderIds(1) = StandardThrow1CylinderIds(n)
+          SharedData.Sections(_resultCount).CylinderIds(2) = StandardThrow2CylinderIds(n)
+          SharedData.Sections(_resultCount).ThrowStages(1) = "1"
+          SharedData.Sections(_resultCount).ThrowStages(2) = "2/3"
+          SharedData.Sections(_resultCount).Driver = paAutoSize_Info(n)
 
         Case 1
 

@@ -130,7 +130,7 @@ Partial Public Class MainForm
 
     _resultCount = -1
     For i = 0 To 500
-      SharedData.Sections(i).LineNumber = -1
+      SharedData.Sections(i).FrameId = -1
     Next i
     With gridAutoSizeResults
       For r = 0 To .RowCount - 1
@@ -167,7 +167,7 @@ Partial Public Class MainForm
     Dim labels() As String
 
     If SharedData.Options.StandardPackages Then
-      LoadDesignPoints()
+      LoadStandardPackages()
       Exit Sub
     End If
 
@@ -306,29 +306,29 @@ Partial Public Class MainForm
       idx = _resultCount + 1
       If Not changed Or idx > 100 Then Exit Sub
       With SharedData.Sections(idx)
-        .LineNumber = frameRow("FrameID")
-        .Minimum = frameData("MaxLoad")
-        .SectionStageCount = labels.Length - 1
+        .FrameId = frameRow("FrameID")
+        .MaxLoad = frameData("MaxLoad")
+        .ThrowCount = labels.Length - 1
         For t = 1 To labels.Length - 1
-          .ColumnIndices(t) = ids(t)
-          .Labels(t) = labels(t)
+          .CylinderIds(t) = ids(t)
+          .ThrowStages(t) = labels(t)
         Next t
-        .SectionConfig.DriverId = 0
-        .SectionConfig.Oem = ""
-        .SectionConfig.Model = ""
-        .SectionConfig.RatedPower = 0.0
-        .SectionConfig.RatedSpeed = 0.0
+        .Driver.DriverId = 0
+        .Driver.Oem = ""
+        .Driver.Model = ""
+        .Driver.RatedPower = 0.0
+        .Driver.RatedSpeed = 0.0
       End With
       If AutoSizeEvaluate(idx, True) Or SharedData.Options.ShowAllSolutions Then
         _resultCount = idx
       Else
         With SharedData.Sections(idx)
-          .LineNumber = -1
+          .FrameId = -1
           For t = 0 To 6
-            .ColumnIndices(t) = -1
-            .Labels(t) = "   "
+            .CylinderIds(t) = -1
+            .ThrowStages(t) = "   "
           Next t
-          .SectionStageCount = 0
+          .ThrowCount = 0
         End With
       End If
     Next stepUp
@@ -412,22 +412,22 @@ Partial Public Class MainForm
     Dim frameRow, steepleRow As DataRow
 
     With SharedData.Sections(i)
-      frameRow = AutoSizeTable("SELECT Frames.NumThrows, Frames.FrameName FROM Frames WHERE Frames.FrameID = ?", .LineNumber).Rows(0)
-      SharedData.Project.FrameSpec.SelectedFrameId = .LineNumber
+      frameRow = AutoSizeTable("SELECT Frames.NumThrows, Frames.FrameName FROM Frames WHERE Frames.FrameID = ?", .FrameId).Rows(0)
+      SharedData.Project.FrameSpec.SelectedFrameId = .FrameId
       SharedData.Project.FrameSpec.FrameName = frameRow("FrameName")
       SharedData.KernelControl.NORLETEC_SetNumThrows(frameRow("NumThrows"))
       SharedData.Project.FrameSpec.NumThrows = SharedData.KernelControl.NumberOfThrows
-      SharedData.Project.CurrentDriver = .SectionConfig
+      SharedData.Project.CurrentDriver = .Driver
       For t = 1 To 6
         SharedData.ResetCylinder(t)
-        If t <= .SectionStageCount Then
-          parts = .Labels(t).Split("/"c)
+        If t <= .ThrowCount Then
+          parts = .ThrowStages(t).Split("/"c)
           With SharedData.Project.Cylinders(t)
-            If SharedData.Sections(i).ColumnIndices(t) > 0 Then
-              .HeCylinderId = SharedData.Sections(i).ColumnIndices(t)
+            If SharedData.Sections(i).CylinderIds(t) > 0 Then
+              .HeCylinderId = SharedData.Sections(i).CylinderIds(t)
               .CeCylinderId = .HeCylinderId
             Else
-              .ActiveValve = -SharedData.Sections(i).ColumnIndices(t)
+              .ActiveValve = -SharedData.Sections(i).CylinderIds(t)
               steepleRow = AutoSizeTable("SELECT Steeple_Cylinders.Cylinder_Ref_InBoard, Steeple_Cylinders.[Cylinder_Ref OutBoard] FROM Steeple_Cylinders WHERE Steeple_Cylinders.Steeple_ID = ?", .ActiveValve).Rows(0)
               .CeCylinderId = steepleRow(0)
               .HeCylinderId = steepleRow(1)
@@ -473,8 +473,8 @@ Partial Public Class MainForm
   ''' <summary>
   ''' Checks result i at every design point with the kernel, through the program's own model build.
   ''' With chooseDriver the smallest catalogue driver that carries every point at its speed is
-  ''' chosen first. Stores the flow and speed of the first point (Threshold, Scale; Scale -1 = the
-  ''' model could not be built), the highest load (Maximum) and the points met (Priority). The
+  ''' chosen first. Stores the flow and speed of the first point (Flow, Speed; Speed -1 = the
+  ''' model could not be built), the highest load (MaxPower) and the points met (PointsRun). The
   ''' project is left as it was.
   ''' </summary>
   Private Function AutoSizeEvaluate(ByVal i As Integer, ByVal chooseDriver As Boolean) As Boolean
@@ -501,10 +501,10 @@ Partial Public Class MainForm
     Next p
 
     With SharedData.Sections(i)
-      .Priority = 0
-      .Threshold = 0
-      .Maximum = 0
-      .Scale = -1
+      .PointsRun = 0
+      .Flow = 0
+      .MaxPower = 0
+      .Speed = -1
       AutoSizeApply(i)
       If chooseDriver Then
         SharedData.Project.CurrentDriver = New SharedData.Configuration2
@@ -530,12 +530,12 @@ Partial Public Class MainForm
         If driver Is Nothing Then
           ok = False
         Else
-          .SectionConfig.DriverId = driver("Driver_ID")
-          .SectionConfig.Oem = driver("OEM")
-          .SectionConfig.Model = driver("Model")
-          .SectionConfig.RatedSpeed = driver("RateRPM")
-          .SectionConfig.RatedPower = driver("RatedHP")
-          SharedData.Project.CurrentDriver = .SectionConfig
+          .Driver.DriverId = driver("Driver_ID")
+          .Driver.Oem = driver("OEM")
+          .Driver.Model = driver("Model")
+          .Driver.RatedSpeed = driver("RateRPM")
+          .Driver.RatedPower = driver("RatedHP")
+          SharedData.Project.CurrentDriver = .Driver
         End If
       Else
         ok = True
@@ -544,15 +544,15 @@ Partial Public Class MainForm
       If ok Then ok = BuildCompressorModel(msg)
       If ok Then
         For p = 0 To _designPointCount - 1
-          If AutoSizeRunPoint(p, flow, power, speed, errors) Then .Priority += 1
+          If AutoSizeRunPoint(p, flow, power, speed, errors) Then .PointsRun += 1
           If p = 0 Then
-            .Threshold = flow
-            .Scale = speed
+            .Flow = flow
+            .Speed = speed
           End If
-          .Maximum = Math.Max(.Maximum, power)
+          .MaxPower = Math.Max(.MaxPower, power)
         Next p
       End If
-      ok = (.Priority = _designPointCount)
+      ok = (.PointsRun = _designPointCount)
     End With
 
     SharedData.Project = saved
@@ -571,7 +571,7 @@ Partial Public Class MainForm
     Dim ids As DataRow
 
     For i = 0 To _resultCount
-      If SharedData.Sections(i).Scale = 0 Then AutoSizeEvaluate(i, False)
+      If SharedData.Sections(i).Speed = 0 Then AutoSizeEvaluate(i, False)
     Next i
 
     With gridAutoSizeResults
@@ -582,27 +582,27 @@ Partial Public Class MainForm
         .Rows(r).DefaultCellStyle.ForeColor = Color.Black
         If r <= _resultCount Then
           With SharedData.Sections(r)
-            gridAutoSizeResults.Item(1, r).Value = AutoSizeTable("SELECT Frames.FrameName FROM Frames WHERE Frames.FrameID = ?", .LineNumber).Rows(0)(0)
+            gridAutoSizeResults.Item(1, r).Value = AutoSizeTable("SELECT Frames.FrameName FROM Frames WHERE Frames.FrameID = ?", .FrameId).Rows(0)(0)
             cyl = ""
-            For t = 1 To .SectionStageCount
+            For t = 1 To .ThrowCount
               If t > 1 Then cyl &= " - "
-              If .ColumnIndices(t) > 0 Then
-                cyl &= AutoSizeBoreText(.ColumnIndices(t))
+              If .CylinderIds(t) > 0 Then
+                cyl &= AutoSizeBoreText(.CylinderIds(t))
               Else
-                ids = AutoSizeTable("SELECT Steeple_Cylinders.Cylinder_Ref_InBoard, Steeple_Cylinders.[Cylinder_Ref OutBoard] FROM Steeple_Cylinders WHERE Steeple_Cylinders.Steeple_ID = ?", -.ColumnIndices(t)).Rows(0)
+                ids = AutoSizeTable("SELECT Steeple_Cylinders.Cylinder_Ref_InBoard, Steeple_Cylinders.[Cylinder_Ref OutBoard] FROM Steeple_Cylinders WHERE Steeple_Cylinders.Steeple_ID = ?", -.CylinderIds(t)).Rows(0)
                 cyl &= AutoSizeBoreText(ids(0)) & "/" & AutoSizeBoreText(ids(1))
               End If
             Next t
             gridAutoSizeResults.Item(2, r).Value = cyl
-            If .SectionConfig.RatedPower > 0 Then
-              gridAutoSizeResults.Item(3, r).Value = UCase(Microsoft.VisualBasic.Left(.SectionConfig.Oem, 3)) & "_" & Microsoft.VisualBasic.Left(.SectionConfig.Model, 10)
+            If .Driver.RatedPower > 0 Then
+              gridAutoSizeResults.Item(3, r).Value = UCase(Microsoft.VisualBasic.Left(.Driver.Oem, 3)) & "_" & Microsoft.VisualBasic.Left(.Driver.Model, 10)
             End If
-            If .Scale > 0 Then
-              gridAutoSizeResults.Item(4, r).Value = Format(.Scale, "0")
-              gridAutoSizeResults.Item(5, r).Value = Format(ucPerfFlow.Convert(.Threshold, UnitConversion.UnitTypeEnum.TypeFlowRate, "MMscfd", SharedData.InputFlowUnit), "0.000")
-              gridAutoSizeResults.Item(6, r).Value = Format(ucPerfFlow.Convert(.Maximum, UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.InputPowerUnit), "0.0")
+            If .Speed > 0 Then
+              gridAutoSizeResults.Item(4, r).Value = Format(.Speed, "0")
+              gridAutoSizeResults.Item(5, r).Value = Format(ucPerfFlow.Convert(.Flow, UnitConversion.UnitTypeEnum.TypeFlowRate, "MMscfd", SharedData.InputFlowUnit), "0.000")
+              gridAutoSizeResults.Item(6, r).Value = Format(ucPerfFlow.Convert(.MaxPower, UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.InputPowerUnit), "0.0")
             End If
-            If .Priority < _designPointCount Then gridAutoSizeResults.Rows(r).DefaultCellStyle.ForeColor = Color.Red
+            If .PointsRun < _designPointCount Then gridAutoSizeResults.Rows(r).DefaultCellStyle.ForeColor = Color.Red
           End With
         End If
       Next r
@@ -638,12 +638,12 @@ Partial Public Class MainForm
   End Sub
 
   Private Function AutoSizeComesBefore(ByVal a As SharedData.Section, ByVal b As SharedData.Section, ByVal target As Single) As Boolean
-    If a.Priority <> b.Priority Then Return a.Priority > b.Priority
+    If a.PointsRun <> b.PointsRun Then Return a.PointsRun > b.PointsRun
     Select Case _asSortKey
-      Case 1 : Return a.Threshold > b.Threshold
-      Case 2 : Return a.Threshold < b.Threshold
-      Case 3 : Return a.Minimum < b.Minimum
-      Case Else : Return Math.Abs(a.Threshold - target) < Math.Abs(b.Threshold - target)
+      Case 1 : Return a.Flow > b.Flow
+      Case 2 : Return a.Flow < b.Flow
+      Case 3 : Return a.MaxLoad < b.MaxLoad
+      Case Else : Return Math.Abs(a.Flow - target) < Math.Abs(b.Flow - target)
     End Select
   End Function
 

@@ -238,20 +238,20 @@ Partial Public Class MainForm
 
             For i = 0 To 100
                 With SharedData.Sections(i)
-                    writer.Write(.Threshold)
-                    writer.Write(.LineNumber)
-                    writer.Write(.SectionStageCount)
-                    writer.Write(.Minimum)
-                    writer.Write(.Priority)
-                    writer.Write(.Scale)
-                    writer.Write(.Maximum)
+                    writer.Write(.Flow)
+                    writer.Write(.FrameId)
+                    writer.Write(.ThrowCount)
+                    writer.Write(.MaxLoad)
+                    writer.Write(.PointsRun)
+                    writer.Write(.Speed)
+                    writer.Write(.MaxPower)
 
                     For z = 0 To 6
-                        writer.Write(.ColumnIndices(z))
-                        writer.Write("" & .Labels(z))
+                        writer.Write(.CylinderIds(z))
+                        writer.Write("" & .ThrowStages(z))
                     Next z
 
-                    WriteConfiguration(writer, .SectionConfig)
+                    WriteConfiguration(writer, .Driver)
                 End With
             Next i
 

@@ -142,17 +142,17 @@ Module SharedData
     '==== Frame info
     Structure Section
         'Frame Info
-        Public LineNumber As Integer
-        Public ColumnIndices() As Integer
-        Public Labels() As String
-        Public Threshold As Single
-        Public SectionStageCount As Integer
-        Public Minimum As Single
-        Public Priority As Integer
-        Public Maximum As Single
-        Public Scale As Single
+        Public FrameId As Integer
+        Public CylinderIds() As Integer
+        Public ThrowStages() As String
+        Public Flow As Single
+        Public ThrowCount As Integer
+        Public MaxLoad As Single
+        Public PointsRun As Integer
+        Public MaxPower As Single
+        Public Speed As Single
 
-        Public SectionConfig As Configuration2
+        Public Driver As Configuration2
     End Structure
 
 

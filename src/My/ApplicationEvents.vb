@@ -53,9 +53,9 @@ Namespace My
                 ReDim .CurrentDriver.Table(5, 2)
             End With
             For i As Integer = 0 To SharedData.Sections.Length - 1
-                ReDim SharedData.Sections(i).ColumnIndices(6)
-                ReDim SharedData.Sections(i).Labels(6)
-                ReDim SharedData.Sections(i).SectionConfig.Table(5, 2)
+                ReDim SharedData.Sections(i).CylinderIds(6)
+                ReDim SharedData.Sections(i).ThrowStages(6)
+                ReDim SharedData.Sections(i).Driver.Table(5, 2)
             Next
             For i As Integer = 0 To SharedData.SeriesList.Length - 1
                 ReDim SharedData.SeriesList(i).XValues(5)
