@@ -162,7 +162,7 @@ Partial Public Class MainForm
       ' Lets pending window messages run before the long sizing pass.
       Application.DoEvents()
 
-      ' -1 means no results. LoadDesignPoints increments before each store, so the first entry
+      ' -1 means no results. LoadStandardPackages increments before each store, so the first entry
       ' lands at index 0.
       _resultCount = -1
       With gridAutoSizeResults

@@ -156,7 +156,7 @@ Partial Public Class MainForm
   ''' database for the estimated bores and the Pd (with the options' MAWP margin); each
   ''' configuration gets a driver and is checked at every design point with the kernel. Those that
   ''' meet every point (all of them when the options show unsafe solutions) are kept in Sections.
-  ''' The standard-packages option lists the standard packages instead (LoadDesignPoints).
+  ''' The standard-packages option lists the standard packages instead (LoadStandardPackages).
   ''' </summary>
   Private Sub cPerformAutoSizeSelection(ByVal caption As String, ByVal oldFrameId As Integer)
     Dim frameRows As DataTable
