@@ -337,18 +337,19 @@ Partial Public Class MainForm
         txtCaseDescription.BackColor = Color.White
         cmbCasesSet.Enabled = True
 
-        ' SeriesList needs at least 100 entries, each with six X, Y and index slots.
+        ' CaseSets needs at least 100 entries, each with six suction temperature, VVCP and
+        ' unloading slots.
         For i = 0 To 99
-            With SharedData.SeriesList(i)
-                .EndValue = 0
-                .StepValue = 0
+            With SharedData.CaseSets(i)
+                .SuctionPressure = 0
+                .DischargePressure = 0
                 For j = 0 To 5
-                    .XValues(j) = 0
+                    .SuctionTemps(j) = 0
                 Next
-                .StartValue = 0
+                .Speed = 0
                 For j = 0 To 5
-                    .YValues(j) = 0
-                    .Indices(j) = 0
+                    .VvcpSettings(j) = 0
+                    .Unloading(j) = 0
                 Next
                 .Title = ""
                 .IsVisible = False

@@ -425,25 +425,25 @@ Partial Public Class MainForm
                         ' Exactly 100 series are stored. Each one holds 6 indices, then 6 Y
                         ' values, then 6 X values.
                         For i = 0 To 99
-                            With SharedData.SeriesList(i)
+                            With SharedData.CaseSets(i)
                                 .Title = reader.ReadString
 
-                                .StepValue = reader.ReadSingle
-                                .EndValue = reader.ReadSingle
-                                .StartValue = reader.ReadSingle
+                                .DischargePressure = reader.ReadSingle
+                                .SuctionPressure = reader.ReadSingle
+                                .Speed = reader.ReadSingle
                                 .IsVisible = reader.ReadBoolean
                                 .LineWidth = reader.ReadSingle
 
                                 For z = 0 To 5
-                                    .Indices(z) = reader.ReadInt32
+                                    .Unloading(z) = reader.ReadInt32
                                 Next z
 
                                 For z = 0 To 5
-                                    .YValues(z) = reader.ReadSingle
+                                    .VvcpSettings(z) = reader.ReadSingle
                                 Next z
 
                                 For z = 0 To 5
-                                    .XValues(z) = reader.ReadSingle
+                                    .SuctionTemps(z) = reader.ReadSingle
                                 Next z
                             End With
                         Next i

@@ -410,19 +410,19 @@ Partial Public Class MainForm
 
                 For r = 0 To .RowCount - 1
 
-                    ' Rows past the number of set points are hidden, and SeriesList.IsVisible
+                    ' Rows past the number of set points are hidden, and CaseSets.IsVisible
                     ' mirrors the grid row.
                     dMax = GetSetPointsToBeCalculated
 
                     If r + 1 > dMax Then
                         .Rows(r).Visible = False
-                        SharedData.SeriesList(r).IsVisible = False
+                        SharedData.CaseSets(r).IsVisible = False
                     Else
                         .Rows(r).Visible = True
-                        SharedData.SeriesList(r).IsVisible = True
+                        SharedData.CaseSets(r).IsVisible = True
                     End If
                     ' Gas-fit cases are read-only, with columns 5 to 12 greyed.
-                    If SharedData.SeriesList(r).IsSmoothed Then
+                    If SharedData.CaseSets(r).IsGasFit Then
                         .Rows(r).ReadOnly = True
                         For c = 5 To 12
                             .Item(c, r).Style.BackColor = Color.Gainsboro
@@ -436,7 +436,7 @@ Partial Public Class MainForm
 
                     ' Line breaks become spaces so the label stays on one line, e.g. "Case A" in
                     ' row 0 shows "Case A:1".
-                    sTemp = Trim(SharedData.SeriesList(r).Title)
+                    sTemp = Trim(SharedData.CaseSets(r).Title)
                     sTemp = Replace(sTemp, vbCr, " ")
                     sTemp = Replace(sTemp, vbLf, " ")
 
@@ -459,20 +459,20 @@ Partial Public Class MainForm
                         .Item(3, r).Value = "?"
                         .Item(4, r).Value = "?"
 
-                        .Item(5, r).Value = SharedData.SeriesList(r).StartValue
+                        .Item(5, r).Value = SharedData.CaseSets(r).Speed
                         ' Pressures are shown in SharedData.InputPressureUnit units with two decimals,
                         ' e.g. 14.7 gives "14.70".
-                        .Item(6, r).Value = Format((ucPerfFlow.Convert(SharedData.SeriesList(r).EndValue, TypePressure, "psiG", SharedData.InputPressureUnit)), "######0.00")
-                        .Item(7, r).Value = Format((ucPerfFlow.Convert(SharedData.SeriesList(r).StepValue, TypePressure, "psiG", SharedData.InputPressureUnit)), "######0.00")
+                        .Item(6, r).Value = Format((ucPerfFlow.Convert(SharedData.CaseSets(r).SuctionPressure, TypePressure, "psiG", SharedData.InputPressureUnit)), "######0.00")
+                        .Item(7, r).Value = Format((ucPerfFlow.Convert(SharedData.CaseSets(r).DischargePressure, TypePressure, "psiG", SharedData.InputPressureUnit)), "######0.00")
 
                         ' Columns 8 to 13 hold stage temperatures 1 to 6; columns 14 to 19
                         ' unloading per throw; columns 20 to 25 VVCP per throw.
                         For c = 8 To 13
-                            .Item(c, r).Value = Format((ucPerfFlow.Convert(SharedData.SeriesList(r).XValues(c - 8), TypeTemperature, "deg F", SharedData.InputTemperatureUnit)), "######0.00")
+                            .Item(c, r).Value = Format((ucPerfFlow.Convert(SharedData.CaseSets(r).SuctionTemps(c - 8), TypeTemperature, "deg F", SharedData.InputTemperatureUnit)), "######0.00")
                         Next
 
                         For c = 14 To 19
-                            Select Case SharedData.SeriesList(r).Indices(c - 14)
+                            Select Case SharedData.CaseSets(r).Unloading(c - 14)
                                 Case -1 : sTemp = "UNDEF"
                                 Case 0 : sTemp = "DA"
                                 Case 1 : sTemp = "SACE"
@@ -483,7 +483,7 @@ Partial Public Class MainForm
                         Next
 
                         For c = 20 To 25
-                            tempSingle = SharedData.SeriesList(r).YValues(c - 20)
+                            tempSingle = SharedData.CaseSets(r).VvcpSettings(c - 20)
                             .Item(c, r).Value = Format(tempSingle, "##0.000")
                         Next
 
@@ -495,11 +495,11 @@ Partial Public Class MainForm
 
         End If
 
-        ' Leaving tab 4 copies grid row visibility back into SeriesList.
+        ' Leaving tab 4 copies grid row visibility back into CaseSets.
         If _previousTab = 4 Then
             With gridCases
                 For r = 0 To .RowCount - 1
-                    SharedData.SeriesList(r).IsVisible = gridCases.Rows(r).Visible
+                    SharedData.CaseSets(r).IsVisible = gridCases.Rows(r).Visible
                 Next
             End With
         End If

@@ -264,21 +264,21 @@ Partial Public Class MainForm
             writer.Write(SharedData.Project.CurrentDriver.IsEnabled)
 
             For i = 0 To 99
-                With SharedData.SeriesList(i)
+                With SharedData.CaseSets(i)
                     writer.Write("" & .Title)
-                    writer.Write(.StepValue)
-                    writer.Write(.EndValue)
-                    writer.Write(.StartValue)
+                    writer.Write(.DischargePressure)
+                    writer.Write(.SuctionPressure)
+                    writer.Write(.Speed)
                     writer.Write(.IsVisible)
                     writer.Write(.LineWidth)
                     For z = 0 To 5
-                        writer.Write(.Indices(z))
+                        writer.Write(.Unloading(z))
                     Next z
                     For z = 0 To 5
-                        writer.Write(.YValues(z))
+                        writer.Write(.VvcpSettings(z))
                     Next z
                     For z = 0 To 5
-                        writer.Write(.XValues(z))
+                        writer.Write(.SuctionTemps(z))
                     Next z
                 End With
             Next i

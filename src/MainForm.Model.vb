@@ -189,13 +189,13 @@ Partial Public Class MainForm
 #Region "Cases"
 
     ''' <summary>
-    ''' Number of case rows in use: the last SeriesList entry with a title, counted from 1.
+    ''' Number of case rows in use: the last CaseSets entry with a title, counted from 1.
     ''' </summary>
     Private Function GetSetPointsToBeCalculated() As Integer
         Dim r As Integer
 
-        For r = SharedData.SeriesList.GetUpperBound(0) To 0 Step -1
-            If Trim(SharedData.SeriesList(r).Title) <> "" Then
+        For r = SharedData.CaseSets.GetUpperBound(0) To 0 Step -1
+            If Trim(SharedData.CaseSets(r).Title) <> "" Then
                 Return r + 1
             End If
         Next
@@ -203,7 +203,7 @@ Partial Public Class MainForm
     End Function
 
     ''' <summary>
-    ''' Lists the cases in cmbCasesSet after its first item (item k is SeriesList(k - 1)). Mode 1
+    ''' Lists the cases in cmbCasesSet after its first item (item k is CaseSets(k - 1)). Mode 1
     ''' keeps the case selected when it is still listed; otherwise the first item is selected.
     ''' </summary>
     Private Sub LoadCaseSetValues(ByVal mode As Integer)
@@ -214,7 +214,7 @@ Partial Public Class MainForm
         cmbCasesSet.Items.Clear()
         cmbCasesSet.Items.Add(firstItem)
         For r = 1 To GetSetPointsToBeCalculated
-            cmbCasesSet.Items.Add(CStr(r) & ": " & Trim(SharedData.SeriesList(r - 1).Title))
+            cmbCasesSet.Items.Add(CStr(r) & ": " & Trim(SharedData.CaseSets(r - 1).Title))
         Next
         If mode = 1 And num > 0 And num < cmbCasesSet.Items.Count Then
             cmbCasesSet.SelectedIndex = num
@@ -224,7 +224,7 @@ Partial Public Class MainForm
     End Sub
 
     ''' <summary>
-    ''' Puts case caseNum (SeriesList(caseNum - 1)) into the performance inputs: speed, Ps, Pd
+    ''' Puts case caseNum (CaseSets(caseNum - 1)) into the performance inputs: speed, Ps, Pd
     ''' (psig), suction temperatures, VVCPs and the unloading of each throw (a code of -1 leaves the
     ''' throw's choice as it is). A case without a title changes nothing.
     ''' </summary>
@@ -232,18 +232,18 @@ Partial Public Class MainForm
         Dim r As Integer
         Dim cmbTemp As ComboBox
 
-        If caseNum < 1 Or caseNum > SharedData.SeriesList.Length Then Exit Sub
-        With SharedData.SeriesList(caseNum - 1)
+        If caseNum < 1 Or caseNum > SharedData.CaseSets.Length Then Exit Sub
+        With SharedData.CaseSets(caseNum - 1)
             If Trim(.Title) = "" Then Exit Sub
-            ucPerfSpeed.ReturnValue = .StartValue
-            ucPerfPs.ReturnValue = .EndValue
-            ucPerfPd.ReturnValue = .StepValue
+            ucPerfSpeed.ReturnValue = .Speed
+            ucPerfPs.ReturnValue = .SuctionPressure
+            ucPerfPd.ReturnValue = .DischargePressure
             For r = 1 To 6
-                DirectCast(SharedData.FindControlByName(Me.Panel22, "ucPerfTs" & CStr(r)), UnitConversion.UnitConvert).ReturnValue = .XValues(r - 1)
-                DirectCast(SharedData.FindControlByName(Me.Panel22, "ucPerfVVCP" & CStr(r)), UnitConversion.UnitConvert).ReturnValue = .YValues(r - 1)
+                DirectCast(SharedData.FindControlByName(Me.Panel22, "ucPerfTs" & CStr(r)), UnitConversion.UnitConvert).ReturnValue = .SuctionTemps(r - 1)
+                DirectCast(SharedData.FindControlByName(Me.Panel22, "ucPerfVVCP" & CStr(r)), UnitConversion.UnitConvert).ReturnValue = .VvcpSettings(r - 1)
                 cmbTemp = DirectCast(SharedData.FindControlByName(Me.Panel22, "cmbUnloadingHW" & CStr(r - 1)), ComboBox)
-                If .Indices(r - 1) >= 0 And .Indices(r - 1) < cmbTemp.Items.Count Then
-                    cmbTemp.SelectedIndex = .Indices(r - 1)
+                If .Unloading(r - 1) >= 0 And .Unloading(r - 1) < cmbTemp.Items.Count Then
+                    cmbTemp.SelectedIndex = .Unloading(r - 1)
                 End If
             Next
         End With
@@ -270,7 +270,7 @@ Partial Public Class MainForm
     End Sub
 
     ''' <summary>
-    ''' Copies the rows edited on the cases tab back into SeriesList, in the layout UpdateTabPage
+    ''' Copies the rows edited on the cases tab back into CaseSets, in the layout UpdateTabPage
     ''' shows: column 0 "title:n", 5 speed, 6/7 Ps/Pd in InputPressureUnit units, 8-13 suction
     ''' temperatures in InputTemperatureUnit, 14-19 unloading (UNDEF, DA, SACE, SAHE, Bypass), 20-25 VVCP.
     ''' Gas-fit cases are read-only and are not taken.
@@ -279,28 +279,28 @@ Partial Public Class MainForm
         Dim r, c As Integer
         Dim sTemp As String
 
-        For r = 0 To Math.Min(gridCases.RowCount, SharedData.SeriesList.Length) - 1
-            If CStr(gridCases.Rows(r).Tag) = "Edited" And Not SharedData.SeriesList(r).IsSmoothed Then
+        For r = 0 To Math.Min(gridCases.RowCount, SharedData.CaseSets.Length) - 1
+            If CStr(gridCases.Rows(r).Tag) = "Edited" And Not SharedData.CaseSets(r).IsGasFit Then
                 gridCases.Rows(r).Tag = Nothing
-                With SharedData.SeriesList(r)
+                With SharedData.CaseSets(r)
                     sTemp = CStr(gridCases.Item(0, r).Value)
                     If InStrRev(sTemp, ":") > 0 Then
                         sTemp = Strings.Left(sTemp, InStrRev(sTemp, ":") - 1)
                     End If
                     .Title = Trim(sTemp)
-                    .StartValue = SharedData.ParseFloatOrZero(CStr(gridCases.Item(5, r).Value))
-                    .EndValue = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(CStr(gridCases.Item(6, r).Value)), UnitConversion.UnitTypeEnum.TypePressure, SharedData.InputPressureUnit, "psiG")
-                    .StepValue = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(CStr(gridCases.Item(7, r).Value)), UnitConversion.UnitTypeEnum.TypePressure, SharedData.InputPressureUnit, "psiG")
+                    .Speed = SharedData.ParseFloatOrZero(CStr(gridCases.Item(5, r).Value))
+                    .SuctionPressure = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(CStr(gridCases.Item(6, r).Value)), UnitConversion.UnitTypeEnum.TypePressure, SharedData.InputPressureUnit, "psiG")
+                    .DischargePressure = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(CStr(gridCases.Item(7, r).Value)), UnitConversion.UnitTypeEnum.TypePressure, SharedData.InputPressureUnit, "psiG")
                     For c = 0 To 5
-                        .XValues(c) = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(CStr(gridCases.Item(8 + c, r).Value)), UnitConversion.UnitTypeEnum.TypeTemperature, SharedData.InputTemperatureUnit, "deg F")
+                        .SuctionTemps(c) = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(CStr(gridCases.Item(8 + c, r).Value)), UnitConversion.UnitTypeEnum.TypeTemperature, SharedData.InputTemperatureUnit, "deg F")
                         Select Case Trim(CStr(gridCases.Item(14 + c, r).Value)).ToUpper()
-                            Case "UNDEF" : .Indices(c) = -1
-                            Case "DA" : .Indices(c) = 0
-                            Case "SACE" : .Indices(c) = 1
-                            Case "SAHE" : .Indices(c) = 2
-                            Case "BYPASS" : .Indices(c) = 3
+                            Case "UNDEF" : .Unloading(c) = -1
+                            Case "DA" : .Unloading(c) = 0
+                            Case "SACE" : .Unloading(c) = 1
+                            Case "SAHE" : .Unloading(c) = 2
+                            Case "BYPASS" : .Unloading(c) = 3
                         End Select
-                        .YValues(c) = SharedData.ParseFloatOrZero(CStr(gridCases.Item(20 + c, r).Value))
+                        .VvcpSettings(c) = SharedData.ParseFloatOrZero(CStr(gridCases.Item(20 + c, r).Value))
                     Next
                 End With
             End If
@@ -319,23 +319,23 @@ Partial Public Class MainForm
         Call CheckGridCasesForChanges()
         For col = 1 To 3
             If SharedData.ParseFloatOrZero(gridDesignPoints.Item(col, 3).Value) > 0 Then
-                Do While n < SharedData.SeriesList.Length AndAlso Trim(SharedData.SeriesList(n).Title) <> ""
+                Do While n < SharedData.CaseSets.Length AndAlso Trim(SharedData.CaseSets(n).Title) <> ""
                     n += 1
                 Loop
-                If n = SharedData.SeriesList.Length Then Exit For
-                With SharedData.SeriesList(n)
+                If n = SharedData.CaseSets.Length Then Exit For
+                With SharedData.CaseSets(n)
                     .Title = Trim(gridDesignPoints.Columns(col).HeaderText)
                     If .Title = "" Then .Title = CStr(col)
                     If gridDesignPoints.Item(col, 6).Value <> "" Then
-                        .StartValue = SharedData.ParseFloatOrZero(gridDesignPoints.Item(col, 6).Value)
+                        .Speed = SharedData.ParseFloatOrZero(gridDesignPoints.Item(col, 6).Value)
                     Else
-                        .StartValue = ucPerfSpeed.Max
+                        .Speed = ucPerfSpeed.Max
                     End If
-                    .EndValue = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridDesignPoints.Item(col, 4).Value), UnitConversion.UnitTypeEnum.TypePressure, SharedData.InputPressureUnit, "psiG")
-                    .StepValue = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridDesignPoints.Item(col, 5).Value), UnitConversion.UnitTypeEnum.TypePressure, SharedData.InputPressureUnit, "psiG")
+                    .SuctionPressure = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridDesignPoints.Item(col, 4).Value), UnitConversion.UnitTypeEnum.TypePressure, SharedData.InputPressureUnit, "psiG")
+                    .DischargePressure = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridDesignPoints.Item(col, 5).Value), UnitConversion.UnitTypeEnum.TypePressure, SharedData.InputPressureUnit, "psiG")
                     For r = 1 To 6
-                        .XValues(r - 1) = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridDesignPoints.Item(col, 6 + r).Value), UnitConversion.UnitTypeEnum.TypeTemperature, SharedData.InputTemperatureUnit, "deg F")
-                        .YValues(r - 1) = 0
+                        .SuctionTemps(r - 1) = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridDesignPoints.Item(col, 6 + r).Value), UnitConversion.UnitTypeEnum.TypeTemperature, SharedData.InputTemperatureUnit, "deg F")
+                        .VvcpSettings(r - 1) = 0
                     Next
                 End With
             End If
@@ -350,7 +350,7 @@ Partial Public Class MainForm
     Private Sub mnuRemoveCase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuRemoveCase.Click
         If gridCases.CurrentRow Is Nothing Then Exit Sub
         Call CheckGridCasesForChanges()
-        SharedData.SeriesList(gridCases.CurrentRow.Index).Title = ""
+        SharedData.CaseSets(gridCases.CurrentRow.Index).Title = ""
         LoadCaseSetValues(1)
         UpdateTabPage()
     End Sub
@@ -362,8 +362,8 @@ Partial Public Class MainForm
         Dim r As Integer
 
         Call CheckGridCasesForChanges()
-        For r = 0 To SharedData.SeriesList.Length - 1
-            SharedData.SeriesList(r).Title = ""
+        For r = 0 To SharedData.CaseSets.Length - 1
+            SharedData.CaseSets(r).Title = ""
         Next
         LoadCaseSetValues(1)
         UpdateTabPage()

@@ -316,9 +316,9 @@ Partial Public Class MainForm
         computer_is_calculating(True)
         Call CheckGridCasesForChanges()
         For r = 0 To gridCases.RowCount - 1
-            If gridCases.Rows(r).Visible And Trim(SharedData.SeriesList(r).Title) <> "" Then
-                With SharedData.SeriesList(r)
-                    CalculatePoint(.StartValue, .EndValue, .StepValue, .XValues, .YValues, .Indices)
+            If gridCases.Rows(r).Visible And Trim(SharedData.CaseSets(r).Title) <> "" Then
+                With SharedData.CaseSets(r)
+                    CalculatePoint(.Speed, .SuctionPressure, .DischargePressure, .SuctionTemps, .VvcpSettings, .Unloading)
                 End With
                 With SharedData.KernelControl
                     load = CSng(.ACI_SinglePointUnitBHP())

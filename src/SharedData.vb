@@ -80,7 +80,7 @@ Module SharedData
 
     ''' <summary>
     ''' VB array bounds are upper indices, so this holds 8 entries (0 to 7). Sections holds 501 and
-    ''' SeriesList holds 100.
+    ''' CaseSets holds 100.
     ''' </summary>
     Public StageFlags(7) As Boolean
 
@@ -94,22 +94,22 @@ Module SharedData
     Public Sections(500) As Section
 
     'RodBallRack moved out of the Dataset for speed
-    Public SeriesList(99) As Series
+    Public CaseSets(99) As Series
 
 #Region " set-up  database query variables"
 
 
     Structure Series
-        Dim StartValue As Single
-        Dim EndValue As Single
-        Dim StepValue As Single
-        Dim XValues() As Single 'Values
-        Dim YValues() As Single 'Rates   
-        Dim Indices() As Integer
+        Dim Speed As Single
+        Dim SuctionPressure As Single
+        Dim DischargePressure As Single
+        Dim SuctionTemps() As Single
+        Dim VvcpSettings() As Single
+        Dim Unloading() As Integer
         Dim Title As String
         Dim IsVisible As Boolean
         Dim LineWidth As Single
-        Dim IsSmoothed As Boolean
+        Dim IsGasFit As Boolean
     End Structure
     Public MarginBottom As Single
 

@@ -57,10 +57,10 @@ Namespace My
                 ReDim SharedData.Sections(i).ThrowStages(6)
                 ReDim SharedData.Sections(i).Driver.Table(5, 2)
             Next
-            For i As Integer = 0 To SharedData.SeriesList.Length - 1
-                ReDim SharedData.SeriesList(i).XValues(5)
-                ReDim SharedData.SeriesList(i).YValues(5)
-                ReDim SharedData.SeriesList(i).Indices(5)
+            For i As Integer = 0 To SharedData.CaseSets.Length - 1
+                ReDim SharedData.CaseSets(i).SuctionTemps(5)
+                ReDim SharedData.CaseSets(i).VvcpSettings(5)
+                ReDim SharedData.CaseSets(i).Unloading(5)
             Next
         End Sub
     End Class

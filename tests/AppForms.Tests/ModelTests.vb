@@ -188,13 +188,13 @@ Public Class ModelTests
     <Fact>
     Public Sub CasesKeepTheirOwnValuesAndGridEdits()
         Dim w = TwoStageWindow()
-        With SharedData.SeriesList(0)
+        With SharedData.CaseSets(0)
             .Title = "Winter"
-            .StartValue = 1200 : .EndValue = 50 : .StepValue = 300
+            .Speed = 1200 : .SuctionPressure = 50 : .DischargePressure = 300
             For s As Integer = 0 To 5
-                .XValues(s) = 80 : .YValues(s) = 0 : .Indices(s) = 0
+                .SuctionTemps(s) = 80 : .VvcpSettings(s) = 0 : .Unloading(s) = 0
             Next
-            .YValues(0) = 1.25F
+            .VvcpSettings(0) = 1.25F
         End With
         TestStart.Invoke(w, "LoadCaseSetValues", 0)   ' as a loaded project lists its cases
         Try
@@ -215,8 +215,8 @@ Public Class ModelTests
             Application.DoEvents()
             w.tabMaster.SelectedIndex = 4
             Application.DoEvents()
-            Assert.Equal(1400.0!, SharedData.SeriesList(0).StartValue)
-            Assert.Equal(1.25!, SharedData.SeriesList(0).YValues(0))
+            Assert.Equal(1400.0!, SharedData.CaseSets(0).Speed)
+            Assert.Equal(1.25!, SharedData.CaseSets(0).VvcpSettings(0))
 
             ' Picking the case on the performance tab puts it there.
             w.tabMaster.SelectedIndex = 3
@@ -227,7 +227,7 @@ Public Class ModelTests
             Assert.Equal(300.0!, w.ucPerfPd.ReturnValue)
             w.cmbCasesSet.SelectedIndex = 0
         Finally
-            SharedData.SeriesList(0).Title = ""
+            SharedData.CaseSets(0).Title = ""
         End Try
     End Sub
 

@@ -229,14 +229,14 @@ Public Class PerformanceTests
     Public Sub CasesAreListedAndRefreshCalculatesThem()
         Dim w = TwoStageWindow()
         For i As Integer = 0 To 1
-            With SharedData.SeriesList(i)
+            With SharedData.CaseSets(i)
                 .Title = "Case " & CStr(i + 1)
-                .StartValue = If(i = 0, 1500, 1000)
-                .EndValue = 50
-                .StepValue = 200
+                .Speed = If(i = 0, 1500, 1000)
+                .SuctionPressure = 50
+                .DischargePressure = 200
                 For s As Integer = 0 To 5
-                    .XValues(s) = CType(w.Panel22.Controls("ucPerfTs" & CStr(s + 1)), UnitConversion.UnitConvert).ReturnValue
-                    .YValues(s) = 0 : .Indices(s) = 0
+                    .SuctionTemps(s) = CType(w.Panel22.Controls("ucPerfTs" & CStr(s + 1)), UnitConversion.UnitConvert).ReturnValue
+                    .VvcpSettings(s) = 0 : .Unloading(s) = 0
                 Next
             End With
         Next
@@ -255,7 +255,7 @@ Public Class PerformanceTests
         Assert.True(flow1 > 0)
         Assert.InRange(flow2, flow1 * 0.6!, flow1 * 0.85!)
         Assert.True(Number(w.gridCases.Item(3, 0).Value) > Number(w.gridCases.Item(3, 1).Value))
-        SharedData.SeriesList(0).Title = "" : SharedData.SeriesList(1).Title = ""
+        SharedData.CaseSets(0).Title = "" : SharedData.CaseSets(1).Title = ""
     End Sub
 
     <Fact>
