@@ -10,7 +10,7 @@ Partial Public Class MainForm
         Dim output(6) As Integer, start(6) As Integer
         Dim ID As String, row As Integer
         Dim ErrMsg As New ACI_Message_Box.ACIMsgBox
-        Dim filepath As String
+        Dim reportText As String
         Dim startpos As Integer, temp_string As String
         Dim keyword As String
         Dim linkstrpos As Integer
@@ -24,16 +24,16 @@ Partial Public Class MainForm
 
         ' With no template text there is nothing to fill, so "" is returned before the wait cursor
         ' is set. Callers must treat "" as no report.
-        If Trim(SharedData.StageValues(0)) = "" Then ' No Stages.
+        If Trim(SharedData.ReportTemplates(0)) = "" Then
             BuildReportPdf = ""
             Exit Function
         End If
 
         ' show the wait cursor
         Me.Cursor = Cursors.WaitCursor
-        ' Despite its name, filepath holds the whole rich-text template, filled in place, until it
-        ' is converted to PDF at the end.
-        filepath = SharedData.StageValues(0)
+        ' reportText holds the whole rich-text template, filled in place, until it is converted to
+        ' PDF at the end.
+        reportText = SharedData.ReportTemplates(0)
         ' Free-text fields are cut to their first 42 characters.
         temp_string = Strings.Left(txtProjName.Text, 42).Replace("\", "\\").Replace("{", "\{").Replace("}", "\}")
         keyword = "[PROJ_NAME]"
@@ -42,30 +42,30 @@ Partial Public Class MainForm
         ' current position stays in the text unchanged. When a token is missing, the position
         ' resets to 0 and the next token is searched from the start. Only a match after the first
         ' character counts as found.
-        startpos = filepath.IndexOf(keyword, 0)
+        startpos = reportText.IndexOf(keyword, 0)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         Else
             startpos = 0
         End If
 
         temp_string = txtFileID.Text
         keyword = "[TRACKING_NUM]"
-        startpos = filepath.IndexOf(keyword, startpos)
+        startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         Else
             startpos = 0
         End If
 
         temp_string = Strings.Left(txtCustomer.Text, 42).Replace("\", "\\").Replace("{", "\{").Replace("}", "\}")
         keyword = "[CUSTOMER]"
-        startpos = filepath.IndexOf(keyword, startpos)
+        startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         Else
             startpos = 0
         End If
@@ -78,20 +78,20 @@ Partial Public Class MainForm
             temp_string = "N/A"
         End If
         keyword = "[CASE#]"
-        startpos = filepath.IndexOf(keyword, startpos)
+        startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         Else
             startpos = 0
         End If
 
         temp_string = Strings.Left(txtProjMgr.Text, 42)
         keyword = "[SALES_PERSON]"
-        startpos = filepath.IndexOf(keyword, startpos)
+        startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         Else
             startpos = 0
         End If
@@ -99,40 +99,40 @@ Partial Public Class MainForm
         ' [SITE_LOC] is filled from txtProjName, the same source as [PROJ_NAME].
         temp_string = Strings.Left(txtProjName.Text, 42).Replace("\", "\\").Replace("{", "\{").Replace("}", "\}")
         keyword = "[SITE_LOC]"
-        startpos = filepath.IndexOf(keyword, startpos)
+        startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         Else
             startpos = 0
         End If
 
         temp_string = Strings.Left(txtPackager.Text, 42)
         keyword = "[PACKAGER]"
-        startpos = filepath.IndexOf(keyword, startpos)
+        startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         Else
             startpos = 0
         End If
 
         temp_string = DateTime.Now.ToShortDateString
         keyword = "[DATE]"
-        startpos = filepath.IndexOf(keyword, startpos)
+        startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         Else
             startpos = 0
         End If
 
         temp_string = DateTime.Now.ToShortTimeString
         keyword = "[TIME]"
-        startpos = filepath.IndexOf(keyword, startpos)
+        startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         Else
             startpos = 0
         End If
@@ -155,10 +155,10 @@ Partial Public Class MainForm
         ' frame/crosshead
         temp_string = ds.Tables("Results").Rows(0).Item(0)
         keyword = "[FRAME]"
-        startpos = filepath.IndexOf(keyword, startpos)
+        startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         Else
             startpos = 0
         End If
@@ -179,10 +179,10 @@ Partial Public Class MainForm
             End If
         End If
         keyword = "[FLOW]"
-        startpos = filepath.IndexOf(keyword, startpos)
+        startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         Else
             startpos = 0
         End If
@@ -195,10 +195,10 @@ Partial Public Class MainForm
         ' Power is converted from HP into the unit in ReportPowerUnit and shown with one decimal.
         temp_string = Format(ucPerfFlow.Convert(ucPerfLoad.ReturnValue, UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.ReportPowerUnit), "########0.0") + " " + SharedData.ReportPowerUnit
         keyword = "[LOAD]"
-        startpos = filepath.IndexOf(keyword, startpos)
+        startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         Else
             startpos = 0
         End If
@@ -206,20 +206,20 @@ Partial Public Class MainForm
         ' Speed is taken as the control already displays it, unconverted.
         temp_string = ucPerfSpeed.DisplayValue
         keyword = "[RPM]"
-        startpos = filepath.IndexOf(keyword, startpos)
+        startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         Else
             startpos = 0
         End If
 
         temp_string = Format(ucPerfFlow.Convert(ucDriverAuxLoad.ReturnValue, UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.ReportPowerUnit), "########0.0") + " " + SharedData.ReportPowerUnit
         keyword = "[AUXLOAD]"
-        startpos = filepath.IndexOf(keyword, startpos)
+        startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         Else
             startpos = 0
         End If
@@ -230,10 +230,10 @@ Partial Public Class MainForm
             temp_string = "Non-Lubed"
         End If
         keyword = "[NONLUBED]"
-        startpos = filepath.IndexOf(keyword, startpos)
+        startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         Else
             startpos = 0
         End If
@@ -247,20 +247,20 @@ Partial Public Class MainForm
                 temp_string = ""
         End Select
         keyword = "[DP]"
-        startpos = filepath.IndexOf(keyword, startpos)
+        startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         Else
             startpos = 0
         End If
 
         temp_string = lblPerfUnitActualFlow.Text
         keyword = "[ACFM]"
-        startpos = filepath.IndexOf(keyword, startpos)
+        startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         Else
             startpos = 0
         End If
@@ -270,10 +270,10 @@ Partial Public Class MainForm
         keyword = "[RLOAD]"
         ' Searched from the position saved at [FLOW], not from startpos; [STROKE] and the tokens
         ' after it continue from [RLOAD].
-        startpos = filepath.IndexOf(keyword, flowedit)
+        startpos = reportText.IndexOf(keyword, flowedit)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         Else
             startpos = 0
         End If
@@ -284,10 +284,10 @@ Partial Public Class MainForm
         ' stroke
         temp_string = Format(ucPerfFlow.Convert(SharedData.GetStroke(), UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.ReportLengthUnit), "######0.00") + " " + SharedData.ReportLengthUnit
         keyword = "[STROKE]"
-        startpos = filepath.IndexOf(keyword, startpos)
+        startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         Else
             startpos = 0
         End If
@@ -295,10 +295,10 @@ Partial Public Class MainForm
         ' Max speed is printed with default formatting and no fixed number of decimals.
         temp_string = CStr(SharedData.GetMaxSpeed())
         keyword = "[RSPEED]"
-        startpos = filepath.IndexOf(keyword, startpos)
+        startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         Else
             startpos = 0
         End If
@@ -306,10 +306,10 @@ Partial Public Class MainForm
         ' rod diameter
         temp_string = Format(ucPerfFlow.Convert(SharedData.GetRodDiameter(), UnitConversion.UnitTypeEnum.TypeDistance, "in", SharedData.ReportLengthUnit), "######0.000") + " " + SharedData.ReportLengthUnit
         keyword = "[RODDIAM]"
-        startpos = filepath.IndexOf(keyword, startpos)
+        startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         Else
             startpos = 0
         End If
@@ -318,10 +318,10 @@ Partial Public Class MainForm
         temp_string = Format(ucPerfFlow.Convert(CSng(ds.Tables("Results").Rows(0).Item(5)), UnitConversion.UnitTypeEnum.TypeForce, "lbf", SharedData.ReportForceUnit), "######0.00") + " " + SharedData.ReportForceUnit
         ' The rod loads are converted from lbf into ReportForceUnit's unit with two decimals.
         keyword = "[RLCOMP]"
-        startpos = filepath.IndexOf(keyword, startpos)
+        startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         Else
             startpos = 0
         End If
@@ -329,10 +329,10 @@ Partial Public Class MainForm
         ' rod load tension
         temp_string = Format(ucPerfFlow.Convert(CSng(ds.Tables("Results").Rows(0).Item(6)), UnitConversion.UnitTypeEnum.TypeForce, "lbf", SharedData.ReportForceUnit), "######0.00") + " " + SharedData.ReportForceUnit
         keyword = "[RLTENS]"
-        startpos = filepath.IndexOf(keyword, startpos)
+        startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         Else
             startpos = 0
         End If
@@ -340,10 +340,10 @@ Partial Public Class MainForm
         'Total RL
         temp_string = Format(ucPerfFlow.Convert(CSng(ds.Tables("Results").Rows(0).Item(7)), UnitConversion.UnitTypeEnum.TypeForce, "lbf", SharedData.ReportForceUnit), "######0.00") + " " + SharedData.ReportForceUnit
         keyword = "[RLTOTAL]"
-        startpos = filepath.IndexOf(keyword, startpos)
+        startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         Else
             startpos = 0
         End If
@@ -358,10 +358,10 @@ Partial Public Class MainForm
                 keyword = "[DTYPE]"
                 ' [DTYPE] is searched from the position saved at [RLOAD]; its own position is then
                 ' saved as the search start for [ELEV].
-                startpos = filepath.IndexOf(keyword, flowedit)
+                startpos = reportText.IndexOf(keyword, flowedit)
                 If startpos > 0 Then
-                    filepath = filepath.Remove(startpos, keyword.Length())
-                    filepath = filepath.Insert(startpos, temp_string)
+                    reportText = reportText.Remove(startpos, keyword.Length())
+                    reportText = reportText.Insert(startpos, temp_string)
                 Else
                     startpos = 0
                 End If
@@ -369,60 +369,60 @@ Partial Public Class MainForm
                 flowedit = startpos
                 temp_string = ""
                 keyword = "[DMAN]"
-                startpos = filepath.IndexOf(keyword, startpos)
+                startpos = reportText.IndexOf(keyword, startpos)
                 If startpos > 0 Then
-                    filepath = filepath.Remove(startpos, keyword.Length())
-                    filepath = filepath.Insert(startpos, temp_string)
+                    reportText = reportText.Remove(startpos, keyword.Length())
+                    reportText = reportText.Insert(startpos, temp_string)
                 Else
                     startpos = 0
                 End If
 
                 temp_string = ""
                 keyword = "[DMODEL]"
-                startpos = filepath.IndexOf(keyword, startpos)
+                startpos = reportText.IndexOf(keyword, startpos)
                 If startpos > 0 Then
-                    filepath = filepath.Remove(startpos, keyword.Length())
-                    filepath = filepath.Insert(startpos, temp_string)
+                    reportText = reportText.Remove(startpos, keyword.Length())
+                    reportText = reportText.Insert(startpos, temp_string)
                 Else
                     startpos = 0
                 End If
 
                 temp_string = ""
                 keyword = "[DRLOAD]"
-                startpos = filepath.IndexOf(keyword, startpos)
+                startpos = reportText.IndexOf(keyword, startpos)
                 If startpos > 0 Then
-                    filepath = filepath.Remove(startpos, keyword.Length())
-                    filepath = filepath.Insert(startpos, temp_string)
+                    reportText = reportText.Remove(startpos, keyword.Length())
+                    reportText = reportText.Insert(startpos, temp_string)
                 Else
                     startpos = 0
                 End If
 
                 temp_string = ""
                 keyword = "[DRSPEED]"
-                startpos = filepath.IndexOf(keyword, startpos)
+                startpos = reportText.IndexOf(keyword, startpos)
                 If startpos > 0 Then
-                    filepath = filepath.Remove(startpos, keyword.Length())
-                    filepath = filepath.Insert(startpos, temp_string)
+                    reportText = reportText.Remove(startpos, keyword.Length())
+                    reportText = reportText.Insert(startpos, temp_string)
                 Else
                     startpos = 0
                 End If
 
                 temp_string = ""
                 keyword = "[MAXPOWER]"
-                startpos = filepath.IndexOf(keyword, startpos)
+                startpos = reportText.IndexOf(keyword, startpos)
                 If startpos > 0 Then
-                    filepath = filepath.Remove(startpos, keyword.Length())
-                    filepath = filepath.Insert(startpos, temp_string)
+                    reportText = reportText.Remove(startpos, keyword.Length())
+                    reportText = reportText.Insert(startpos, temp_string)
                 Else
                     startpos = 0
                 End If
 
                 temp_string = ""
                 keyword = "[DDERATE]"
-                startpos = filepath.IndexOf(keyword, startpos)
+                startpos = reportText.IndexOf(keyword, startpos)
                 If startpos > 0 Then
-                    filepath = filepath.Remove(startpos, keyword.Length())
-                    filepath = filepath.Insert(startpos, temp_string)
+                    reportText = reportText.Remove(startpos, keyword.Length())
+                    reportText = reportText.Insert(startpos, temp_string)
                 Else
                     startpos = 0
                 End If
@@ -436,10 +436,10 @@ Partial Public Class MainForm
                     temp_string = "Engine"
                 End If
                 keyword = "[DTYPE]"
-                startpos = filepath.IndexOf(keyword, flowedit)
+                startpos = reportText.IndexOf(keyword, flowedit)
                 If startpos > 0 Then
-                    filepath = filepath.Remove(startpos, keyword.Length())
-                    filepath = filepath.Insert(startpos, temp_string)
+                    reportText = reportText.Remove(startpos, keyword.Length())
+                    reportText = reportText.Insert(startpos, temp_string)
                 Else
                     startpos = 0
                 End If
@@ -448,10 +448,10 @@ Partial Public Class MainForm
                 ' driver manufacturer
                 temp_string = .Oem
                 keyword = "[DMAN]"
-                startpos = filepath.IndexOf(keyword, startpos)
+                startpos = reportText.IndexOf(keyword, startpos)
                 If startpos > 0 Then
-                    filepath = filepath.Remove(startpos, keyword.Length())
-                    filepath = filepath.Insert(startpos, temp_string)
+                    reportText = reportText.Remove(startpos, keyword.Length())
+                    reportText = reportText.Insert(startpos, temp_string)
                 Else
                     startpos = 0
                 End If
@@ -459,10 +459,10 @@ Partial Public Class MainForm
                 ' driver model
                 temp_string = .Model
                 keyword = "[DMODEL]"
-                startpos = filepath.IndexOf(keyword, startpos)
+                startpos = reportText.IndexOf(keyword, startpos)
                 If startpos > 0 Then
-                    filepath = filepath.Remove(startpos, keyword.Length())
-                    filepath = filepath.Insert(startpos, temp_string)
+                    reportText = reportText.Remove(startpos, keyword.Length())
+                    reportText = reportText.Insert(startpos, temp_string)
                 Else
                     startpos = 0
                 End If
@@ -472,10 +472,10 @@ Partial Public Class MainForm
                 ' .RatedPower is shown as power converted from HP; .RatedSpeed is shown below as
                 ' the speed, unconverted.
                 keyword = "[DRLOAD]"
-                startpos = filepath.IndexOf(keyword, startpos)
+                startpos = reportText.IndexOf(keyword, startpos)
                 If startpos > 0 Then
-                    filepath = filepath.Remove(startpos, keyword.Length())
-                    filepath = filepath.Insert(startpos, temp_string)
+                    reportText = reportText.Remove(startpos, keyword.Length())
+                    reportText = reportText.Insert(startpos, temp_string)
                 Else
                     startpos = 0
                 End If
@@ -483,10 +483,10 @@ Partial Public Class MainForm
                 ' rpm
                 temp_string = .RatedSpeed
                 keyword = "[DRSPEED]"
-                startpos = filepath.IndexOf(keyword, startpos)
+                startpos = reportText.IndexOf(keyword, startpos)
                 If startpos > 0 Then
-                    filepath = filepath.Remove(startpos, keyword.Length())
-                    filepath = filepath.Insert(startpos, temp_string)
+                    reportText = reportText.Remove(startpos, keyword.Length())
+                    reportText = reportText.Insert(startpos, temp_string)
                 Else
                     startpos = 0
                 End If
@@ -494,10 +494,10 @@ Partial Public Class MainForm
                 ' max power
                 temp_string = Format(ucPerfFlow.Convert(ucPerfMaxLoad.ReturnValue, UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.ReportPowerUnit), "#####0.0") + " " + SharedData.ReportPowerUnit
                 keyword = "[MAXPOWER]"
-                startpos = filepath.IndexOf(keyword, startpos)
+                startpos = reportText.IndexOf(keyword, startpos)
                 If startpos > 0 Then
-                    filepath = filepath.Remove(startpos, keyword.Length())
-                    filepath = filepath.Insert(startpos, temp_string)
+                    reportText = reportText.Remove(startpos, keyword.Length())
+                    reportText = reportText.Insert(startpos, temp_string)
                 Else
                     startpos = 0
                 End If
@@ -511,10 +511,10 @@ Partial Public Class MainForm
                     temp_string = "Varies"
                 End If
                 keyword = "[DDERATE]"
-                startpos = filepath.IndexOf(keyword, startpos)
+                startpos = reportText.IndexOf(keyword, startpos)
                 If startpos > 0 Then
-                    filepath = filepath.Remove(startpos, keyword.Length())
-                    filepath = filepath.Insert(startpos, temp_string)
+                    reportText = reportText.Remove(startpos, keyword.Length())
+                    reportText = reportText.Insert(startpos, temp_string)
                 Else
                     startpos = 0
                 End If
@@ -526,10 +526,10 @@ Partial Public Class MainForm
         keyword = "[ELEV]"
         ' [ELEV] is searched from the position saved at [DTYPE], so the site tokens may lie before
         ' the later driver tokens.
-        startpos = filepath.IndexOf(keyword, flowedit)
+        startpos = reportText.IndexOf(keyword, flowedit)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         Else
             startpos = 0
         End If
@@ -538,10 +538,10 @@ Partial Public Class MainForm
         ' atmospheric pressure
         temp_string = Format(ucPerfFlow.Convert(ucAtmPress.ReturnValue, UnitConversion.UnitTypeEnum.TypeAbsPressure, "psiA", SharedData.ReportAbsPressureUnit), "#####0.00") + " " + SharedData.ReportAbsPressureUnit
         keyword = "[ATMPRESS]"
-        startpos = filepath.IndexOf(keyword, startpos)
+        startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         Else
             startpos = 0
         End If
@@ -552,10 +552,10 @@ Partial Public Class MainForm
             temp_string = temp_string.Replace("°", "\super \u176 \nosupersub")
         End If
         keyword = "[AMBIENT]"
-        startpos = filepath.IndexOf(keyword, startpos)
+        startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         Else
             startpos = 0
         End If
@@ -565,10 +565,10 @@ Partial Public Class MainForm
         ' Gas method shows at most its first 7 characters; application type below shows at most
         ' 16.
         keyword = "[GASMETHOD]"
-        startpos = filepath.IndexOf(keyword, startpos)
+        startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         Else
             startpos = 0
         End If
@@ -579,10 +579,10 @@ Partial Public Class MainForm
             temp_string = temp_string.Replace("°", "\super \u176 \nosupersub")
         End If
         keyword = "[TBASE]"
-        startpos = filepath.IndexOf(keyword, startpos)
+        startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         Else
             startpos = 0
         End If
@@ -590,10 +590,10 @@ Partial Public Class MainForm
         ' base pressure
         temp_string = Format(ucPerfFlow.Convert(ucPressBase.ReturnValue, UnitConversion.UnitTypeEnum.TypeAbsPressure, "psiA", SharedData.ReportAbsPressureUnit), "#####0.00") + " " + SharedData.ReportAbsPressureUnit
         keyword = "[PBASE]"
-        startpos = filepath.IndexOf(keyword, startpos)
+        startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         Else
             startpos = 0
         End If
@@ -602,10 +602,10 @@ Partial Public Class MainForm
         ' application type
         temp_string = Strings.Left(cmbAppType.Text, 16)
         keyword = "[TYPE]"
-        startpos = filepath.IndexOf(keyword, startpos)
+        startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         Else
             startpos = 0
         End If
@@ -629,10 +629,10 @@ Partial Public Class MainForm
             temp_string = Strings.Left(temp_string, 145) & "..."
         End If
         keyword = "[ERRORS]"
-        startpos = filepath.IndexOf(keyword, startpos)
+        startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         Else
             startpos = 0
         End If
@@ -648,10 +648,10 @@ Partial Public Class MainForm
         End If
         temp_string = temp_string.Replace("\", "\\").Replace("{", "\{").Replace("}", "\}")
         keyword = "[PROJ_NOTES]"
-        startpos = filepath.IndexOf(keyword, startpos)
+        startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         Else
             startpos = 0
         End If
@@ -670,11 +670,11 @@ Partial Public Class MainForm
             End If
         End If
         keyword = "[uFLOW]"
-        filepath = filepath.Replace(keyword, temp_string)
+        reportText = reportText.Replace(keyword, temp_string)
 
         temp_string = SharedData.ReportPowerUnit
         keyword = "[uLOAD]"
-        filepath = filepath.Replace(keyword, temp_string)
+        reportText = reportText.Replace(keyword, temp_string)
 
         temp_string = SharedData.ReportPressureUnit
         If (temp_string.Contains("³") Or temp_string.Contains("²")) Then
@@ -686,14 +686,14 @@ Partial Public Class MainForm
             End If
         End If
         keyword = "[uPRESS]"
-        filepath = filepath.Replace(keyword, temp_string)
+        reportText = reportText.Replace(keyword, temp_string)
 
         temp_string = SharedData.ReportTemperatureUnit
         If temp_string.Contains("°") Then
             temp_string = temp_string.Replace("°", "\super \u176 \nosupersub")
         End If
         keyword = "[uTEMP]"
-        filepath = filepath.Replace(keyword, temp_string)
+        reportText = reportText.Replace(keyword, temp_string)
 
         ' While _isDirty is set, the force unit token shows "%" instead of ReportForceUnit.
         If _isDirty Then
@@ -702,23 +702,23 @@ Partial Public Class MainForm
             temp_string = SharedData.ReportForceUnit
         End If
         keyword = "[uFORCE]"
-        filepath = filepath.Replace(keyword, temp_string)
+        reportText = reportText.Replace(keyword, temp_string)
         temp_string = SharedData.ReportLengthUnit
         keyword = "[uLEN]"
-        filepath = filepath.Replace(keyword, temp_string)
+        reportText = reportText.Replace(keyword, temp_string)
 
         ' [SS1] to [SS6] are located in turn, each searched from where the previous one was found,
         ' starting after the notes. They must appear in that order.
         For lx = 1 To 6
-            linkstrpos = filepath.IndexOf("[SS" & lx & "]", linkstrpos)
-            ApplyStageTokens(lx, linkstrpos, filepath)
+            linkstrpos = reportText.IndexOf("[SS" & lx & "]", linkstrpos)
+            ApplyStageTokens(lx, linkstrpos, reportText)
         Next
 
         ' [1MODE] to [4MODE] are located the same way, continuing from the last stage marker
         ' found.
         For ly = 1 To 4
-            linkstrpos = filepath.IndexOf("[" & ly & "MODE]", linkstrpos)
-            ApplyCylinderTokens(ly, linkstrpos, filepath)
+            linkstrpos = reportText.IndexOf("[" & ly & "MODE]", linkstrpos)
+            ApplyCylinderTokens(ly, linkstrpos, reportText)
         Next
 
         ' Logo
@@ -726,21 +726,21 @@ Partial Public Class MainForm
         keyword = "[ARROWLOGO1]"
         ' This first [ARROWLOGO1] is searched from the start of the text, so it is filled wherever
         ' it lies; [PAGE] is then searched from this logo's position.
-        startpos = filepath.IndexOf(keyword, 0)
+        startpos = reportText.IndexOf(keyword, 0)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         End If
 
         ' Page
         temp_string = "Page " & Format(pageNumber, "") & " of " & Format(pageCount, "") & "\line Version: " & My.Application.Info.Version.ToString
         ' Format with an empty format string gives the plain number, and \line is an RTF line
         ' break, e.g. "Page 1 of 2\line Version: " followed by the assembly version.
-        startpos = filepath.IndexOf("[PAGE]", startpos)
+        startpos = reportText.IndexOf("[PAGE]", startpos)
         If startpos > 0 Then
             ' 6 is the length of "[PAGE]".
-            filepath = filepath.Remove(startpos, 6)
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, 6)
+            reportText = reportText.Insert(startpos, temp_string)
         Else
             startpos = 0
         End If
@@ -750,19 +750,19 @@ Partial Public Class MainForm
         ' A second [ARROWLOGO1], after [PAGE], gets the same text; [ARROWLOGO2] must come after
         ' it.
         keyword = "[ARROWLOGO1]"
-        startpos = filepath.IndexOf(keyword, startpos)
+        startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         End If
 
         ' Logo
         temp_string = SharedData.EngineModel
         keyword = "[ARROWLOGO2]"
-        startpos = filepath.IndexOf(keyword, startpos)
+        startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
-            filepath = filepath.Remove(startpos, keyword.Length())
-            filepath = filepath.Insert(startpos, temp_string)
+            reportText = reportText.Remove(startpos, keyword.Length())
+            reportText = reportText.Insert(startpos, temp_string)
         End If
 
         Try
@@ -779,7 +779,7 @@ Partial Public Class MainForm
             ID = System.IO.Path.GetTempPath + ID
 
             'convert the rtf text to pdf and write it to the file.
-            keyword = SharedData.Calculator.RpsConvertBuffer(filepath)
+            keyword = SharedData.Calculator.RpsConvertBuffer(reportText)
             ' keyword now holds the PDF produced from the filled rich text.
             SharedData.Calculator.RpsWriteToFile(ID, keyword)
 

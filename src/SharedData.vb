@@ -87,7 +87,7 @@ Module SharedData
     'SubQuery Definitions
     Public CoefficientSets(6) As Tag
     Public StageLabels(50) As String
-    Public StageValues(50) As Object
+    Public ReportTemplates(50) As Object
     'SubQuery Definitions END
 
     'FrameTable moved out of the Dataset for speed

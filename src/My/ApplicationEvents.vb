@@ -34,7 +34,7 @@ Namespace My
             ' The report's logo texts: blank placeholders.
             SharedData.SelectedEngine = ""
             SharedData.EngineModel = ""
-            SharedData.StageValues(0) = IO.File.ReadAllText(IO.Path.Combine(SharedData.DataFolder, "ReportTemplate.rtf"))
+            SharedData.ReportTemplates(0) = IO.File.ReadAllText(IO.Path.Combine(SharedData.DataFolder, "ReportTemplate.rtf"))
         End Sub
 
         ' The shared structures hold arrays that nothing else allocates; sizes are those the code indexes.
