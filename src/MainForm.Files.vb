@@ -3,7 +3,7 @@ Partial Public Class MainForm
 
     ''' <summary>
     ''' Writes the current project to SharedData.ProjectName. The file has no field names or markers:
-    ''' every value is written in exactly the order and type LoadSavedFile (MainForm.4.vb) reads it,
+    ''' every value is written in exactly the order and type LoadSavedFile (MainForm.OpenFile.vb) reads it,
     ''' grids column by column over their actual size, and the optional blocks at the end all written.
     ''' </summary>
     Public Sub SaveSetupFile()

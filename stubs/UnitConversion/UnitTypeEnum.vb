@@ -6,14 +6,14 @@ Namespace Global.UnitConversion
     ''' Kind of quantity. Values:
     ''' - The 21 members listed in SharedData.ColumnOrder are 0..20 in exactly that order
     '''   (TypeDistances 0 ... TypeSpecificHeatConst 20). ColumnOrder maps gas-grid row r to
-    '''   AGA-8 slot r (MainForm.7.vb), so the kernel stand-in's AGA-8 slot order is the grid row
-    '''   order: methane, nitrogen, CO2, ethane, propane, water, H2S, hydrogen, CO, oxygen,
+    '''   AGA-8 slot r (MainForm.BuildModel.vb), so the kernel stand-in's AGA-8 slot order is the
+    '''   grid row order: methane, nitrogen, CO2, ethane, propane, water, H2S, hydrogen, CO, oxygen,
     '''   i-butane, n-butane, i-pentane, n-pentane, n-hexane, n-heptane, n-octane, n-nonane,
     '''   n-decane, helium, argon.
     ''' - The other members the program uses are 22 and up.
-    ''' It is a Structure of Integer constants, not an Enum: MainForm.7.vb and MainForm.9.vb import
-    ''' UnitConversion.UnitTypeEnum, and importing an Enum would bring System.Enum.Format into those
-    ''' files and hide Visual Basic's Format(x, "fmt"). Integers convert to it and back implicitly.
+    ''' It is a Structure of Integer constants, not an Enum: MainForm.BuildModel.vb and
+    ''' MainForm.TabPages.vb import UnitConversion.UnitTypeEnum, and importing an Enum would bring
+    ''' System.Enum.Format into those files and hide Visual Basic's Format(x, "fmt"). Integers convert to it and back implicitly.
     ''' </summary>
     Public Structure UnitTypeEnum
         Public Const TypeDistances As Integer = 0

@@ -1,7 +1,7 @@
 ' STAND-IN: a simplified stand-in for the real compressor kernel eRCM_Kernel, written from the
-' calls the program makes. This file holds the model types the program fills in
-' (MainForm.7.vb BuildCompressorModel, MainForm.8.vb ConfigureCylinder); the calculation is in
-' eRCM_KernelControl.vb. All model types are classes (the callers copy parts of the model into
+' calls the program makes. This file holds the model types the program fills in (BuildCompressorModel
+' in MainForm.BuildModel.vb, ConfigureCylinder in MainForm.ConfigureCylinder.vb); the calculation is
+' in eRCM_KernelControl.vb. All model types are classes (the callers copy parts of the model into
 ' locals, change the locals and expect the model to change) and every array element exists from
 ' the start. Arrays are used 1-based; element 0 is allocated but not used.
 ' Units: pressures psia unless the name says G (psig), temperatures degF unless the name says R,
