@@ -128,7 +128,7 @@ Public Class InterstageInputsForm
                         UnitConversion.UnitTypeEnum.TypeTemperature, SharedData.InputTemperatureUnit, "deg F")
                 SharedData.KernelControl.ACI_SetStageDataDischTempF(c, value)
                 ' Rankine equals Fahrenheit plus 459.67, so 100 deg F is stored as 559.67 R.
-                SharedData.KernelControl.ACI_SetStageDataDischTempR(c, value + 459.67F)
+                SharedData.KernelControl.ACI_SetStageDataDischTempR(c, value + SharedData.RankineOffset)
 
                 'compressibility
                 value = SharedData.ParseFloatOrZero(.Item(c, 4).Value)

@@ -59,7 +59,7 @@ Partial Public Class MainForm
         FrameVars = EngVarsDA.Frame
         FrameVars.BasePressAbsForFlow = ucPressBase.ReturnValue
         ' °F to °R: 60 + 459.67 = 519.67.
-        FrameVars.BaseTempRForFlow = ucTempBase.ReturnValue + 459.67F
+        FrameVars.BaseTempRForFlow = ucTempBase.ReturnValue + SharedData.RankineOffset
         ' Base conditions go to the kernel before any gas values change. They are sent again at
         ' the end from the frame's stored values.
         SharedData.KernelControl.ACI_ChangeBaseConditions(FrameVars.BasePressAbsForFlow, FrameVars.BaseTempRForFlow)
@@ -287,7 +287,7 @@ Partial Public Class MainForm
         ucPerfFlow.SpecificGravity = SharedData.KernelControl.CompressorModel.StageData(1).SG
         ' 0.65 SG gives 0.65 * 28.881 = 18.77.
         ucPerfFlow.MoleWeight = SharedData.KernelControl.CompressorModel.StageData(1).SG * 28.881
-        ucPerfFlow.BaseTemperatureR = ucTempBase.ReturnValue + 459.67F
+        ucPerfFlow.BaseTemperatureR = ucTempBase.ReturnValue + SharedData.RankineOffset
         ucPerfFlow.BasePressurePSIA = ucPressBase.ReturnValue
 
         SharedData.PagePadding = ucPerfFlow.MoleWeight

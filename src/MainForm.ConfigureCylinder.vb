@@ -134,7 +134,7 @@ Partial Public Class MainForm
 
                         ' Example: nose 2 and equivalent area 3.1416 give (3.1416 / 3.1416 /
                         ' 0.8)^2 + 25 = 1.5625 + 25 = 26.5625.
-                        .ResistanceFactor.SuctionActive = ((CSng(Math.PI / 4) * ValveClrArea * ValveClrArea) / tempBore / 0.8) ^ 2 + 25
+                        .ResistanceFactor.SuctionActive = ((SharedData.QuarterPi * ValveClrArea * ValveClrArea) / tempBore / 0.8) ^ 2 + 25
 
 
                         SQLstring = "SELECT Valves.[Valve Equiv Area], Valves.ValveNoseDiameter " & _
@@ -161,7 +161,7 @@ Partial Public Class MainForm
                         End If
 
 
-                        .ResistanceFactor.SuctionActive = ((CSng(Math.PI / 4) * ValveClrArea * ValveClrArea) / tempBore / 0.8) ^ 2 + 25
+                        .ResistanceFactor.SuctionActive = ((SharedData.QuarterPi * ValveClrArea * ValveClrArea) / tempBore / 0.8) ^ 2 + 25
 
                         SQLstring = "SELECT Valves.[Valve Equiv Area], Valves.ValveNoseDiameter " & _
                         "FROM Valves " & _
@@ -176,7 +176,7 @@ Partial Public Class MainForm
 
                     ' This uses ValveClrArea and tempBore as last assigned. Those come from the
                     ' suction valve query, because the discharge rows filled above are never read.
-                    .ResistanceFactor.DischargeActive = ((CSng(Math.PI / 4) * ValveClrArea * ValveClrArea) / tempBore / 0.8) ^ 2 + 25
+                    .ResistanceFactor.DischargeActive = ((SharedData.QuarterPi * ValveClrArea * ValveClrArea) / tempBore / 0.8) ^ 2 + 25
 
                     ' With a PAS, active factors rise 10% and deactivated ones are 1.25 times
                     ' that: 26.5625 becomes 29.22, then 36.52. Without one, the deactivated
@@ -275,7 +275,7 @@ Partial Public Class MainForm
                         .MinStroke = 0
                         ' Example: 20% added clearance, stroke 2, bore 10 gives 0.2 * 2 * 100 *
                         ' 0.7854 = 31.4.
-                        .Volume = (dsRunData.Tables("Results").Rows(0)(1) / 100) * .Stroke * (SharedData.GetBore(x, cylID) ^ 2) * CSng(Math.PI / 4)
+                        .Volume = (dsRunData.Tables("Results").Rows(0)(1) / 100) * .Stroke * (SharedData.GetBore(x, cylID) ^ 2) * SharedData.QuarterPi
                         .Increments = 0
                         .PercentOpen = 0
                         .Present = False
@@ -341,7 +341,7 @@ Partial Public Class MainForm
                             Return False
                         End If
 
-                        .ResistanceFactor.SuctionActive = ((CSng(Math.PI / 4) * ValveClrArea * ValveClrArea) / tempBore / 0.8) ^ 2 + 25
+                        .ResistanceFactor.SuctionActive = ((SharedData.QuarterPi * ValveClrArea * ValveClrArea) / tempBore / 0.8) ^ 2 + 25
 
                         SQLstring = "SELECT Valves.[Valve Equiv Area], Valves.ValveNoseDiameter " & _
                         "FROM Valves " & _
@@ -367,7 +367,7 @@ Partial Public Class MainForm
                         End If
 
 
-                        .ResistanceFactor.SuctionActive = ((CSng(Math.PI / 4) * ValveClrArea * ValveClrArea) / tempBore / 0.8) ^ 2 + 25
+                        .ResistanceFactor.SuctionActive = ((SharedData.QuarterPi * ValveClrArea * ValveClrArea) / tempBore / 0.8) ^ 2 + 25
 
                         SQLstring = "SELECT Valves.[Valve Equiv Area], Valves.ValveNoseDiameter " & _
                         "FROM Valves " & _
@@ -386,7 +386,7 @@ Partial Public Class MainForm
 
                     ' Unlike the head end, this formula has no division by 0.8. With nose 2 and
                     ' area 3.1416 it gives 1 + 25 = 26, not 26.5625.
-                    .ResistanceFactor.DischargeActive = ((CSng(Math.PI / 4) * ValveClrArea * ValveClrArea / tempBore) ^ 2 + 25)
+                    .ResistanceFactor.DischargeActive = ((SharedData.QuarterPi * ValveClrArea * ValveClrArea / tempBore) ^ 2 + 25)
 
                     ' Activated is decided after the resistance factors are set. Type 4 takes the
                     ' head-end cylinder's bore as rod with no cap at this bore.

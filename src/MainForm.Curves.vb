@@ -76,9 +76,9 @@ Partial Public Class MainForm
             If kerConf.ACI_LoadStepActive(stepIndex) = True Then
                 pointCount = 0
                 For pointIndex = 0 To kerConf.ACI_MaxResolution
-                    ' -2000000000 is the sentinel for a cut point throughout. negativeFlow is not
+                    ' NoValueSentinel marks a cut point throughout. negativeFlow is not
                     ' cleared per step; it stays set until the branch below flushes a run.
-                    If kerConf.ACI_FullMapYFlow(pointIndex, stepIndex) < 0 And kerConf.ACI_FullMapYFlow(pointIndex, stepIndex) <> -2000000000 Then
+                    If kerConf.ACI_FullMapYFlow(pointIndex, stepIndex) < 0 And kerConf.ACI_FullMapYFlow(pointIndex, stepIndex) <> SharedData.NoValueSentinel Then
                         negativeFlow = True
                     End If
                     '===============================================================
@@ -86,14 +86,14 @@ Partial Public Class MainForm
                     '===============================================================
                     If intVariable = 0 Then
                         sngValue = CSng(kerConf.ACI_FullMapYBHP(pointIndex, stepIndex))
-                        If sngValue <> -2000000000 And sngBHP <> -1 Then
+                        If sngValue <> SharedData.NoValueSentinel And sngBHP <> -1 Then
                             ' CInt(True) is -1 in VB, so the upper cut is sngMaxBHP * (2 - sngBHP)
                             ' when the caller passed a fraction, and sngMaxBHP * 2 when it was
                             ' loaded from RangeInfo. With a limit of 1001 and sngBHP 0.5 the cut
                             ' is 1501.5.
                             If (sngValue > sngMaxBHP * (2 + CInt(sngBHPFlag = 0) * sngBHP) Or _
                                 sngValue < sngYMin) And Not (kerConf.ACI_AllowUnrunables) Then
-                                sngValue = -2000000000
+                                sngValue = SharedData.NoValueSentinel
                                 ' The sentinel is written back into the kernel map, so the point
                                 ' stays cut for every later draw and reader, not only for this
                                 ' one.
@@ -103,12 +103,12 @@ Partial Public Class MainForm
                     Else
                         sngValue = CSng(kerConf.ACI_FullMapYBHP(pointIndex, stepIndex))
                         If (sngValue > sngMaxBHP Or sngValue < sngYMin) And Not (kerConf.ACI_AllowUnrunables) Then
-                            sngValue = -2000000000
+                            sngValue = SharedData.NoValueSentinel
                         End If
-                        If sngValue <> -2000000000 And sngBHP <> -1 Then
+                        If sngValue <> SharedData.NoValueSentinel And sngBHP <> -1 Then
                             If (sngValue > sngMaxBHP * (2 + CInt(sngBHPFlag = 0) * sngBHP) Or _
                                 sngValue < sngYMin) And Not (kerConf.ACI_AllowUnrunables) Then
-                                sngValue = -2000000000
+                                sngValue = SharedData.NoValueSentinel
                                 kerConf.ACI_SetFullMapYBHP(pointIndex, stepIndex, sngValue)
                                 kerConf.ACI_SetFullMapYFlow(pointIndex, stepIndex, sngValue)
                             ElseIf kerConf.ACI_AllowUnrunables = True Then
@@ -123,7 +123,7 @@ Partial Public Class MainForm
                             ' sentinel. The flow point gets the same sentinel so the flow curve
                             ' breaks where the power curve does. Only the flow map is written
                             ' here; the power map keeps its value.
-                            If sngValue = -2000000000 Then
+                            If sngValue = SharedData.NoValueSentinel Then
                                 kerConf.ACI_SetFullMapYFlow(pointIndex, stepIndex, sngValue)
                             Else
                                 sngValue = CSng(kerConf.ACI_FullMapYFlow(pointIndex, stepIndex))
@@ -133,7 +133,7 @@ Partial Public Class MainForm
                     '===============================================================
                     ' SI VALEUR DANS CHEMISE EVA
                     '===============================================================
-                    If sngValue <> -2000000000 Then
+                    If sngValue <> SharedData.NoValueSentinel Then
                         ' A run grows while points stay on one side of the limit. On a crossing
                         ' the run is drawn, grey if it was above and in the step colour if below.
                         ' It then restarts from its last point and the current one so the two

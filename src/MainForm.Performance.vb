@@ -482,7 +482,7 @@ Partial Public Class MainForm
                 point = CInt(x / pbCurves.Width * .ACI_MaxResolution)
                 load = .ACI_FullMapYBHP(point, 1)
                 flow = .ACI_FullMapYFlow(point, 1)
-                If load = -2000000000 Then
+                If load = SharedData.NoValueSentinel Then
                     lblPerfLoad.Text = "" : lblPerfFlow.Text = "" : lblPerfTorque.Text = ""
                 Else
                     lblPerfLoad.Text = Format(ucPerfFlow.Convert(CSng(load), UnitConversion.UnitTypeEnum.TypePower, "HP", SharedData.InputPowerUnit), "######0.0") & " " & SharedData.InputPowerUnit

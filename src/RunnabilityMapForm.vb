@@ -391,7 +391,7 @@ Public Class RunnabilityMapForm
                                             ' Only the error bits in LimitErrorsNoneRef count
                                             ' against a load step. Other errors are masked out.
                                             .ACI_SetErrorsFound(.ACI_OneVLineYErrors(tempL) And CULng(.LimitErrorsNoneRef))
-                                            If .ACI_ErrorsFound() = 0 And .ACI_OneVLineYBHP(tempL) <> -2000000000 AndAlso .ACI_OneVLineYBHP(tempL) <= tmp Then
+                                            If .ACI_ErrorsFound() = 0 And .ACI_OneVLineYBHP(tempL) <> SharedData.NoValueSentinel AndAlso .ACI_OneVLineYBHP(tempL) <= tmp Then
                                                 ACI_Region_Count(ValidPoint) = 1
                                                 Exit For
                                             End If
