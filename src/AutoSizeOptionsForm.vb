@@ -149,8 +149,8 @@ Public Class AutoSizeOptionsForm
             .MawpMargin = SharedData.ParseFloatOrZero(strValue) / 100.0F
 
             .ConsiderTandems = chkConsiderTandems.Checked
-            .ShowIntermediates = If(chkShowIntermediates.Checked = True, True, False)
-            .ShowAllSolutions = If(chkShowAllSolutions.Checked = True, True, False)
+            .ShowIntermediates = chkShowIntermediates.Checked
+            .ShowAllSolutions = chkShowAllSolutions.Checked
 
             ' The display text is stored as is, so "All Frames" is saved literally and matched
             ' back to index 0 on the next load.
@@ -194,7 +194,7 @@ Public Class AutoSizeOptionsForm
             ' Only the show-all-solutions choice is stored on this path; the other options keep
             ' their previously saved values, which matches the tooltips saying they are not
             ' considered for standard packages.
-            .ShowAllSolutions = If(chkShowAllSolutions.Checked = True, True, False)
+            .ShowAllSolutions = chkShowAllSolutions.Checked
             SharedData.IsDirty = False
         End With
 

@@ -197,7 +197,7 @@ Partial Public Class MainForm
             For r = 2 To 6
                 cond = (r <= rTemp)
                 chkTemp = DirectCast(SharedData.FindControlByName(Me.gbOpRanges, "chkIsCoolerStg" & CStr(r)), CheckBox)
-                cond = cond And If(chkTemp.Checked = True, True, False)
+                cond = cond And chkTemp.Checked
 
                 ucTemp = DirectCast(SharedData.FindControlByName(Me.Panel22, "ucPerfTs" & CStr(r)), UnitConvert)
                 lblTemp = DirectCast(SharedData.FindControlByName(Me.Panel22, "lblPerfTs" & CStr(r)), Label)
@@ -216,7 +216,7 @@ Partial Public Class MainForm
                 chkTemp = DirectCast(SharedData.FindControlByName(Me.gbOpRanges, "chkIsCoolerStg" & CStr(r)), CheckBox)
                 ucTemp = DirectCast(SharedData.FindControlByName(Me.Panel22, "ucPerfTs" & CStr(r)), UnitConvert)
                 lblTemp = DirectCast(SharedData.FindControlByName(Me.Panel22, "lblPerfTs" & CStr(r)), Label)
-                cond = cond And If(chkTemp.Checked = True, True, False)
+                cond = cond And chkTemp.Checked
                 ucTemp.Visible = cond
                 lblTemp.Visible = cond
             Next

@@ -178,7 +178,7 @@ Public Class RunnabilityMapForm
         Dim MsgBox As New ACIMsgBox
 
         ' The whole form is captured, including the axis labels and the legend, not only the grid.
-        System.Windows.Forms.Clipboard.SetImage(DirectCast(SharedData.CaptureControl(Me), Image))
+        System.Windows.Forms.Clipboard.SetImage(SharedData.CaptureControl(Me))
         MsgBox.Display(SharedData.Translations.GetString("sPlotImgInClip"), MsgBoxStyle.OkOnly, "Compressor Unit Studio", "", SharedData.Translations.GetString("sOk"), "", Nothing, Nothing)
     End Sub
 

@@ -188,7 +188,7 @@ Public Class SafetyMapForm
         Dim ACIMsgChild As New ACIMsgBox
 
         ' The whole form is captured, so the image carries the region, legend and axis labels.
-        System.Windows.Forms.Clipboard.SetImage(CType(SharedData.CaptureControl(Me), Image))
+        System.Windows.Forms.Clipboard.SetImage(SharedData.CaptureControl(Me))
         ACIMsgChild.Display(SharedData.Translations.GetString("sPlotImgInClip"), MsgBoxStyle.OkOnly, "Contoso Compressor Suite", "", SharedData.Translations.GetString("sOk"), "", Nothing, Nothing)
     End Sub
 

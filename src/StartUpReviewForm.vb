@@ -349,7 +349,7 @@ Public Class StartUpReviewForm
         Dim frmMsgBox As New ACI_Message_Box.ACIMsgBox 'create a message box with msgbox capabilities
         'Capture the image of this window via the global function
 
-        System.Windows.Forms.Clipboard.SetImage(CType(SharedData.CaptureControl(Me), Image))
+        System.Windows.Forms.Clipboard.SetImage(SharedData.CaptureControl(Me))
 
         Call frmMsgBox.Display(SharedData.Translations.GetString("sWindowImgCaptured"), _
                     MsgBoxStyle.OkOnly, "TorreBex Performance Software", "", _
