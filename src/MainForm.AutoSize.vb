@@ -130,7 +130,7 @@ Partial Public Class MainForm
 
     _resultCount = -1
     For i = 0 To 500
-      SharedData.Sections(i).FrameId = -1
+      SharedData.AutoSizeResults(i).FrameId = -1
     Next i
     With gridAutoSizeResults
       For r = 0 To .RowCount - 1
@@ -155,7 +155,7 @@ Partial Public Class MainForm
   ''' stages on a steeple when the options consider steeples), cylinders are chosen from the
   ''' database for the estimated bores and the Pd (with the options' MAWP margin); each
   ''' configuration gets a driver and is checked at every design point with the kernel. Those that
-  ''' meet every point (all of them when the options show unsafe solutions) are kept in Sections.
+  ''' meet every point (all of them when the options show unsafe solutions) are kept in AutoSizeResults.
   ''' The standard-packages option lists the standard packages instead (LoadStandardPackages).
   ''' </summary>
   Private Sub cPerformAutoSizeSelection(ByVal caption As String, ByVal oldFrameId As Integer)
@@ -302,10 +302,10 @@ Partial Public Class MainForm
         End With
       End If
 
-      ' Only 101 results are kept (the project file stores Sections 0 to 100).
+      ' Only 101 results are kept (the project file stores AutoSizeResults 0 to 100).
       idx = _resultCount + 1
       If Not changed Or idx > 100 Then Exit Sub
-      With SharedData.Sections(idx)
+      With SharedData.AutoSizeResults(idx)
         .FrameId = frameRow("FrameID")
         .MaxLoad = frameData("MaxLoad")
         .ThrowCount = labels.Length - 1
@@ -322,7 +322,7 @@ Partial Public Class MainForm
       If AutoSizeEvaluate(idx, True) Or SharedData.Options.ShowAllSolutions Then
         _resultCount = idx
       Else
-        With SharedData.Sections(idx)
+        With SharedData.AutoSizeResults(idx)
           .FrameId = -1
           For t = 0 To 6
             .CylinderIds(t) = -1
@@ -411,7 +411,7 @@ Partial Public Class MainForm
     Dim parts() As String
     Dim frameRow, steepleRow As DataRow
 
-    With SharedData.Sections(i)
+    With SharedData.AutoSizeResults(i)
       frameRow = AutoSizeTable("SELECT Frames.NumThrows, Frames.FrameName FROM Frames WHERE Frames.FrameID = ?", .FrameId).Rows(0)
       SharedData.Project.FrameSpec.SelectedFrameId = .FrameId
       SharedData.Project.FrameSpec.FrameName = frameRow("FrameName")
@@ -423,11 +423,11 @@ Partial Public Class MainForm
         If t <= .ThrowCount Then
           parts = .ThrowStages(t).Split("/"c)
           With SharedData.Project.Cylinders(t)
-            If SharedData.Sections(i).CylinderIds(t) > 0 Then
-              .HeCylinderId = SharedData.Sections(i).CylinderIds(t)
+            If SharedData.AutoSizeResults(i).CylinderIds(t) > 0 Then
+              .HeCylinderId = SharedData.AutoSizeResults(i).CylinderIds(t)
               .CeCylinderId = .HeCylinderId
             Else
-              .ActiveValve = -SharedData.Sections(i).CylinderIds(t)
+              .ActiveValve = -SharedData.AutoSizeResults(i).CylinderIds(t)
               steepleRow = AutoSizeTable("SELECT Steeple_Cylinders.Cylinder_Ref_InBoard, Steeple_Cylinders.[Cylinder_Ref OutBoard] FROM Steeple_Cylinders WHERE Steeple_Cylinders.Steeple_ID = ?", .ActiveValve).Rows(0)
               .CeCylinderId = steepleRow(0)
               .HeCylinderId = steepleRow(1)
@@ -500,7 +500,7 @@ Partial Public Class MainForm
       End With
     Next p
 
-    With SharedData.Sections(i)
+    With SharedData.AutoSizeResults(i)
       .PointsRun = 0
       .Flow = 0
       .MaxPower = 0
@@ -560,7 +560,7 @@ Partial Public Class MainForm
   End Function
 
   ''' <summary>
-  ''' Lists Sections 0 to _resultCount in gridAutoSizeResults (as many as it has rows): frame,
+  ''' Lists AutoSizeResults 0 to _resultCount in gridAutoSizeResults (as many as it has rows): frame,
   ''' bores per throw, driver, speed, flow and load at the first design point; a result that does
   ''' not meet every point shows in red. Results not yet checked (the standard packages) are checked
   ''' first.
@@ -571,7 +571,7 @@ Partial Public Class MainForm
     Dim ids As DataRow
 
     For i = 0 To _resultCount
-      If SharedData.Sections(i).Speed = 0 Then AutoSizeEvaluate(i, False)
+      If SharedData.AutoSizeResults(i).Speed = 0 Then AutoSizeEvaluate(i, False)
     Next i
 
     With gridAutoSizeResults
@@ -581,7 +581,7 @@ Partial Public Class MainForm
         Next i
         .Rows(r).DefaultCellStyle.ForeColor = Color.Black
         If r <= _resultCount Then
-          With SharedData.Sections(r)
+          With SharedData.AutoSizeResults(r)
             gridAutoSizeResults.Item(1, r).Value = AutoSizeTable("SELECT Frames.FrameName FROM Frames WHERE Frames.FrameID = ?", .FrameId).Rows(0)(0)
             cyl = ""
             For t = 1 To .ThrowCount
@@ -615,7 +615,7 @@ Partial Public Class MainForm
   End Function
 
   ''' <summary>
-  ''' Sorts Sections 0 to _resultCount, results that meet every design point first, then by the
+  ''' Sorts AutoSizeResults 0 to _resultCount, results that meet every design point first, then by the
   ''' chosen key (closest to the first design point's flow, highest flow, lowest flow, lowest frame
   ''' rated load), and lists them again.
   ''' </summary>
@@ -626,13 +626,13 @@ Partial Public Class MainForm
 
     target = ucPerfFlow.Convert(SharedData.ParseFloatOrZero(gridDesignPoints.Item(1, 3).Value), UnitConversion.UnitTypeEnum.TypeFlowRate, SharedData.InputFlowUnit, "MMscfd")
     For i = 1 To _resultCount
-      item = SharedData.Sections(i)
+      item = SharedData.AutoSizeResults(i)
       j = i - 1
-      Do While j >= 0 AndAlso AutoSizeComesBefore(item, SharedData.Sections(j), target)
-        SharedData.Sections(j + 1) = SharedData.Sections(j)
+      Do While j >= 0 AndAlso AutoSizeComesBefore(item, SharedData.AutoSizeResults(j), target)
+        SharedData.AutoSizeResults(j + 1) = SharedData.AutoSizeResults(j)
         j -= 1
       Loop
-      SharedData.Sections(j + 1) = item
+      SharedData.AutoSizeResults(j + 1) = item
     Next i
     cSelCalcsColumnSetup()
   End Sub

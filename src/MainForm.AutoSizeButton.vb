@@ -189,7 +189,7 @@ Partial Public Class MainForm
       ' earlier run cannot leak into this one.
       For tempInt = 0 To 500
 
-        With SharedData.Sections(tempInt)
+        With SharedData.AutoSizeResults(tempInt)
           .FrameId = -1
           For tempInt2 = 0 To 6
             .CylinderIds(tempInt2) = -1
@@ -340,16 +340,16 @@ Partial Public Class MainForm
 
           'Populate the DataSet by running the Fill method of the adapter.
           adoTempAdapt.Fill(adoTempData, "Results")
-          SharedData.Sections(_resultCount).FrameId = CritFrameID_Array(n)
+          SharedData.AutoSizeResults(_resultCount).FrameId = CritFrameID_Array(n)
           ' MaxLoad receives the frame's MaxLoad from the first returned row. At least one Frames
           ' row must exist for each ID.
-          SharedData.Sections(_resultCount).MaxLoad = adoTempData.Tables("Results").Rows(0).Item(0)
-          SharedData.Sections(_resultCount).ThrowCount = 2
-          SharedData.Sections(_resultCount).CylinderIds(1) = StandardThrow1CylinderIds(n)
-          SharedData.Sections(_resultCount).CylinderIds(2) = StandardThrow2CylinderIds(n)
-          SharedData.Sections(_resultCount).ThrowStages(1) = "1"
-          SharedData.Sections(_resultCount).ThrowStages(2) = "2/3"
-          SharedData.Sections(_resultCount).Driver = paAutoSize_Info(n)
+          SharedData.AutoSizeResults(_resultCount).MaxLoad = adoTempData.Tables("Results").Rows(0).Item(0)
+          SharedData.AutoSizeResults(_resultCount).ThrowCount = 2
+          SharedData.AutoSizeResults(_resultCount).CylinderIds(1) = StandardThrow1CylinderIds(n)
+          SharedData.AutoSizeResults(_resultCount).CylinderIds(2) = StandardThrow2CylinderIds(n)
+          SharedData.AutoSizeResults(_resultCount).ThrowStages(1) = "1"
+          SharedData.AutoSizeResults(_resultCount).ThrowStages(2) = "2/3"
+          SharedData.AutoSizeResults(_resultCount).Driver = paAutoSize_Info(n)
 
         Case 1
 

@@ -237,7 +237,7 @@ Partial Public Class MainForm
             End With
 
             For i = 0 To 100
-                With SharedData.Sections(i)
+                With SharedData.AutoSizeResults(i)
                     writer.Write(.Flow)
                     writer.Write(.FrameId)
                     writer.Write(.ThrowCount)

@@ -127,8 +127,8 @@ Partial Public Class MainForm
 
     ''' <summary>
     ''' Suggests the fewest stages (1 to 6) that keep the ratio of every stage at or below the
-    ''' auto-size maximum (Options.MaxRatioPerStage) over the operating ranges, from the lowest suction to
-    ''' the highest discharge pressure. Example: 50 to 1000 psig at 14.7 psia is a ratio of 15.7,
+    ''' auto-size maximum (Options.MaxRatioPerStage) over the operating ranges, from the lowest
+    ''' suction to the highest discharge pressure. Example: 50 to 1000 psig at 14.7 psia is a ratio of 15.7,
     ''' which takes 3 stages at 3.5 per stage. With cmbNumStages on its suggested item the model
     ''' takes the new count.
     ''' </summary>

@@ -360,7 +360,7 @@ Partial Public Class MainForm
                         ' The counts here are fixed (101 sections, each with 7 index/label pairs).
                         ' They do not depend on how many sections are in use.
                         For i = 0 To 100
-                            With SharedData.Sections(i)
+                            With SharedData.AutoSizeResults(i)
 
                                 .Flow = reader.ReadSingle
                                 .FrameId = reader.ReadInt32

@@ -79,8 +79,8 @@ Module SharedData
     Public Const SecondaryMode As Integer = 2 'Execute the Design!-Capacity mode
 
     ''' <summary>
-    ''' VB array bounds are upper indices, so this holds 8 entries (0 to 7). Sections holds 501 and
-    ''' CaseSets holds 100.
+    ''' VB array bounds are upper indices, so this holds 8 entries (0 to 7). AutoSizeResults holds
+    ''' 501 and CaseSets holds 100.
     ''' </summary>
     Public StageFlags(7) As Boolean
 
@@ -91,7 +91,7 @@ Module SharedData
     'SubQuery Definitions END
 
     'FrameTable moved out of the Dataset for speed
-    Public Sections(500) As Section
+    Public AutoSizeResults(500) As Section
 
     'RodBallRack moved out of the Dataset for speed
     Public CaseSets(99) As Series

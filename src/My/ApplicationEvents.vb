@@ -52,10 +52,10 @@ Namespace My
                 ReDim .FrameSpec.WarningMargins(10)
                 ReDim .CurrentDriver.Table(5, 2)
             End With
-            For i As Integer = 0 To SharedData.Sections.Length - 1
-                ReDim SharedData.Sections(i).CylinderIds(6)
-                ReDim SharedData.Sections(i).ThrowStages(6)
-                ReDim SharedData.Sections(i).Driver.Table(5, 2)
+            For i As Integer = 0 To SharedData.AutoSizeResults.Length - 1
+                ReDim SharedData.AutoSizeResults(i).CylinderIds(6)
+                ReDim SharedData.AutoSizeResults(i).ThrowStages(6)
+                ReDim SharedData.AutoSizeResults(i).Driver.Table(5, 2)
             Next
             For i As Integer = 0 To SharedData.CaseSets.Length - 1
                 ReDim SharedData.CaseSets(i).SuctionTemps(5)
