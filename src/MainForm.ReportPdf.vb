@@ -35,7 +35,7 @@ Partial Public Class MainForm
         ' PDF at the end.
         reportText = SharedData.ReportTemplates(0)
         ' Free-text fields are cut to their first 42 characters.
-        temp_string = Strings.Left(txtProjName.Text, 42).Replace("\", "\\").Replace("{", "\{").Replace("}", "\}")
+        temp_string = EscapeRtf(Strings.Left(txtProjName.Text, 42))
         keyword = "[PROJ_NAME]"
         ' Each token is searched for from where the previous one was replaced, so tokens must
         ' appear in the template in the order this function fills them. A token lying before the
@@ -60,7 +60,7 @@ Partial Public Class MainForm
             startpos = 0
         End If
 
-        temp_string = Strings.Left(txtCustomer.Text, 42).Replace("\", "\\").Replace("{", "\{").Replace("}", "\}")
+        temp_string = EscapeRtf(Strings.Left(txtCustomer.Text, 42))
         keyword = "[CUSTOMER]"
         startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
@@ -97,7 +97,7 @@ Partial Public Class MainForm
         End If
 
         ' [SITE_LOC] is filled from txtProjName, the same source as [PROJ_NAME].
-        temp_string = Strings.Left(txtProjName.Text, 42).Replace("\", "\\").Replace("{", "\{").Replace("}", "\}")
+        temp_string = EscapeRtf(Strings.Left(txtProjName.Text, 42))
         keyword = "[SITE_LOC]"
         startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
@@ -646,7 +646,7 @@ Partial Public Class MainForm
         If Len(temp_string) > 145 Then
             temp_string = Strings.Left(temp_string, 145) & "..."
         End If
-        temp_string = temp_string.Replace("\", "\\").Replace("{", "\{").Replace("}", "\}")
+        temp_string = EscapeRtf(temp_string)
         keyword = "[PROJ_NOTES]"
         startpos = reportText.IndexOf(keyword, startpos)
         If startpos > 0 Then
@@ -796,6 +796,14 @@ Partial Public Class MainForm
         Return ID
 
 
+    End Function
+
+    ''' <summary>
+    ''' Typed text put into the RTF template: backslashes and braces are RTF control characters, so
+    ''' each is escaped with a backslash.
+    ''' </summary>
+    Private Shared Function EscapeRtf(ByVal text As String) As String
+        Return text.Replace("\", "\\").Replace("{", "\{").Replace("}", "\}")
     End Function
 
 
