@@ -305,7 +305,8 @@ Public Class SelectCylinderForm
             Next i
 
 
-        Else 'No steeple cylinders for this frame
+        End If
+        If gridCECyl.Rows.Count = 0 Then 'No steeple cylinders for this frame, or none of them in use
             ' Placeholder rows keep gridCECyl.Item(0, 0) valid when the current cell is set below.
             gridCECyl.Rows.Add(1)
             gridHECyl.Rows.Add(1)
@@ -580,7 +581,7 @@ Public Class SelectCylinderForm
             'set cylinder reference equal to CE cylinder
             SharedData.Project.Cylinders(CylinderIndex).CeCylinderId = gridCECyl.Item(10, gridCECyl.CurrentCell.RowIndex).Value
             'set steeple_id
-            SharedData.Project.Cylinders(CylinderIndex).ActiveValve = gridCECyl.Item(9, gridCECyl.CurrentCell.RowIndex).Value
+            SharedData.Project.Cylinders(CylinderIndex).ActiveValve = gridHECyl.Item(9, gridHECyl.CurrentCell.RowIndex).Value
         End If
 
         Call Select_Cylinder_Parameters()

@@ -175,16 +175,16 @@ Public Class UnitConfigTests
                 Dim ce = Find(Of DataGridView)(f, "gridCECyl")
                 ClickRow(ce, RowWith(ce, 10, "31"))
                 Dim he = Find(Of DataGridView)(f, "gridHECyl")
-                ClickRow(he, 0)
-                heId = CStr(he.Item(10, 0).Value)
+                ClickRow(he, RowWith(he, 10, "34"))
+                heId = CStr(he.Item(10, RowWith(he, 10, "34")).Value)
             End Sub)
         FromMenu(w.txtCylinder2, w.mnuSelectCyl)
 
         With SharedData.Project.Throws(2)
             Assert.Equal(31, .CeCylinderId)
             Assert.Equal(CInt(heId), .HeCylinderId)
-            Assert.Contains(.HeCylinderId, {33, 34})
-            Assert.Contains(.ActiveValve, {8, 9})    ' the steeple id
+            Assert.Equal(34, .HeCylinderId)
+            Assert.Equal(9, .ActiveValve)    ' the id of the chosen steeple 31/34, not of 31/33
         End With
         Assert.StartsWith("SAHE", w.txtCylinder3.Text)
         Assert.StartsWith("SACE", w.txtCylinder2.Text)
@@ -222,6 +222,31 @@ Public Class UnitConfigTests
 
         Assert.Equal(SharedData.Translations.GetString("sNoHECECylsSel"), message)
         Assert.Equal(0, SharedData.Project.Throws(1).HeCylinderId)
+
+        ' Frame 2 has steeples, but with its crank-end cylinders 31 and 32 out of use the steeple
+        ' tab is empty too, and the dialog still opens.
+        Dim saved = SharedData.Database
+        Dim data = IO.Path.GetTempFileName()
+        IO.File.WriteAllText(data, IO.File.ReadAllText(IO.Path.Combine(SharedData.DataFolder, "Compressors.sql")).Replace("VALUES (31, 'SACE', 1,", "VALUES (31, 'SACE', 0,").Replace("VALUES (32, 'SACE', 1,", "VALUES (32, 'SACE', 0,"))
+        Try
+            SharedData.Database = Activator.CreateInstance(saved.GetType(), "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & data)
+            WindowWithFrame(2)
+            message = ""
+            TestStart.Answer("SelectCylinderForm", "cmdAccept",
+                Sub(f)
+                    Find(Of TabControl)(f, "tabCyls").SelectedIndex = 1
+                    TestStart.Answer("ACIMsgBox", "btnOk",
+                        Sub(box)
+                            message = Find(Of Label)(box, "lblMessage").Text
+                            TestStart.Answer("SelectCylinderForm", "cmdCancel")
+                        End Sub)
+                End Sub)
+            DoubleClick(w.txtCylinder1)
+        Finally
+            SharedData.Database = saved
+            IO.File.Delete(data)
+        End Try
+        Assert.Equal(SharedData.Translations.GetString("sNoHECECylsSel"), message)
     End Sub
 
     <Fact>
