@@ -86,7 +86,7 @@ Partial Public Class MainForm
                         Case "Deact. HE"
                             toShow = "SACE:HE Unldrs"
                         Case "Deact. CE"
-                            toShow = "\b\ul\i SAHE:CE Unldrs"
+                            toShow = "\b\ul\i SAHE:CE Unldrs\b0\ul0\i0"
                         Case "Deact. Cyl"
                             toShow = "\b\ul\i Cyl UNLOADED\b0\ul0\i0"
                     End Select

@@ -320,6 +320,14 @@ Public Class PerformanceTests
         w.cmdQuickPerfRpt.PerformClick()
         Assert.Contains("Ps @ Gage: " & CStr(w.gridStgPerf.Item(1, 0).Value), ReportText())
         Assert.DoesNotContain("Ps @ Gage: " & CStr(w.gridStgPerf.Item(1, 0).Value), first)
+
+        ' Throw 1's crank end deactivated: its bold, underlined, italic mode ends before the next line.
+        SharedData.Project.Throws(1).ClearanceCount = 1
+        Invoke(w, "UpdateUnloaderHW")
+        w.cmbUnloadingHW0.SelectedIndex = 2
+        Dim template As Object() = {1, 0, "{\rtf1 Throw 1: [1MODE]\par Throw 2:}"}
+        Invoke(w, "ApplyCylinderTokens", template)
+        Assert.Contains("SAHE:CE Unldrs\b0\ul0\i0\par", CStr(template(2)))
     End Sub
 
     ''' <summary>The last report's PDF, one character per byte.</summary>
