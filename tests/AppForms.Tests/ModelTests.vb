@@ -79,6 +79,12 @@ Public Class ModelTests
             Assert.True(Val(CStr(w.gridStgPerf.Item(stage, 10).Value)) > 0, "stage flow")
         Next
         Assert.True(w.ucPerfFlow.ReturnValue > 0)
+
+        ' A site at 12 psia lies about 5,540 ft up: the station gets that pressure and elevation.
+        w.ucAtmPress.ReturnValue = 12
+        Revalidate(w)
+        Assert.Equal(12.0, SharedData.KernelControl.TheStation.AtmPressure, 2)
+        Assert.InRange(SharedData.KernelControl.TheStation.Elevation, 5500, 5600)
     End Sub
 
     <Fact>
