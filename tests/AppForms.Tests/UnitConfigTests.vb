@@ -175,8 +175,9 @@ Public Class UnitConfigTests
                 Dim ce = Find(Of DataGridView)(f, "gridCECyl")
                 ClickRow(ce, RowWith(ce, 10, "31"))
                 Dim he = Find(Of DataGridView)(f, "gridHECyl")
-                ClickRow(he, RowWith(he, 10, "34"))
-                heId = CStr(he.Item(10, RowWith(he, 10, "34")).Value)
+                Dim row As Integer = RowWith(he, 10, "34")
+                ClickRow(he, row)
+                heId = CStr(he.Item(10, row).Value)
             End Sub)
         FromMenu(w.txtCylinder2, w.mnuSelectCyl)
 
@@ -205,9 +206,11 @@ Public Class UnitConfigTests
         Assert.Equal(shown, w.txtCylinder3.Text)
     End Sub
 
-    <Fact>
-    Public Sub SteepleTabWithoutACylinderPairShowsTheEmptySelectionMessage()
-        Dim w = WindowWithFrame(7)  ' a frame without steeple cylinders
+    ''' <summary>
+    ''' Opens throw 1's cylinder dialog, presses Accept on the steeple tab and returns the message shown;
+    ''' the dialog is then cancelled.
+    ''' </summary>
+    Private Shared Function SteepleTabAcceptMessage(ByVal w As MainForm) As String
         Dim message As String = ""
         TestStart.Answer("SelectCylinderForm", "cmdAccept",
             Sub(f)
@@ -219,8 +222,13 @@ Public Class UnitConfigTests
                     End Sub)
             End Sub)
         DoubleClick(w.txtCylinder1)
+        Return message
+    End Function
 
-        Assert.Equal(SharedData.Translations.GetString("sNoHECECylsSel"), message)
+    <Fact>
+    Public Sub SteepleTabWithoutACylinderPairShowsTheEmptySelectionMessage()
+        Dim w = WindowWithFrame(7)  ' a frame without steeple cylinders
+        Assert.Equal(SharedData.Translations.GetString("sNoHECECylsSel"), SteepleTabAcceptMessage(w))
         Assert.Equal(0, SharedData.Project.Throws(1).HeCylinderId)
 
         ' Frame 2 has steeples, but with its crank-end cylinders 31 and 32 out of use the steeple
@@ -231,22 +239,11 @@ Public Class UnitConfigTests
         Try
             SharedData.Database = Activator.CreateInstance(saved.GetType(), "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & data)
             WindowWithFrame(2)
-            message = ""
-            TestStart.Answer("SelectCylinderForm", "cmdAccept",
-                Sub(f)
-                    Find(Of TabControl)(f, "tabCyls").SelectedIndex = 1
-                    TestStart.Answer("ACIMsgBox", "btnOk",
-                        Sub(box)
-                            message = Find(Of Label)(box, "lblMessage").Text
-                            TestStart.Answer("SelectCylinderForm", "cmdCancel")
-                        End Sub)
-                End Sub)
-            DoubleClick(w.txtCylinder1)
+            Assert.Equal(SharedData.Translations.GetString("sNoHECECylsSel"), SteepleTabAcceptMessage(w))
         Finally
             SharedData.Database = saved
             IO.File.Delete(data)
         End Try
-        Assert.Equal(SharedData.Translations.GetString("sNoHECECylsSel"), message)
     End Sub
 
     <Fact>
