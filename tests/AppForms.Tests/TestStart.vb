@@ -33,6 +33,8 @@ Friend Module TestStart
         SharedData.ShowWarnings = False
         window.mnuNew.PerformClick()
         SharedData.ShowWarnings = True
+        ' File > New keeps the site's atmospheric pressure; every test starts at sea level.
+        window.ucAtmPress.ReturnValue = 14.696
         Application.DoEvents()
         Return window
     End Function
