@@ -168,22 +168,18 @@ Public Class UnitConfigTests
     <Fact>
     Public Sub CylinderMenuPicksASteeplePairForThrow2AndCancelKeepsIt()
         Dim w = WindowWithFrame(2)
-        Dim heId As String = ""
         TestStart.Answer("SelectCylinderForm", "cmdAccept",
             Sub(f)
                 Find(Of TabControl)(f, "tabCyls").SelectedIndex = 1
                 Dim ce = Find(Of DataGridView)(f, "gridCECyl")
                 ClickRow(ce, RowWith(ce, 10, "31"))
                 Dim he = Find(Of DataGridView)(f, "gridHECyl")
-                Dim row As Integer = RowWith(he, 10, "34")
-                ClickRow(he, row)
-                heId = CStr(he.Item(10, row).Value)
+                ClickRow(he, RowWith(he, 10, "34"))
             End Sub)
         FromMenu(w.txtCylinder2, w.mnuSelectCyl)
 
         With SharedData.Project.Throws(2)
             Assert.Equal(31, .CeCylinderId)
-            Assert.Equal(CInt(heId), .HeCylinderId)
             Assert.Equal(34, .HeCylinderId)
             Assert.Equal(9, .ActiveValve)    ' the id of the chosen steeple 31/34, not of 31/33
         End With
@@ -202,7 +198,7 @@ Public Class UnitConfigTests
             End Sub)
         DoubleClick(w.txtCylinder3)
         Assert.Equal(31, SharedData.Project.Throws(2).CeCylinderId)
-        Assert.Equal(CInt(heId), SharedData.Project.Throws(2).HeCylinderId)
+        Assert.Equal(34, SharedData.Project.Throws(2).HeCylinderId)
         Assert.Equal(shown, w.txtCylinder3.Text)
     End Sub
 
